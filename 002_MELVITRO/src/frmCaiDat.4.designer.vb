@@ -1,0 +1,4 @@
+Partial Class frmCaiDat
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+End Class

@@ -1,0 +1,313 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmGiakhach
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle8 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmGiakhach))
+        Me.GroupPanel1 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.txtmagiakhach = New DevComponents.Editors.IntegerInput()
+        Me.txttengiakhach = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.btnluu = New DevComponents.DotNetBar.ButtonX()
+        Me.btnthoat = New DevComponents.DotNetBar.ButtonX()
+        Me.GroupPanel2 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.dgvkhuvuc = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.xoa = New DevComponents.DotNetBar.Controls.DataGridViewButtonXColumn()
+        Me.GroupPanel1.SuspendLayout()
+        CType(Me.txtmagiakhach, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupPanel2.SuspendLayout()
+        CType(Me.dgvkhuvuc, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupPanel1
+        '
+        Me.GroupPanel1.BackColor = System.Drawing.Color.Transparent
+        Me.GroupPanel1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GroupPanel1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GroupPanel1.Controls.Add(Me.txtmagiakhach)
+        Me.GroupPanel1.Controls.Add(Me.txttengiakhach)
+        Me.GroupPanel1.Controls.Add(Me.LabelX2)
+        Me.GroupPanel1.Controls.Add(Me.LabelX1)
+        Me.GroupPanel1.Controls.Add(Me.btnluu)
+        Me.GroupPanel1.Controls.Add(Me.btnthoat)
+        Me.GroupPanel1.Dock = System.Windows.Forms.DockStyle.Right
+        Me.GroupPanel1.DrawTitleBox = False
+        Me.GroupPanel1.Location = New System.Drawing.Point(1142, 0)
+        Me.GroupPanel1.Name = "GroupPanel1"
+        Me.GroupPanel1.Size = New System.Drawing.Size(228, 754)
+        '
+        '
+        '
+        Me.GroupPanel1.Style.BackColor = System.Drawing.Color.Transparent
+        Me.GroupPanel1.Style.BackColor2 = System.Drawing.Color.Transparent
+        Me.GroupPanel1.Style.BorderBottom = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderBottomWidth = 1
+        Me.GroupPanel1.Style.BorderColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.GroupPanel1.Style.BorderLeft = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderRight = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderRightWidth = 1
+        Me.GroupPanel1.Style.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderTopWidth = 1
+        Me.GroupPanel1.Style.CornerDiameter = 4
+        Me.GroupPanel1.Style.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel1.Style.TextAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Center
+        Me.GroupPanel1.Style.TextColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.GroupPanel1.Style.TextLineAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Near
+        '
+        '
+        '
+        Me.GroupPanel1.StyleMouseDown.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.GroupPanel1.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel1.TabIndex = 17
+        '
+        'txtmagiakhach
+        '
+        '
+        '
+        '
+        Me.txtmagiakhach.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.txtmagiakhach.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.txtmagiakhach.ButtonFreeText.Shortcut = DevComponents.DotNetBar.eShortcut.F2
+        Me.txtmagiakhach.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.txtmagiakhach.InputMouseWheelEnabled = False
+        Me.txtmagiakhach.Location = New System.Drawing.Point(43, 97)
+        Me.txtmagiakhach.MinValue = -1111
+        Me.txtmagiakhach.MouseWheelValueChangeEnabled = False
+        Me.txtmagiakhach.Name = "txtmagiakhach"
+        Me.txtmagiakhach.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.txtmagiakhach.ShowUpDown = True
+        Me.txtmagiakhach.Size = New System.Drawing.Size(156, 23)
+        Me.txtmagiakhach.TabIndex = 86
+        Me.txtmagiakhach.WatermarkAlignment = DevComponents.Editors.eTextAlignment.Far
+        '
+        'txttengiakhach
+        '
+        '
+        '
+        '
+        Me.txttengiakhach.Border.Class = "TextBoxBorder"
+        Me.txttengiakhach.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.txttengiakhach.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.txttengiakhach.Location = New System.Drawing.Point(43, 181)
+        Me.txttengiakhach.Name = "txttengiakhach"
+        Me.txttengiakhach.Size = New System.Drawing.Size(156, 23)
+        Me.txttengiakhach.TabIndex = 85
+        Me.txttengiakhach.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'LabelX2
+        '
+        Me.LabelX2.AutoSize = True
+        '
+        '
+        '
+        Me.LabelX2.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.LabelX2.Location = New System.Drawing.Point(19, 145)
+        Me.LabelX2.Name = "LabelX2"
+        Me.LabelX2.Size = New System.Drawing.Size(63, 19)
+        Me.LabelX2.TabIndex = 12
+        Me.LabelX2.Text = "Nội dung"
+        '
+        'LabelX1
+        '
+        Me.LabelX1.AutoSize = True
+        '
+        '
+        '
+        Me.LabelX1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.LabelX1.Location = New System.Drawing.Point(19, 62)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(105, 19)
+        Me.LabelX1.TabIndex = 11
+        Me.LabelX1.Text = "Mã thay đổi giá"
+        '
+        'btnluu
+        '
+        Me.btnluu.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnluu.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnluu.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.btnluu.Image = My.Resources.Resources.save
+        Me.btnluu.Location = New System.Drawing.Point(19, 293)
+        Me.btnluu.Name = "btnluu"
+        Me.btnluu.Size = New System.Drawing.Size(101, 36)
+        Me.btnluu.Style = DevComponents.DotNetBar.eDotNetBarStyle.Metro
+        Me.btnluu.TabIndex = 3
+        Me.btnluu.Text = "Lưu"
+        '
+        'btnthoat
+        '
+        Me.btnthoat.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnthoat.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnthoat.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnthoat.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.btnthoat.Image = My.Resources.Resources.cancel
+        Me.btnthoat.Location = New System.Drawing.Point(126, 293)
+        Me.btnthoat.Name = "btnthoat"
+        Me.btnthoat.Size = New System.Drawing.Size(89, 36)
+        Me.btnthoat.Style = DevComponents.DotNetBar.eDotNetBarStyle.Metro
+        Me.btnthoat.TabIndex = 2
+        Me.btnthoat.Text = "Thoát"
+        '
+        'GroupPanel2
+        '
+        Me.GroupPanel2.BackColor = System.Drawing.Color.Transparent
+        Me.GroupPanel2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GroupPanel2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GroupPanel2.Controls.Add(Me.dgvkhuvuc)
+        Me.GroupPanel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupPanel2.DrawTitleBox = False
+        Me.GroupPanel2.Location = New System.Drawing.Point(0, 0)
+        Me.GroupPanel2.Name = "GroupPanel2"
+        Me.GroupPanel2.Size = New System.Drawing.Size(1142, 754)
+        '
+        '
+        '
+        Me.GroupPanel2.Style.BackColor = System.Drawing.Color.Transparent
+        Me.GroupPanel2.Style.BackColor2 = System.Drawing.Color.Transparent
+        Me.GroupPanel2.Style.BorderBottom = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderBottomWidth = 1
+        Me.GroupPanel2.Style.BorderColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.GroupPanel2.Style.BorderLeft = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderLeftWidth = 1
+        Me.GroupPanel2.Style.BorderRight = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderRightWidth = 1
+        Me.GroupPanel2.Style.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderTopWidth = 1
+        Me.GroupPanel2.Style.CornerDiameter = 4
+        Me.GroupPanel2.Style.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel2.Style.TextAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Center
+        Me.GroupPanel2.Style.TextColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.GroupPanel2.Style.TextLineAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Near
+        '
+        '
+        '
+        Me.GroupPanel2.StyleMouseDown.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.GroupPanel2.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel2.TabIndex = 18
+        '
+        'dgvkhuvuc
+        '
+        Me.dgvkhuvuc.AllowUserToAddRows = False
+        Me.dgvkhuvuc.AllowUserToDeleteRows = False
+        DataGridViewCellStyle7.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
+        DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.dgvkhuvuc.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle7
+        Me.dgvkhuvuc.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dgvkhuvuc.BackgroundColor = System.Drawing.Color.White
+        Me.dgvkhuvuc.BorderStyle = System.Windows.Forms.BorderStyle.None
+        DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle8.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle8.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        DataGridViewCellStyle8.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle8.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgvkhuvuc.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle8
+        Me.dgvkhuvuc.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvkhuvuc.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.xoa})
+        DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle9.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle9.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        DataGridViewCellStyle9.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgvkhuvuc.DefaultCellStyle = DataGridViewCellStyle9
+        Me.dgvkhuvuc.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgvkhuvuc.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
+        Me.dgvkhuvuc.Location = New System.Drawing.Point(0, 0)
+        Me.dgvkhuvuc.MultiSelect = False
+        Me.dgvkhuvuc.Name = "dgvkhuvuc"
+        Me.dgvkhuvuc.ReadOnly = True
+        Me.dgvkhuvuc.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.dgvkhuvuc.RowTemplate.Height = 30
+        Me.dgvkhuvuc.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgvkhuvuc.Size = New System.Drawing.Size(1140, 752)
+        Me.dgvkhuvuc.TabIndex = 18
+        '
+        'xoa
+        '
+        Me.xoa.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.xoa.FillWeight = 30.0!
+        Me.xoa.Frozen = True
+        Me.xoa.HeaderText = "Xóa"
+        Me.xoa.Image = CType(resources.GetObject("xoa.Image"), System.Drawing.Image)
+        Me.xoa.Name = "xoa"
+        Me.xoa.ReadOnly = True
+        Me.xoa.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.xoa.Text = Nothing
+        Me.xoa.Width = 60
+        '
+        'frmGiakhach
+        '
+        Me.AcceptButton = Me.btnluu
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.BottomLeftCornerSize = 0
+        Me.BottomRightCornerSize = 0
+        Me.CancelButton = Me.btnthoat
+        Me.ClientSize = New System.Drawing.Size(1370, 754)
+        Me.Controls.Add(Me.GroupPanel2)
+        Me.Controls.Add(Me.GroupPanel1)
+        Me.DoubleBuffered = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmGiakhach"
+        Me.Opacity = 0.95R
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cài đặt giá phòng theo số khách"
+        Me.TopLeftCornerSize = 0
+        Me.TopRightCornerSize = 0
+        Me.GroupPanel1.ResumeLayout(False)
+        Me.GroupPanel1.PerformLayout()
+        CType(Me.txtmagiakhach, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupPanel2.ResumeLayout(False)
+        CType(Me.dgvkhuvuc, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents txtmagiakhach As DevComponents.Editors.IntegerInput
+    Friend WithEvents txttengiakhach As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnluu As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnthoat As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GroupPanel2 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents dgvkhuvuc As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents xoa As DevComponents.DotNetBar.Controls.DataGridViewButtonXColumn
+End Class

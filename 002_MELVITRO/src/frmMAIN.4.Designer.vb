@@ -1,0 +1,52 @@
+Partial Class frmMAIN
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents SwitchButtonItem3 As DevComponents.DotNetBar.SwitchButtonItem
+    Private WithEvents RibbonBar1 As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btngiaodien As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btndoigiaodien As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btntuychinhgiaodien As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents RibbonBar13 As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btnloaiphong As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer2 As DevComponents.DotNetBar.ItemContainer
+    Private WithEvents btnkhuvuc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer1 As DevComponents.DotNetBar.ItemContainer
+    Private WithEvents btnsapxep As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents sapxeptheophong As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents sapxeptheoloaiphong As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents sapxeptheokhuvuc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents sapxeptheotinhtrang As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents RibbonBar2 As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btnThong_tin_nguoi_dung As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents btnDang_xuat As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents BtnSystem_Exit As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents btnquydoingoaite As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Timercamon As System.Windows.Forms.Timer
+    Friend WithEvents Timerxinchao As System.Windows.Forms.Timer
+    Private WithEvents btnkhachdoan As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents btntradoan As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btngdthugon As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btngiaodienchitiet As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btngdtuychinh As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Timersentmailngay As System.Windows.Forms.Timer
+    Friend WithEvents Timersentmailtuan As System.Windows.Forms.Timer
+    Friend WithEvents Timersentmailthang As System.Windows.Forms.Timer
+    Private WithEvents RibbonBarSOS As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btnSOS As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents menubaoban As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents btnphongao As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnbanhangkhac As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnBanHang As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Rbbkiemtoan As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Timerkiemtoan As System.Windows.Forms.Timer
+    Friend WithEvents Timerbackup As System.Windows.Forms.Timer
+    Private WithEvents RibbonBar14 As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btnteamviewer As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents btnanydesk As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents MenudatphongToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuXemPhong As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents RibbonControl1 As DevComponents.DotNetBar.RibbonControl
+    Friend WithEvents rbbkhoathetu As DevComponents.DotNetBar.RibbonBar
+    Private WithEvents btnghixoathe As DevComponents.DotNetBar.ButtonItem
+End Class

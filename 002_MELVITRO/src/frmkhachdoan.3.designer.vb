@@ -1,0 +1,4 @@
+Partial Class frmkhachdoan
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+End Class

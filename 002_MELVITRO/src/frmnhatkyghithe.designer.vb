@@ -1,0 +1,643 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class frmnhatkyghithe
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmnhatkyghithe))
+        Me.GroupPanel1 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.btnthoat = New DevComponents.DotNetBar.ButtonX()
+        Me.btnxem = New DevComponents.DotNetBar.ButtonX()
+        Me.btnxuatexcel = New DevComponents.DotNetBar.ButtonX()
+        Me.dtp2 = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.dtp1 = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.cbbbatdauca = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ComboItem7 = New DevComponents.Editors.ComboItem()
+        Me.ComboItem8 = New DevComponents.Editors.ComboItem()
+        Me.ComboItem9 = New DevComponents.Editors.ComboItem()
+        Me.cbbnhanvien = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.cbbchonthoigian = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.tuychinh = New DevComponents.Editors.ComboItem()
+        Me.cbchotngay = New DevComponents.Editors.ComboItem()
+        Me.cbchotngayhomqua = New DevComponents.Editors.ComboItem()
+        Me.homnay = New DevComponents.Editors.ComboItem()
+        Me._24gioqua = New DevComponents.Editors.ComboItem()
+        Me.homqua = New DevComponents.Editors.ComboItem()
+        Me.tuannaycn = New DevComponents.Editors.ComboItem()
+        Me.tuannayt2 = New DevComponents.Editors.ComboItem()
+        Me._7ngayqua = New DevComponents.Editors.ComboItem()
+        Me.tuantruoc = New DevComponents.Editors.ComboItem()
+        Me.tuantruoct2 = New DevComponents.Editors.ComboItem()
+        Me.tuanlamviectruoc = New DevComponents.Editors.ComboItem()
+        Me._14ngayqua = New DevComponents.Editors.ComboItem()
+        Me.thangnay = New DevComponents.Editors.ComboItem()
+        Me._30ngayqua = New DevComponents.Editors.ComboItem()
+        Me.thangtruoc = New DevComponents.Editors.ComboItem()
+        Me.theoca = New DevComponents.Editors.ComboItem()
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.GroupPanel2 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.txttongtien = New DevComponents.Editors.IntegerInput()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.GroupPanel3 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.dgv = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.GroupPanel1.SuspendLayout()
+        CType(Me.dtp2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtp1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupPanel2.SuspendLayout()
+        CType(Me.txttongtien, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupPanel3.SuspendLayout()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupPanel1
+        '
+        Me.GroupPanel1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GroupPanel1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GroupPanel1.Controls.Add(Me.btnthoat)
+        Me.GroupPanel1.Controls.Add(Me.btnxem)
+        Me.GroupPanel1.Controls.Add(Me.btnxuatexcel)
+        Me.GroupPanel1.Controls.Add(Me.dtp2)
+        Me.GroupPanel1.Controls.Add(Me.dtp1)
+        Me.GroupPanel1.Controls.Add(Me.cbbbatdauca)
+        Me.GroupPanel1.Controls.Add(Me.cbbnhanvien)
+        Me.GroupPanel1.Controls.Add(Me.cbbchonthoigian)
+        Me.GroupPanel1.Controls.Add(Me.LabelX1)
+        Me.GroupPanel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.GroupPanel1.Name = "GroupPanel1"
+        Me.GroupPanel1.Size = New System.Drawing.Size(839, 107)
+        '
+        '
+        '
+        Me.GroupPanel1.Style.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel1.Style.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel1.Style.BackColorGradientAngle = 90
+        Me.GroupPanel1.Style.BorderBottom = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderBottomWidth = 1
+        Me.GroupPanel1.Style.BorderColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.GroupPanel1.Style.BorderLeft = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderLeftWidth = 1
+        Me.GroupPanel1.Style.BorderRight = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderRightWidth = 1
+        Me.GroupPanel1.Style.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel1.Style.BorderTopWidth = 1
+        Me.GroupPanel1.Style.CornerDiameter = 4
+        Me.GroupPanel1.Style.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel1.Style.TextAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Center
+        Me.GroupPanel1.Style.TextColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.GroupPanel1.Style.TextLineAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Near
+        '
+        '
+        '
+        Me.GroupPanel1.StyleMouseDown.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.GroupPanel1.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel1.TabIndex = 38
+        '
+        'btnthoat
+        '
+        Me.btnthoat.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnthoat.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnthoat.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnthoat.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnthoat.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.btnthoat.Image = My.Resources.Resources.cancel
+        Me.btnthoat.Location = New System.Drawing.Point(734, 13)
+        Me.btnthoat.Name = "btnthoat"
+        Me.btnthoat.Size = New System.Drawing.Size(89, 36)
+        Me.btnthoat.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnthoat.TabIndex = 220
+        Me.btnthoat.Text = "Thoát"
+        '
+        'btnxem
+        '
+        Me.btnxem.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnxem.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnxem.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnxem.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.btnxem.Image = My.Resources.Resources.search
+        Me.btnxem.Location = New System.Drawing.Point(507, 13)
+        Me.btnxem.Name = "btnxem"
+        Me.btnxem.Size = New System.Drawing.Size(84, 36)
+        Me.btnxem.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnxem.TabIndex = 219
+        Me.btnxem.Text = "Xem"
+        '
+        'btnxuatexcel
+        '
+        Me.btnxuatexcel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnxuatexcel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnxuatexcel.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnxuatexcel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnxuatexcel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.btnxuatexcel.Image = My.Resources.Resources.Excel
+        Me.btnxuatexcel.Location = New System.Drawing.Point(599, 13)
+        Me.btnxuatexcel.Name = "btnxuatexcel"
+        Me.btnxuatexcel.Size = New System.Drawing.Size(127, 36)
+        Me.btnxuatexcel.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnxuatexcel.TabIndex = 218
+        Me.btnxuatexcel.Text = "Xuất excel"
+        '
+        'dtp2
+        '
+        Me.dtp2.AllowEmptyState = False
+        '
+        '
+        '
+        Me.dtp2.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.dtp2.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp2.ButtonDropDown.Shortcut = DevComponents.DotNetBar.eShortcut.AltDown
+        Me.dtp2.ButtonDropDown.Visible = True
+        Me.dtp2.CustomFormat = "HH:mm dd/MM/yy"
+        Me.dtp2.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.dtp2.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
+        Me.dtp2.IsPopupCalendarOpen = False
+        Me.dtp2.Location = New System.Drawing.Point(189, 11)
+        '
+        '
+        '
+        Me.dtp2.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.dtp2.MonthCalendar.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp2.MonthCalendar.CalendarDimensions = New System.Drawing.Size(1, 1)
+        Me.dtp2.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground2
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedBorder
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.dtp2.MonthCalendar.CommandsBackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp2.MonthCalendar.DisplayMonth = New Date(2016, 8, 1, 0, 0, 0, 0)
+        Me.dtp2.MonthCalendar.FirstDayOfWeek = System.DayOfWeek.Monday
+        Me.dtp2.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.dtp2.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.dtp2.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.dtp2.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.dtp2.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.dtp2.MonthCalendar.NavigationBackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp2.MonthCalendar.TodayButtonVisible = True
+        Me.dtp2.MonthCalendar.WeeklyMarkedDays = New System.DayOfWeek(-1) {}
+        Me.dtp2.Name = "dtp2"
+        Me.dtp2.ShowUpDown = True
+        Me.dtp2.Size = New System.Drawing.Size(146, 23)
+        Me.dtp2.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.dtp2.TabIndex = 217
+        Me.dtp2.Value = New Date(2021, 3, 18, 9, 33, 30, 274)
+        '
+        'dtp1
+        '
+        Me.dtp1.AllowEmptyState = False
+        '
+        '
+        '
+        Me.dtp1.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.dtp1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp1.ButtonDropDown.Shortcut = DevComponents.DotNetBar.eShortcut.AltDown
+        Me.dtp1.ButtonDropDown.Visible = True
+        Me.dtp1.CustomFormat = "HH:mm dd/MM/yy"
+        Me.dtp1.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.dtp1.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
+        Me.dtp1.IsPopupCalendarOpen = False
+        Me.dtp1.Location = New System.Drawing.Point(11, 11)
+        '
+        '
+        '
+        Me.dtp1.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.dtp1.MonthCalendar.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp1.MonthCalendar.CalendarDimensions = New System.Drawing.Size(1, 1)
+        Me.dtp1.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground2
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedBorder
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.dtp1.MonthCalendar.CommandsBackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp1.MonthCalendar.DisplayMonth = New Date(2016, 8, 1, 0, 0, 0, 0)
+        Me.dtp1.MonthCalendar.FirstDayOfWeek = System.DayOfWeek.Monday
+        Me.dtp1.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.dtp1.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.dtp1.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.dtp1.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.dtp1.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.dtp1.MonthCalendar.NavigationBackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.dtp1.MonthCalendar.TodayButtonVisible = True
+        Me.dtp1.MonthCalendar.WeeklyMarkedDays = New System.DayOfWeek(-1) {}
+        Me.dtp1.Name = "dtp1"
+        Me.dtp1.ShowUpDown = True
+        Me.dtp1.Size = New System.Drawing.Size(146, 23)
+        Me.dtp1.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.dtp1.TabIndex = 216
+        Me.dtp1.Value = New Date(2021, 3, 18, 9, 33, 30, 339)
+        '
+        'cbbbatdauca
+        '
+        Me.cbbbatdauca.DisplayMember = "Text"
+        Me.cbbbatdauca.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.cbbbatdauca.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.cbbbatdauca.FormattingEnabled = True
+        Me.cbbbatdauca.ItemHeight = 17
+        Me.cbbbatdauca.Items.AddRange(New Object() {Me.ComboItem7, Me.ComboItem8, Me.ComboItem9})
+        Me.cbbbatdauca.Location = New System.Drawing.Point(163, 70)
+        Me.cbbbatdauca.Name = "cbbbatdauca"
+        Me.cbbbatdauca.Size = New System.Drawing.Size(172, 23)
+        Me.cbbbatdauca.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.cbbbatdauca.TabIndex = 215
+        Me.cbbbatdauca.WatermarkText = "Thời gian bắt đầu ca"
+        '
+        'ComboItem7
+        '
+        Me.ComboItem7.Text = "Tất cả"
+        '
+        'ComboItem8
+        '
+        Me.ComboItem8.Text = "Phòng"
+        '
+        'ComboItem9
+        '
+        Me.ComboItem9.Text = "Mã Hợp Đồng"
+        '
+        'cbbnhanvien
+        '
+        Me.cbbnhanvien.DisplayMember = "Text"
+        Me.cbbnhanvien.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.cbbnhanvien.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.cbbnhanvien.FormattingEnabled = True
+        Me.cbbnhanvien.ItemHeight = 17
+        Me.cbbnhanvien.Location = New System.Drawing.Point(11, 70)
+        Me.cbbnhanvien.Name = "cbbnhanvien"
+        Me.cbbnhanvien.Size = New System.Drawing.Size(133, 23)
+        Me.cbbnhanvien.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.cbbnhanvien.TabIndex = 214
+        Me.cbbnhanvien.WatermarkText = "Chọn nhân viên"
+        '
+        'cbbchonthoigian
+        '
+        Me.cbbchonthoigian.DisplayMember = "Text"
+        Me.cbbchonthoigian.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.cbbchonthoigian.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbbchonthoigian.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.cbbchonthoigian.FormattingEnabled = True
+        Me.cbbchonthoigian.ItemHeight = 17
+        Me.cbbchonthoigian.Items.AddRange(New Object() {Me.tuychinh, Me.cbchotngay, Me.cbchotngayhomqua, Me.homnay, Me._24gioqua, Me.homqua, Me.tuannaycn, Me.tuannayt2, Me._7ngayqua, Me.tuantruoc, Me.tuantruoct2, Me.tuanlamviectruoc, Me._14ngayqua, Me.thangnay, Me._30ngayqua, Me.thangtruoc, Me.theoca})
+        Me.cbbchonthoigian.Location = New System.Drawing.Point(11, 39)
+        Me.cbbchonthoigian.Name = "cbbchonthoigian"
+        Me.cbbchonthoigian.Size = New System.Drawing.Size(324, 23)
+        Me.cbbchonthoigian.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.cbbchonthoigian.TabIndex = 213
+        '
+        'tuychinh
+        '
+        Me.tuychinh.Text = "Tùy chỉnh"
+        '
+        'cbchotngay
+        '
+        Me.cbchotngay.Text = "Theo mốc chốt ngày"
+        '
+        'cbchotngayhomqua
+        '
+        Me.cbchotngayhomqua.Text = "Theo mốc chốt ngày -1"
+        '
+        'homnay
+        '
+        Me.homnay.Text = "Hôm nay"
+        '
+        '_24gioqua
+        '
+        Me._24gioqua.Text = "24 Giờ qua"
+        '
+        'homqua
+        '
+        Me.homqua.Text = "Hôm qua"
+        '
+        'tuannaycn
+        '
+        Me.tuannaycn.Text = "Tuần này ( CN - Hôm này )"
+        '
+        'tuannayt2
+        '
+        Me.tuannayt2.Text = "Tuần này ( T2 - Hôm nay )"
+        '
+        '_7ngayqua
+        '
+        Me._7ngayqua.Text = "7 ngày qua"
+        '
+        'tuantruoc
+        '
+        Me.tuantruoc.Text = "Tuần trước ( CN - T7 )"
+        '
+        'tuantruoct2
+        '
+        Me.tuantruoct2.Text = "Tuần trước ( T2 - CN )"
+        '
+        'tuanlamviectruoc
+        '
+        Me.tuanlamviectruoc.Text = "Tuần làm việc trước ( T2 - T6 )"
+        '
+        '_14ngayqua
+        '
+        Me._14ngayqua.Text = "14 ngày qua"
+        '
+        'thangnay
+        '
+        Me.thangnay.Text = "Tháng này"
+        '
+        '_30ngayqua
+        '
+        Me._30ngayqua.Text = "30 ngày qua"
+        '
+        'thangtruoc
+        '
+        Me.thangtruoc.Text = "Tháng trước"
+        '
+        'theoca
+        '
+        Me.theoca.Text = "Lọc theo ca"
+        '
+        'LabelX1
+        '
+        Me.LabelX1.AutoSize = True
+        Me.LabelX1.BackColor = System.Drawing.Color.Transparent
+        '
+        '
+        '
+        Me.LabelX1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.LabelX1.Location = New System.Drawing.Point(163, 13)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(20, 19)
+        Me.LabelX1.TabIndex = 212
+        Me.LabelX1.Text = "=>"
+        '
+        'GroupPanel2
+        '
+        Me.GroupPanel2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GroupPanel2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GroupPanel2.Controls.Add(Me.txttongtien)
+        Me.GroupPanel2.Controls.Add(Me.Label4)
+        Me.GroupPanel2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GroupPanel2.Location = New System.Drawing.Point(0, 569)
+        Me.GroupPanel2.Name = "GroupPanel2"
+        Me.GroupPanel2.Size = New System.Drawing.Size(839, 43)
+        '
+        '
+        '
+        Me.GroupPanel2.Style.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel2.Style.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel2.Style.BackColorGradientAngle = 90
+        Me.GroupPanel2.Style.BorderBottom = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderBottomWidth = 1
+        Me.GroupPanel2.Style.BorderColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.GroupPanel2.Style.BorderLeft = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderLeftWidth = 1
+        Me.GroupPanel2.Style.BorderRight = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.BorderRightWidth = 1
+        Me.GroupPanel2.Style.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel2.Style.CornerDiameter = 4
+        Me.GroupPanel2.Style.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel2.Style.TextAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Center
+        Me.GroupPanel2.Style.TextColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.GroupPanel2.Style.TextLineAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Near
+        '
+        '
+        '
+        Me.GroupPanel2.StyleMouseDown.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.GroupPanel2.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel2.TabIndex = 39
+        '
+        'txttongtien
+        '
+        Me.txttongtien.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        '
+        '
+        Me.txttongtien.BackgroundStyle.BackColor = System.Drawing.SystemColors.Control
+        Me.txttongtien.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.txttongtien.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.txttongtien.ButtonFreeText.Shortcut = DevComponents.DotNetBar.eShortcut.F2
+        Me.txttongtien.DisplayFormat = "#,### đ"
+        Me.txttongtien.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.txttongtien.Increment = 3
+        Me.txttongtien.InputMouseWheelEnabled = False
+        Me.txttongtien.IsInputReadOnly = True
+        Me.txttongtien.Location = New System.Drawing.Point(695, 11)
+        Me.txttongtien.MouseWheelValueChangeEnabled = False
+        Me.txttongtien.Name = "txttongtien"
+        Me.txttongtien.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.txttongtien.Size = New System.Drawing.Size(136, 23)
+        Me.txttongtien.TabIndex = 93
+        Me.txttongtien.WatermarkAlignment = DevComponents.Editors.eTextAlignment.Right
+        Me.txttongtien.WatermarkText = "đ"
+        '
+        'Label4
+        '
+        Me.Label4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.Red
+        Me.Label4.Location = New System.Drawing.Point(595, 14)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(94, 20)
+        Me.Label4.TabIndex = 16
+        Me.Label4.Text = "Tổng tiền :"
+        '
+        'GroupPanel3
+        '
+        Me.GroupPanel3.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GroupPanel3.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GroupPanel3.Controls.Add(Me.dgv)
+        Me.GroupPanel3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupPanel3.Location = New System.Drawing.Point(0, 107)
+        Me.GroupPanel3.Name = "GroupPanel3"
+        Me.GroupPanel3.Size = New System.Drawing.Size(839, 462)
+        '
+        '
+        '
+        Me.GroupPanel3.Style.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel3.Style.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GroupPanel3.Style.BackColorGradientAngle = 90
+        Me.GroupPanel3.Style.BorderBottom = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel3.Style.BorderBottomWidth = 1
+        Me.GroupPanel3.Style.BorderColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.GroupPanel3.Style.BorderLeft = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel3.Style.BorderLeftWidth = 1
+        Me.GroupPanel3.Style.BorderRight = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel3.Style.BorderRightWidth = 1
+        Me.GroupPanel3.Style.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.GroupPanel3.Style.CornerDiameter = 4
+        Me.GroupPanel3.Style.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel3.Style.TextAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Center
+        Me.GroupPanel3.Style.TextColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.GroupPanel3.Style.TextLineAlignment = DevComponents.DotNetBar.eStyleTextAlignment.Near
+        '
+        '
+        '
+        Me.GroupPanel3.StyleMouseDown.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.GroupPanel3.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GroupPanel3.TabIndex = 41
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.dgv.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.BorderStyle = System.Windows.Forms.BorderStyle.None
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgv.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgv.DefaultCellStyle = DataGridViewCellStyle3
+        Me.dgv.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgv.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
+        Me.dgv.Location = New System.Drawing.Point(0, 0)
+        Me.dgv.Margin = New System.Windows.Forms.Padding(0)
+        Me.dgv.MultiSelect = False
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgv.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.dgv.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.dgv.RowTemplate.Height = 30
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(837, 461)
+        Me.dgv.TabIndex = 9
+        '
+        'frmnhatkyghithe
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.BottomLeftCornerSize = 0
+        Me.BottomRightCornerSize = 0
+        Me.ClientSize = New System.Drawing.Size(839, 612)
+        Me.Controls.Add(Me.GroupPanel3)
+        Me.Controls.Add(Me.GroupPanel1)
+        Me.Controls.Add(Me.GroupPanel2)
+        Me.DoubleBuffered = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmnhatkyghithe"
+        Me.Opacity = 0.95R
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Nhật ký ghi thẻ"
+        Me.TopLeftCornerSize = 0
+        Me.TopRightCornerSize = 0
+        Me.GroupPanel1.ResumeLayout(False)
+        Me.GroupPanel1.PerformLayout()
+        CType(Me.dtp2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtp1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupPanel2.ResumeLayout(False)
+        Me.GroupPanel2.PerformLayout()
+        CType(Me.txttongtien, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupPanel3.ResumeLayout(False)
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel2 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents txttongtien As DevComponents.Editors.IntegerInput
+    Friend WithEvents Label4 As Label
+    Friend WithEvents GroupPanel3 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents dgv As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents btnthoat As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnxem As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnxuatexcel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents dtp2 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtp1 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents cbbbatdauca As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ComboItem7 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem8 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem9 As DevComponents.Editors.ComboItem
+    Friend WithEvents cbbnhanvien As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cbbchonthoigian As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents tuychinh As DevComponents.Editors.ComboItem
+    Friend WithEvents cbchotngay As DevComponents.Editors.ComboItem
+    Friend WithEvents cbchotngayhomqua As DevComponents.Editors.ComboItem
+    Friend WithEvents homnay As DevComponents.Editors.ComboItem
+    Friend WithEvents _24gioqua As DevComponents.Editors.ComboItem
+    Friend WithEvents homqua As DevComponents.Editors.ComboItem
+    Friend WithEvents tuannaycn As DevComponents.Editors.ComboItem
+    Friend WithEvents tuannayt2 As DevComponents.Editors.ComboItem
+    Friend WithEvents _7ngayqua As DevComponents.Editors.ComboItem
+    Friend WithEvents tuantruoc As DevComponents.Editors.ComboItem
+    Friend WithEvents tuantruoct2 As DevComponents.Editors.ComboItem
+    Friend WithEvents tuanlamviectruoc As DevComponents.Editors.ComboItem
+    Friend WithEvents _14ngayqua As DevComponents.Editors.ComboItem
+    Friend WithEvents thangnay As DevComponents.Editors.ComboItem
+    Friend WithEvents _30ngayqua As DevComponents.Editors.ComboItem
+    Friend WithEvents thangtruoc As DevComponents.Editors.ComboItem
+    Friend WithEvents theoca As DevComponents.Editors.ComboItem
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmthuephong
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents GroupPanel3 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents txtTenPhong As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtLoai_phong As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtlydo As System.Windows.Forms.TextBox
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SuperTooltip1 As DevComponents.DotNetBar.SuperTooltip
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX29 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents DataGridViewImageColumn2 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents txtthanhtoantruoc As DevComponents.Editors.IntegerInput
+    Friend WithEvents txtphuthu As DevComponents.Editors.IntegerInput
+    Friend WithEvents txtchuyenphong As DevComponents.Editors.IntegerInput
+    Friend WithEvents cbb_hinh_thuc As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel4 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel11 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel9 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LabelX10 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnluu As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnthoat As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents grbdathanhtoan As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents dgvkhach As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents txt_tai_san As System.Windows.Forms.TextBox
+    Friend WithEvents LabelX11 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents GroupPanel6 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel7 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents dgv_ban_hang As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents btnaddkhach As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents txttimkiem As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents tb As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cbbnhomphong As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cbloaikho As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ComboItem3 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem4 As DevComponents.Editors.ComboItem
+    Friend WithEvents DataGridViewButtonXColumn2 As DevComponents.DotNetBar.Controls.DataGridViewButtonXColumn
+    Friend WithEvents dgvkho As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents SuperTabStrip1 As DevComponents.DotNetBar.SuperTabStrip
+    Friend WithEvents SuperTabItem1 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents cbsonguoi As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents dtp2 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtp1 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents SuperTabControl1 As DevComponents.DotNetBar.SuperTabControl
+    Friend WithEvents SuperTabControlPanel1 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents tabdichvu As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel2 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents tabchothue As DevComponents.DotNetBar.SuperTabItem
+End Class
