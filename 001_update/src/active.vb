@@ -9,7 +9,7 @@ Public Class active
         Me.key = key
     End Sub
     Function Insert() As Boolean
-        Return runquery_active("INSERT INTO `active` (`key`,`idmay`,`idonline`,`ngay`,`sophong`,`loaiquanly`,`solanactive`,`lock`,`thoihan`,`phancung`,`time`) VALUES (@key,@idmay," & idonline & ",@datetime," & sophong & ",@loaiquanly,1,0,0," & phancung & "," & time & ")", New MySqlParameter("@key", key), New MySqlParameter("@idmay", idmay), New MySqlParameter("@datetime", MySqlDbType.DateTime) With {.Value = ngay}, New MySqlParameter("@loaiquanly", loaiquanly))
+        Return runquery_active("INSERT INTO `active` (`key`,`idmay`,`idonline`,`ngay`,`sophong`,`loaiquanly`,`solanactive`,`block`,`thoihan`,`phancung`,`time`) VALUES (@key,@idmay," & idonline & ",@datetime," & sophong & ",@loaiquanly,1,0,0," & phancung & "," & time & ")", New MySqlParameter("@key", key), New MySqlParameter("@idmay", idmay), New MySqlParameter("@datetime", MySqlDbType.DateTime) With {.Value = ngay}, New MySqlParameter("@loaiquanly", loaiquanly))
     End Function
     Public Shared Function checkidmay(ByVal idmay1 As String, ByVal idmay2 As String) As Boolean
         Dim kq As Boolean = False
