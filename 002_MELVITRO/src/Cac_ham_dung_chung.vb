@@ -1,6 +1,5 @@
 Option Compare Text
 Imports System.Data.SqlClient
-Imports MELVITRO.My
 Imports System.IO
 Imports System.IO.Ports
 Imports DevComponents.DotNetBar
@@ -1372,7 +1371,7 @@ Module Cac_ham_dung_chung
         ctr.Text = dich(ctr.Text)
     End Sub
 
-    Public Function thongbaochuoi(ByVal str As String, ByVal replate1 As String, ByVal replate2 As String, ByVal replate3 As String, ByVal replate4 As String)
+    Public Function thongbaochuoi(ByVal str As String, ByVal replate1 As String, Optional ByVal replate2 As String = "", Optional ByVal replate3 As String = "", Optional ByVal replate4 As String = "")
         str = dich(str)
         str = str.Replace("$1", replate1)
         str = str.Replace("$2", replate2)
@@ -1667,7 +1666,7 @@ Module Cac_ham_dung_chung
         Microsoft.VisualBasic.MsgBox(str)
     End Sub
 
-    Public Function MsgBox(ByVal str As String, ByVal msgboxstyle As MsgBoxStyle, ByVal title) As Object
+    Public Function MsgBox(ByVal str As String, ByVal msgboxstyle As MsgBoxStyle, ByVal title As Object) As Object
         Return Microsoft.VisualBasic.MsgBox(str, msgboxstyle, title)
     End Function
 
@@ -1997,7 +1996,7 @@ Module Cac_ham_dung_chung
         End If
     End Sub
 
-    Public Function iif(ByVal sosanh As Boolean, ByVal returntrue, ByVal returnfalse)
+    Public Function iif(ByVal sosanh As Boolean, ByVal returntrue As Object, ByVal returnfalse As Object)
         If sosanh Then
             Return returntrue
         Else

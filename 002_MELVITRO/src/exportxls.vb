@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Imports System.IO
 Imports System.Runtime.InteropServices
 Module exportxls
-    Public Function export(ByVal filetemplate As String, ByVal dt As DataTable, ByVal tieude() As String, ByVal tongcong() As Integer, ByVal addSTT As Boolean, ByVal openfile As Boolean, ByVal tenphu As String) As String
+    Public Function export(ByVal filetemplate As String, ByVal dt As DataTable, ByVal tieude() As String, ByVal tongcong() As Integer, ByVal addSTT As Boolean, ByVal openfile As Boolean, Optional ByVal tenphu As String = "") As String
         Dim filename As String = ""
         Dim duoituyxls = ".xls"
         Dim khongdoi As Integer = 4

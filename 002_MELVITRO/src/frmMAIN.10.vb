@@ -1,7 +1,6 @@
 Option Compare Text
 
 Imports System.Net.Mail
-Imports MimeKit
 Imports System.Drawing.Printing
 Imports Google.Apis.Gmail.v1
 Imports DevComponents.DotNetBar

@@ -116,7 +116,7 @@ Public Class frmbaocaokhachhang
                                     "nguoilon as [Người Lớn], treem as [Trẻ em], ansang as [Ăn sáng], ghi_chu as [Ghi chú] from ( thue_phong left join khach on thue_phong.makhach = khach.makhach ) " & _
                                     "left join phong on thue_phong.ma_phong = phong.ma_phong " & _
                                     "where ( nhan_phong < @datetime1 and du_kien_tra > @datetime2 and kq = 2 ) or ( nhan_phong < @datetime2 and kq = 1 and @datetime1 < @datetime3) order by phong.ma_phong asc", _
-                                                                       dtp1.Value + New TimeSpan(6, 0, 0), dtp1.Value + New TimeSpan(8, 0, 0), frmMAIN.ngaygio)
+                                                                       {dtp1.Value + New TimeSpan(6, 0, 0), dtp1.Value + New TimeSpan(8, 0, 0), frmMAIN.ngaygio})
             Case 3
                 ' For a past day with kiemtoandem set, the price is the sum of
                 ' chitietthuephong.thanhtien posted within that calendar day, from dtp1's midnight
@@ -132,7 +132,7 @@ Public Class frmbaocaokhachhang
                                    "left join phong on thue_phong.ma_phong = phong.ma_phong ) left join loai_phong on loai_phong.ma_loai_phong = phong.ma_loai_phong " & _
                                    "where ( nhan_phong < @datetime1 and du_kien_tra > @datetime2 and kq = 2 ) or ( nhan_phong < @datetime1 and @datetime2 < @datetime3 and kq = 1  ) " & _
                                    " order by phong.ma_phong asc", _
-                                                                       dtp1.Value + New TimeSpan(1, 6, 0, 0), dtp1.Value + New TimeSpan(18, 0, 0), frmMAIN.ngaygio)
+                                                                       {dtp1.Value + New TimeSpan(1, 6, 0, 0), dtp1.Value + New TimeSpan(18, 0, 0), frmMAIN.ngaygio})
 
                     dt.Columns.Add("Giá phòng", GetType(System.Int32))
                     If dt.Rows.Count > 0 Then
@@ -156,7 +156,7 @@ Public Class frmbaocaokhachhang
                                "left join phong on thue_phong.ma_phong = phong.ma_phong ) left join loai_phong on loai_phong.ma_loai_phong = phong.ma_loai_phong " & _
                                "where ( nhan_phong < @datetime1 and du_kien_tra > @datetime2 and kq = 2 ) or ( nhan_phong < @datetime1 and  @datetime2 < @datetime3 and kq = 1 )" & _
                                " order by phong.ma_phong asc", _
-                                                                  dtp1.Value + New TimeSpan(1, 6, 0, 0), dtp1.Value + New TimeSpan(18, 0, 0), frmMAIN.ngaygio)
+                                                                  {dtp1.Value + New TimeSpan(1, 6, 0, 0), dtp1.Value + New TimeSpan(18, 0, 0), frmMAIN.ngaygio})
 
                 dt.Columns.Add("Giá phòng", GetType(System.Int32))
                 If dt.Rows.Count > 0 Then

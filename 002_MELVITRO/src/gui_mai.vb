@@ -386,7 +386,7 @@ Module gui_mai
         gmail.sentmail({fileXBH, filethuchinoaingay}, tieude2, noidungmail)
 
     End Sub
-    Sub sentmailthanhtoan(ByVal filetemplate As String, ByVal hdtraphong As hoadontraphong, ByVal phog As phong, ByVal kh As khach, ByVal thuephog As thuephong, ByVal dtdichvu As DataTable, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, ByVal lp As loaiphong, ByVal chisophu() As String)
+    Sub sentmailthanhtoan(ByVal filetemplate As String, ByVal hdtraphong As hoadontraphong, ByVal phog As phong, ByVal kh As khach, ByVal thuephog As thuephong, ByVal dtdichvu As DataTable, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, ByVal lp As loaiphong, ByVal ParamArray chisophu() As String)
         Dim html As String = ""
         html = taohoadon.docfile(filetemplate, chisophu)
         ' An empty template read sends nothing.
