@@ -5,10 +5,10 @@ Module DataAccess
     ''' </summary>
     Public DBtype = 0 '0: access , 1:mysql
     ''' <summary>
-    ''' This connection is built even when MySQL is in use. Its data source path comes from
+    ''' This connection is built only when conn.txt is absent (Access). Its data source path comes from
     ''' conn_str_file_access.
     ''' </summary>
-    Public AccessConnection As New OleDb.OleDbConnection("Provider= Microsoft.Jet.OLEDB.4.0;Data Source = " & conn_str_file_access() & "; Jet OLEDB:Database Password ='YOUR_DB_PASSWORD'")
+    Public AccessConnection As OleDb.OleDbConnection = If(IO.File.Exists(Application.StartupPath & "\conn.txt"), Nothing, New OleDb.OleDbConnection("Provider= Microsoft.Jet.OLEDB.4.0;Data Source = " & conn_str_file_access() & "; Jet OLEDB:Database Password ='YOUR_DB_PASSWORD'"))
     ''' <summary>
     ''' Building this connection calls conn_str_mysql, which sets DBtype to 1 when conn.txt exists.
     ''' Module fields initialize in declaration order, so DBtype must stay declared above this line,

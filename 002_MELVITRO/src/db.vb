@@ -11,10 +11,10 @@ Module db
     ''' </summary>
     Public DBtype = 0
     ''' <summary>
-    ''' Built when the module is first used, so link.txt is read once per run. A changed path takes
+    ''' Built when the module is first used and conn.txt is absent (Access), so link.txt is read once per run. A changed path takes
     ''' effect only after a restart.
     ''' </summary>
-    Public cnn As New System.Data.OleDb.OleDbConnection("Provider= Microsoft.Jet.OLEDB.4.0;Data Source = " + conn_str_file_access() + "; Jet OLEDB:Database Password ='<database-password>'")
+    Public cnn As System.Data.OleDb.OleDbConnection = If(IO.File.Exists(Application.StartupPath & "\conn.txt"), Nothing, New System.Data.OleDb.OleDbConnection("Provider= Microsoft.Jet.OLEDB.4.0;Data Source = " + conn_str_file_access() + "; Jet OLEDB:Database Password ='<database-password>'"))
     Public cnn1 As MySql.Data.MySqlClient.MySqlConnection
     ''' <summary>
     ''' Holds the first line of conn.txt exactly as read, before it goes through GiaiMa.
