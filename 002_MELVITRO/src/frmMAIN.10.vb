@@ -292,7 +292,7 @@ Partial Public Class frmMAIN
         If tichhopkhoatu() = True And loaikhoatu <> 0 Then
             Dim mapth As String = ""
             If docthe(mapth) Then
-                Dim map As Integer = maphong(mapth)
+                Dim map As Integer = thetu.maphong(mapth)
                 ' A card whose id maps to no room gives 0 and is ignored without a message.
                 If map = 0 Then Exit Sub
                 Dim pp As New ttphong(map)
@@ -334,7 +334,7 @@ Partial Public Class frmMAIN
         If xoathe() Then
             thongbao("Xóa thẻ thành công")
             If id <> "" Then
-                Update_xoathe(id)
+                thetu.Update_xoathe(id)
             End If
         End If
     End Sub

@@ -1,4 +1,5 @@
 using System;
+using System.Security.Cryptography;
 using System.Text;
 
 namespace Raltavik
@@ -81,6 +82,21 @@ namespace Raltavik
                 result += (char)decrypted[i];
             }
             return result;
+        }
+
+        // Passwords are stored as this value: the MD5 of the UTF-8 text, as 32 lowercase hex digits.
+        public static string md5(string s)
+        {
+            using (MD5 h = MD5.Create())
+            {
+                byte[] hash = h.ComputeHash(Encoding.UTF8.GetBytes(s ?? ""));
+                StringBuilder sb = new StringBuilder();
+                foreach (byte b in hash)
+                {
+                    sb.Append(b.ToString("x2"));
+                }
+                return sb.ToString();
+            }
         }
     }
 }
