@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 log=$(mktemp)
 fail=0
-for t in 003_Raltavik/tests 001_update/tests; do
+for t in 003_Raltavik/tests 001_update/tests 002_MELVITRO/tests; do
   dotnet test "$t" -nologo 2>&1 | tee -a "$log" || fail=1
 done
 p=$(grep -oE 'Passed: +[0-9]+' "$log" | awk '{s+=$2} END {print s+0}')

@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 ''' <summary>
 ''' Every table and column that the SQL in the .vb sources of 002 and 001 names must exist in the
 ''' schema (002_MELVITRO/src/sql/schema.sql, loaded by start.sh). The schema is read from the database
-''' in MELVITRO_TEST_CONN (default: the melvitro database and user that start.sh --db-only makes);
+''' in MELVITRO_TEST_CONN (default: the melvitro_test database and user that start.sh --db-only makes);
 ''' when that database can't be reached, from schema.sql itself.
 ''' </summary>
 Public Class SchemaTests
@@ -92,7 +92,7 @@ Public Class SchemaTests
     ''' <summary>table -> columns of the schema.</summary>
     Private Shared Function LuocDo() As Dictionary(Of String, HashSet(Of String))
         Dim kq As New Dictionary(Of String, HashSet(Of String))(StringComparer.OrdinalIgnoreCase)
-        Dim conn = If(Environment.GetEnvironmentVariable("MELVITRO_TEST_CONN"), "Server=127.0.0.1;Port=3306;Uid=melvitro;Pwd=melvitro;Database=melvitro")
+        Dim conn = If(Environment.GetEnvironmentVariable("MELVITRO_TEST_CONN"), "Server=127.0.0.1;Port=3306;Uid=melvitro;Pwd=melvitro;Database=melvitro_test")
         Try
             Using cnn As New MySqlConnection(conn)
                 cnn.Open()
