@@ -102,7 +102,7 @@ Friend Class hune
             Dim phut As Integer
             nam = Year(Now)
             thang = Month(Now)
-            ngay = Day(Now)
+            ngay = Now.Day
             gio = Hour(Now)
             phut = Minute(Now)
             ' Packs the clock into fields that don't overlap: minute\4 (0-14), hour×16, day×512,

@@ -114,7 +114,7 @@ Friend Class hunev30
             Dim phut As Integer
             nam = Year(Now)
             thang = Month(Now)
-            ngay = Day(Now)
+            ngay = Now.Day
             gio = Hour(Now)
             phut = Minute(Now)
             ' Bit-packed clock: minute\4, hour×16, day×512, month×16384, year term×262144. Minute
