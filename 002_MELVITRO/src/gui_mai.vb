@@ -189,14 +189,14 @@ Module gui_mai
                 setting.mailngay_gui = frmMAIN.ngaygio
                 ' The next tick falls on the following cutoff, which is always within one day
                 ' (under 86,400,000 ms), so no Int32 clamp is needed.
-                frmMAIN.Timersentmailtuan.Interval = (ngainchoviec + New TimeSpan(1, 0, 0, 0, 0) - frmMAIN.ngaygio).TotalMilliseconds
+                frmMAIN.Timersentmailngay.Interval = (ngainchoviec + New TimeSpan(1, 0, 0, 0, 0) - frmMAIN.ngaygio).TotalMilliseconds
             Else
                 ' On each failure the interval grows by 300,000 ms (5 minutes). It is only reset
                 ' after a successful send or when nothing is due.
-                frmMAIN.Timersentmailtuan.Interval += 300000
+                frmMAIN.Timersentmailngay.Interval += 300000
             End If
         Else
-            frmMAIN.Timersentmailtuan.Interval = (ngainchoviec + New TimeSpan(1, 0, 0, 0, 0) - frmMAIN.ngaygio).TotalMilliseconds
+            frmMAIN.Timersentmailngay.Interval = (ngainchoviec + New TimeSpan(1, 0, 0, 0, 0) - frmMAIN.ngaygio).TotalMilliseconds
         End If
 
     End Sub
