@@ -1,7 +1,6 @@
 ' Stand-in for AForge.Video (NewFrameEventArgs, NewFrameEventHandler) and AForge.Video.DirectShow
 ' (FilterCategory, FilterInfo, FilterInfoCollection, VideoCaptureDevice). A camera is a device: this
 ' stand-in lists one camera whose frames are pictures drawn here (time, frame number, moving bar).
-Imports System.Threading
 
 Namespace Video
     Public Class NewFrameEventArgs
@@ -49,14 +48,16 @@ Namespace Video.DirectShow
     End Class
 
     ''' <summary>
-    ''' Delivers about 10 frames a second on its own thread after Start, until Stop. Each frame
+    ''' Delivers about 10 frames a second after Start, until Stop. The frames come from a window
+    ''' timer, so the handlers run on the thread that started the device (the form's). The frame
     ''' bitmap is reused after the handlers return, as the real device does.
     ''' </summary>
     Public Class VideoCaptureDevice
         Public Event NewFrame As NewFrameEventHandler
         Private ReadOnly _source As String
-        Private _thread As Thread
-        Private ReadOnly _stop As New ManualResetEvent(False)
+        Private _timer As System.Windows.Forms.Timer
+        Private _frame As Bitmap
+        Private _n As Integer
 
         Public Sub New(ByVal deviceMoniker As String)
             _source = deviceMoniker
@@ -70,41 +71,40 @@ Namespace Video.DirectShow
 
         Public ReadOnly Property IsRunning As Boolean
             Get
-                Return _thread IsNot Nothing AndAlso _thread.IsAlive
+                Return _timer IsNot Nothing
             End Get
         End Property
 
         Public Sub Start()
             If IsRunning Then Exit Sub
             If _source <> FilterInfoCollection.MonikerCamera Then Throw New ArgumentException("No such video device: " & _source)
-            _stop.Reset()
-            _thread = New Thread(AddressOf chay) With {.IsBackground = True, .Name = _source}
-            _thread.Start()
+            _frame = New Bitmap(640, 480)
+            _timer = New System.Windows.Forms.Timer() With {.Interval = 100}
+            AddHandler _timer.Tick, AddressOf tick
+            _timer.Start()
         End Sub
 
         Public Sub SignalToStop()
-            _stop.Set()
+            [Stop]()
         End Sub
 
         Public Sub WaitForStop()
-            If _thread IsNot Nothing Then _thread.Join()
-            _thread = Nothing
         End Sub
 
         Public Sub [Stop]()
-            SignalToStop()
-            If _thread IsNot Nothing AndAlso _thread IsNot Thread.CurrentThread Then WaitForStop()
+            If _timer Is Nothing Then Exit Sub
+            _timer.Stop()
+            _timer.Dispose()
+            _timer = Nothing
+            _frame.Dispose()
+            _frame = Nothing
         End Sub
 
-        Private Sub chay()
-            Dim n As Integer = 0
-            Using frame As New Bitmap(640, 480)
-                Do
-                    ve(frame, n)
-                    RaiseEvent NewFrame(Me, New NewFrameEventArgs(frame))
-                    n += 1
-                Loop Until _stop.WaitOne(100)
-            End Using
+        Private Sub tick(ByVal sender As Object, ByVal e As EventArgs)
+            If _frame Is Nothing Then Exit Sub
+            ve(_frame, _n)
+            _n += 1
+            RaiseEvent NewFrame(Me, New NewFrameEventArgs(_frame))
         End Sub
 
         Private Shared Sub ve(ByVal frame As Bitmap, ByVal n As Integer)
