@@ -40,6 +40,7 @@ Namespace XtraCharts
             If o Is Nothing Then Return ""
             If fmt = "" Then
                 If TypeOf o Is Double Then Return CDbl(o).ToString("#,##0.###")
+                If TypeOf o Is Date AndAlso CDate(o).TimeOfDay = TimeSpan.Zero Then Return CDate(o).ToShortDateString()
                 Return o.ToString()
             End If
             Dim f = TryCast(o, IFormattable)
@@ -360,14 +361,21 @@ Namespace XtraCharts
                 End If
                 Dim la3D As Boolean = pv.ViewType = ViewType.Pie3D
                 Dim cao As Integer = cell.Bottom - top
-                Dim d As Integer = Math.Max(10, Math.Min(cell.Width, cao) - 2 * (Font.Height * 2 + 10))
+                Dim mau As String = If(s.Label.TextPattern = "", "{A}: {VP:p0}", s.Label.TextPattern)
+                Dim tong As Double = s.Points.Sum(Function(p) Math.Max(0, p.Value))
+                Dim rongNhan As Single = 0
+                If s.Label.Visible AndAlso tong > 0 Then
+                    For Each p In s.Points
+                        rongNhan = Math.Max(rongNhan, g.MeasureString(Dien(mau, s.Name, p.Argument, p.Value, Math.Max(0, p.Value) / tong), Font).Width)
+                    Next
+                End If
+                Dim d As Integer = CInt(Math.Max(Math.Min(cell.Width, cao) * 0.45, Math.Min(cell.Width - 2 * rongNhan - 30, cao - 2 * (Font.Height + 16))))
                 Dim hinh As New Rectangle(cell.Left + (cell.Width - d) \ 2, top + (cao - d) \ 2, d, d)
                 Dim sau As Integer = 0
                 If la3D Then
                     sau = d \ 10
                     hinh = New Rectangle(hinh.Left, hinh.Top + d \ 5, d, d * 6 \ 10)
                 End If
-                Dim tong As Double = s.Points.Sum(Function(p) Math.Max(0, p.Value))
                 If tong <= 0 Then
                     g.DrawEllipse(Pens.Silver, hinh)
                     Continue For
@@ -380,7 +388,6 @@ Namespace XtraCharts
                 VeLat(g, s, hinh, tong, 1)
                 ' labels outside the slices
                 Dim goc As Double = -90
-                Dim mau As String = If(s.Label.TextPattern = "", "{A}: {VP:p0}", s.Label.TextPattern)
                 For i As Integer = 0 To s.Points.Count - 1
                     Dim v As Double = Math.Max(0, s.Points(i).Value)
                     Dim quet As Double = v / tong * 360
