@@ -293,6 +293,11 @@ Friend Module TepExcel
             End If
         Next
         If sheets.Count = 0 Then wb.CreateSheet("Sheet1")
+        ' Stores each formula's result, as Excel does, so readers see the totals.
+        Try
+            wb.GetCreationHelper().CreateFormulaEvaluator().EvaluateAll()
+        Catch ex As Exception
+        End Try
         Dim dir As String = System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(path))
         If Not Directory.Exists(dir) Then Directory.CreateDirectory(dir)
         Using fs As New FileStream(path, FileMode.Create, FileAccess.Write)
