@@ -46,6 +46,9 @@ s = ''.join(chr(pow(ord(c), 935, 5989)) for c in sys.argv[2])
 open(sys.argv[1], 'w', newline='').write(base64.b64encode(s.encode('utf-16-le')).decode() + '\r\n')
 PY
 
+# The backup runs mysqldump from the program's folder (mariadb-client provides it).
+for n in mysqldump mysqldump.exe; do [ -e "$BIN/$n" ] || ln -s "$(command -v mysqldump)" "$BIN/$n"; done
+
 # 5. A display, then the program.
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &
