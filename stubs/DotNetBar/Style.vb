@@ -240,7 +240,7 @@ Namespace DotNetBar
             End Get
         End Property
 
-        Public Function Contains(name As String) As Boolean
+        Public Overloads Function Contains(name As String) As Boolean
             Return Item(name) IsNot Nothing
         End Function
 
