@@ -1,0 +1,427 @@
+' Stands in for DevComponents DotNetBar (DevComponents.DotNetBar.Controls): DataGridViewX and its column types,
+' built on the Windows Forms DataGridView. Cells show, edit and hold typed values; button and check-box
+' columns raise CellContentClick as the Windows Forms ones do. Members that only change looks are accepted.
+Imports System.ComponentModel
+Imports System.Globalization
+Imports DevComponents.Editors
+
+Namespace DotNetBar.Controls
+
+    ''' <summary>A DataGridView.</summary>
+    Public Class DataGridViewX
+        Inherits DataGridView
+
+        Public Property PaintEnhancedSelection As Boolean = True
+        Public Property SelectAllSignVisible As Boolean = True
+        Public Property HighlightSelectedColumnHeaders As Boolean = True
+        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+    End Class
+
+    ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>
+    Public Class DataGridViewLabelXCell
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides ReadOnly Property EditType As Type
+            Get
+                Return Nothing
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>A column of labels (text shown, not edited by the user).</summary>
+    Public Class DataGridViewLabelXColumn
+        Inherits DataGridViewTextBoxColumn
+
+        Public Sub New()
+            MyBase.New()
+            CellTemplate = New DataGridViewLabelXCell()
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property Image As Image
+        Public Property WordWrap As Boolean
+        Public Property TextAlignment As StringAlignment = StringAlignment.Near
+        Public Property TextLineAlignment As StringAlignment = StringAlignment.Center
+        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+    End Class
+
+    ''' <summary>Shared part of the numeric cells: formats with the column's DisplayFormat, edits the raw
+    ''' number in a text box that takes digits only, and reads the typed text back as a number.</summary>
+    Public MustInherit Class DataGridViewNumericInputCell
+        Inherits DataGridViewTextBoxCell
+
+        Protected MustOverride ReadOnly Property NumberType As Type
+        Protected MustOverride ReadOnly Property DisplayFormat As String
+
+        Protected Overridable ReadOnly Property AllowsDecimals As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ValueType As Type
+            Get
+                Dim t = MyBase.ValueType
+                If t Is Nothing OrElse t Is GetType(Object) Then Return NumberType
+                Return t
+            End Get
+        End Property
+
+        Private Function ToNumber(value As Object, ByRef d As Double) As Boolean
+            If value Is Nothing OrElse IsDBNull(value) Then Return False
+            If TypeOf value Is String Then
+                Dim p = ParseNumber(CStr(value), True)
+                If Not p.HasValue Then Return False
+                d = p.Value
+                Return True
+            End If
+            Try
+                d = Convert.ToDouble(value, CultureInfo.CurrentCulture)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        Private Shared Function ParseNumber(s As String, allowDecimals As Boolean) As Double?
+            Dim nf = CultureInfo.CurrentCulture.NumberFormat
+            s = s.Replace(nf.NumberGroupSeparator, "")
+            Dim sb As New System.Text.StringBuilder()
+            For Each ch As Char In s
+                If Char.IsDigit(ch) OrElse ch = "-"c Then
+                    sb.Append(ch)
+                ElseIf allowDecimals AndAlso nf.NumberDecimalSeparator.IndexOf(ch) >= 0 Then
+                    sb.Append(ch)
+                End If
+            Next
+            Dim d As Double
+            If Double.TryParse(sb.ToString(), NumberStyles.Float, CultureInfo.CurrentCulture, d) Then Return d
+            Return Nothing
+        End Function
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            Dim d As Double
+            Dim fmt = If(cellStyle IsNot Nothing AndAlso Not String.IsNullOrEmpty(cellStyle.Format), cellStyle.Format, DisplayFormat)
+            If ToNumber(value, d) Then
+                If NumberType Is GetType(Integer) Then
+                    Return CInt(Math.Round(d)).ToString(fmt, CultureInfo.CurrentCulture)
+                End If
+                Return d.ToString(fmt, CultureInfo.CurrentCulture)
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle,
+                                                      formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim s = Convert.ToString(formattedValue)
+            Dim p = ParseNumber(s, AllowsDecimals)
+            Dim d As Double = If(p.HasValue, p.Value, 0)
+            If NumberType Is GetType(Integer) Then d = Math.Round(d)
+            Dim t = ValueType
+            If t Is Nothing OrElse t Is GetType(Object) OrElse t Is GetType(String) Then t = NumberType
+            Dim u = Nullable.GetUnderlyingType(t)
+            If u IsNot Nothing Then t = u
+            Try
+                Return Convert.ChangeType(d, t, CultureInfo.CurrentCulture)
+            Catch ex As Exception
+                Return Convert.ChangeType(d, NumberType, CultureInfo.CurrentCulture)
+            End Try
+        End Function
+
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+            Dim tb = TryCast(DataGridView.EditingControl, TextBox)
+            If tb Is Nothing Then Return
+            ' the raw number is typed in
+            Dim d As Double
+            If ToNumber(GetValue(rowIndex), d) Then
+                tb.Text = If(NumberType Is GetType(Integer), CInt(Math.Round(d)).ToString(CultureInfo.CurrentCulture), d.ToString(CultureInfo.CurrentCulture))
+            Else
+                tb.Text = ""
+            End If
+            RemoveHandler tb.KeyPress, AddressOf EditingKeyPress
+            AddHandler tb.KeyPress, AddressOf EditingKeyPress
+        End Sub
+
+        ''' <summary>Lets only digits (and the sign, and the decimal separator where allowed) be typed in a numeric cell.</summary>
+        Private Shared Sub EditingKeyPress(sender As Object, e As KeyPressEventArgs)
+            Dim ec = TryCast(sender, IDataGridViewEditingControl)
+            If ec Is Nothing OrElse ec.EditingControlDataGridView Is Nothing Then Return
+            Dim cell = TryCast(ec.EditingControlDataGridView.CurrentCell, DataGridViewNumericInputCell)
+            If cell Is Nothing Then Return
+            Dim ch = e.KeyChar
+            If Char.IsControl(ch) OrElse Char.IsDigit(ch) OrElse ch = "-"c Then Return
+            If cell.AllowsDecimals AndAlso CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator.IndexOf(ch) >= 0 Then Return
+            e.Handled = True
+        End Sub
+    End Class
+
+    Public Class DataGridViewIntegerInputCell
+        Inherits DataGridViewNumericInputCell
+
+        Protected Overrides ReadOnly Property NumberType As Type
+            Get
+                Return GetType(Integer)
+            End Get
+        End Property
+
+        Protected Overrides ReadOnly Property DisplayFormat As String
+            Get
+                Dim c = TryCast(OwningColumn, DataGridViewIntegerInputColumn)
+                Return If(c Is Nothing, "", c.DisplayFormat)
+            End Get
+        End Property
+    End Class
+
+    Public Class DataGridViewDoubleInputCell
+        Inherits DataGridViewNumericInputCell
+
+        Protected Overrides ReadOnly Property NumberType As Type
+            Get
+                Return GetType(Double)
+            End Get
+        End Property
+
+        Protected Overrides ReadOnly Property AllowsDecimals As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
+        Protected Overrides ReadOnly Property DisplayFormat As String
+            Get
+                Dim c = TryCast(OwningColumn, DataGridViewDoubleInputColumn)
+                Return If(c Is Nothing, "", c.DisplayFormat)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>A column of integers (Value As Integer).</summary>
+    Public Class DataGridViewIntegerInputColumn
+        Inherits DataGridViewTextBoxColumn
+
+        Public Sub New()
+            MyBase.New()
+            CellTemplate = New DataGridViewIntegerInputCell()
+            ValueType = GetType(Integer)
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property DisplayFormat As String = ""
+        Public Property Increment As Integer = 1
+        Public Property MinValue As Integer = Integer.MinValue
+        Public Property MaxValue As Integer = Integer.MaxValue
+        Public Property ShowUpDown As Boolean
+        Public Property InputHorizontalAlignment As eHorizontalAlignment = eHorizontalAlignment.Right
+    End Class
+
+    ''' <summary>A column of numbers (Value As Double).</summary>
+    Public Class DataGridViewDoubleInputColumn
+        Inherits DataGridViewTextBoxColumn
+
+        Public Sub New()
+            MyBase.New()
+            CellTemplate = New DataGridViewDoubleInputCell()
+            ValueType = GetType(Double)
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property DisplayFormat As String = ""
+        Public Property Increment As Double = 1
+        Public Property MinValue As Double = Double.MinValue
+        Public Property MaxValue As Double = Double.MaxValue
+        Public Property ShowUpDown As Boolean
+        Public Property InputHorizontalAlignment As eHorizontalAlignment = eHorizontalAlignment.Right
+    End Class
+
+    ''' <summary>Cell of DataGridViewDateTimeInputColumn: shows the date with the column's format and reads typed dates.</summary>
+    Public Class DataGridViewDateTimeInputCell
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides ReadOnly Property ValueType As Type
+            Get
+                Dim t = MyBase.ValueType
+                If t Is Nothing OrElse t Is GetType(Object) Then Return GetType(Date)
+                Return t
+            End Get
+        End Property
+
+        Private ReadOnly Property DateFormat As String
+            Get
+                Dim c = TryCast(OwningColumn, DataGridViewDateTimeInputColumn)
+                If c Is Nothing Then Return "d"
+                Select Case c.Format
+                    Case eDateTimePickerFormat.Long : Return "D"
+                    Case eDateTimePickerFormat.Time : Return "T"
+                    Case eDateTimePickerFormat.Custom : Return If(String.IsNullOrEmpty(c.CustomFormat), "G", c.CustomFormat)
+                    Case Else : Return "d"
+                End Select
+            End Get
+        End Property
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            If TypeOf value Is Date AndAlso (cellStyle Is Nothing OrElse String.IsNullOrEmpty(cellStyle.Format)) Then
+                Return CDate(value).ToString(DateFormat, CultureInfo.CurrentCulture)
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle,
+                                                      formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim s = Convert.ToString(formattedValue).Trim()
+            If s = "" Then Return If(cellStyle IsNot Nothing, cellStyle.DataSourceNullValue, DBNull.Value)
+            Dim d As Date
+            If Date.TryParseExact(s, DateFormat, CultureInfo.CurrentCulture, DateTimeStyles.None, d) OrElse
+               Date.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then
+                Return d
+            End If
+            Throw New FormatException("'" & s & "' is not a date (" & DateFormat & ")")
+        End Function
+    End Class
+
+    ''' <summary>A column of dates (Value As Date), shown with Format/CustomFormat.</summary>
+    Public Class DataGridViewDateTimeInputColumn
+        Inherits DataGridViewTextBoxColumn
+
+        Public Sub New()
+            MyBase.New()
+            CellTemplate = New DataGridViewDateTimeInputCell()
+            ValueType = GetType(Date)
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public ReadOnly Property MonthCalendar As New DateTimeAdv.MonthCalendarSettings()
+        Public Property Format As eDateTimePickerFormat = eDateTimePickerFormat.Short
+        Public Property CustomFormat As String = ""
+        Public Property ShowUpDown As Boolean
+        Public Property InputHorizontalAlignment As eHorizontalAlignment = eHorizontalAlignment.Left
+        Public Property MinDate As Date = DateTimePicker.MinimumDateTime
+        Public Property MaxDate As Date = DateTimePicker.MaximumDateTime
+    End Class
+
+    ''' <summary>Cell of DataGridViewButtonXColumn: a button showing the cell's value, or the column's Text
+    ''' when the value is empty, and the column's Image.</summary>
+    Public Class DataGridViewButtonXCell
+        Inherits DataGridViewButtonCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse Convert.ToString(value) = "" Then
+                Dim c = TryCast(OwningColumn, DataGridViewButtonXColumn)
+                If c IsNot Nothing Then Return If(c.Text, "")
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Protected Overrides Sub Paint(graphics As Graphics, clipBounds As Rectangle, cellBounds As Rectangle, rowIndex As Integer,
+                                      elementState As DataGridViewElementStates, value As Object, formattedValue As Object,
+                                      errorText As String, cellStyle As DataGridViewCellStyle,
+                                      advancedBorderStyle As DataGridViewAdvancedBorderStyle, paintParts As DataGridViewPaintParts)
+            MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+            Dim c = TryCast(OwningColumn, DataGridViewButtonXColumn)
+            If c Is Nothing OrElse c.Image Is Nothing Then Return
+            Dim img = c.Image
+            Dim h = Math.Min(img.Height, cellBounds.Height - 6)
+            Dim w = If(img.Height > 0, CInt(img.Width * h / img.Height), 0)
+            If h <= 0 OrElse w <= 0 Then Return
+            Dim x As Integer
+            If String.IsNullOrEmpty(Convert.ToString(formattedValue)) Then
+                x = cellBounds.X + (cellBounds.Width - w) \ 2
+            Else
+                x = cellBounds.X + 4
+            End If
+            graphics.DrawImage(img, New Rectangle(x, cellBounds.Y + (cellBounds.Height - h) \ 2, w, h))
+        End Sub
+    End Class
+
+    ''' <summary>A column of buttons; a press raises the grid's CellContentClick.</summary>
+    Public Class DataGridViewButtonXColumn
+        Inherits DataGridViewButtonColumn
+
+        Public Sub New()
+            MyBase.New()
+            CellTemplate = New DataGridViewButtonXCell()
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property Image As Image
+        Public Property ImageFixedSize As Size = Size.Empty
+        Public Property ImagePosition As eImagePosition = eImagePosition.Left
+        Public Property ColorTable As eButtonColor = eButtonColor.None
+        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+    End Class
+
+    ''' <summary>A column of check boxes; a click raises the grid's CellContentClick. CheckValueChecked and
+    ''' CheckValueUnchecked, when not the Boolean values, are the values the cells hold.</summary>
+    Public Class DataGridViewCheckBoxXColumn
+        Inherits DataGridViewCheckBoxColumn
+
+        Private _checkedValue As Object = True
+        Private _uncheckedValue As Object = False
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property Text As String = ""
+        Public Property Checked As Boolean
+        Public Property CheckState As CheckState = CheckState.Unchecked
+        Public Property CheckValue As Object
+        Public Property CheckBoxStyle As eCheckBoxStyle = eCheckBoxStyle.CheckBox
+        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+
+        Private Shared Function IsBooleanText(v As Object, b As Boolean) As Boolean
+            If v Is Nothing Then Return True
+            If TypeOf v Is Boolean Then Return CBool(v) = b
+            Return String.Equals(Convert.ToString(v), b.ToString(), StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        Public Property CheckValueChecked As Object
+            Get
+                Return _checkedValue
+            End Get
+            Set(value As Object)
+                _checkedValue = value
+                TrueValue = If(IsBooleanText(value, True), Nothing, value)
+            End Set
+        End Property
+
+        Public Property CheckValueUnchecked As Object
+            Get
+                Return _uncheckedValue
+            End Get
+            Set(value As Object)
+                _uncheckedValue = value
+                FalseValue = If(IsBooleanText(value, False), Nothing, value)
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
+    Public Class DataGridViewComboBoxExColumn
+        Inherits DataGridViewComboBoxColumn
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property AutoCompleteMode As AutoCompleteMode = AutoCompleteMode.None
+        Public Property AutoCompleteSource As AutoCompleteSource = AutoCompleteSource.None
+        Public Property DropDownHeight As Integer = 106
+        Public Property DropDownStyle As ComboBoxStyle = ComboBoxStyle.DropDownList
+        Public Property IntegralHeight As Boolean = True
+        Public Property ItemHeight As Integer = 15
+        Public Property ImeMode As ImeMode = ImeMode.NoControl
+        Public Property RightToLeft As RightToLeft = RightToLeft.No
+        Public Property WatermarkText As String = ""
+        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+    End Class
+
+End Namespace
