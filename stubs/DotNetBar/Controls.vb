@@ -501,4 +501,24 @@ Namespace DotNetBar.Controls
         End Sub
     End Class
 
+    ''' <summary>An image box (the reflection is a look and is not drawn).</summary>
+    Public Class ReflectionImage
+        Inherits PictureBox
+
+        Public Sub New()
+            SizeMode = PictureBoxSizeMode.Zoom
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property ReflectionEnabled As Boolean = True
+    End Class
+
+    ''' <summary>A rich text box.</summary>
+    Public Class RichTextBoxEx
+        Inherits RichTextBox
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+        Public Property WatermarkText As String = ""
+    End Class
+
 End Namespace
