@@ -163,8 +163,8 @@ Namespace DotNetBar
             Return p.GetValue(it, Nothing)
         End Function
 
-        Friend Shared Sub FillMenu(target As ToolStripItemCollection, items As IEnumerable(Of BaseItem))
-            For Each it In items
+        Friend Shared Sub FillMenu(target As ToolStripItemCollection, items As IEnumerable)
+            For Each it As BaseItem In items
                 If it Is Nothing OrElse Not it.Visible Then Continue For
                 If String.IsNullOrEmpty(it.Text) AndAlso it.HasSubItems Then
                     ' a container without caption: its items stand in its place

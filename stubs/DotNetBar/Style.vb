@@ -198,6 +198,7 @@ Namespace DotNetBar
         Public Property Border As eStyleBorderType
         Public Property BorderColor As Color = Color.Empty
         Public Property BorderColorSchemePart As eColorSchemePart
+        Public Property BorderColor2SchemePart As eColorSchemePart
         Public Property BorderGradientAngle As Integer
         Public Property BorderLightGradientAngle As Integer
         Public Property BorderWidth As Integer
@@ -212,9 +213,10 @@ Namespace DotNetBar
         Public Property BorderRightWidth As Integer
     End Class
 
-    ''' <summary>Items of a BaseItem (SubItems); keeps the Parent of each item.</summary>
+    ''' <summary>Items of a BaseItem (SubItems); keeps the Parent of each item. Enumerates as Object, so the
+    ''' callers' For Each reaches the item's own type.</summary>
     Public Class SubItemsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseItem)
+        Inherits System.Collections.CollectionBase
 
         Private ReadOnly _owner As BaseItem
 
@@ -225,49 +227,81 @@ Namespace DotNetBar
         ''' <summary>Raised after the collection changed.</summary>
         Public Event CollectionChanged As EventHandler
 
-        Public Sub AddRange(items As BaseItem())
-            For Each it In items
-                Add(it)
-            Next
-        End Sub
-
-        Default Public Overloads ReadOnly Property Item(name As String) As BaseItem
+        Default Public ReadOnly Property Item(index As Integer) As BaseItem
             Get
-                For Each it In Me
-                    If it.Name = name Then Return it
+                Return DirectCast(List(index), BaseItem)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(name As String) As BaseItem
+            Get
+                For Each it As BaseItem In List
+                    If it IsNot Nothing AndAlso it.Name = name Then Return it
                 Next
                 Return Nothing
             End Get
         End Property
 
-        Public Overloads Function Contains(name As String) As Boolean
+        Public Function Add(value As BaseItem) As Integer
+            Return List.Add(value)
+        End Function
+
+        Public Sub AddRange(items As BaseItem())
+            For Each it In items
+                List.Add(it)
+            Next
+        End Sub
+
+        Public Sub Insert(index As Integer, value As BaseItem)
+            List.Insert(index, value)
+        End Sub
+
+        Public Sub Remove(value As BaseItem)
+            List.Remove(value)
+        End Sub
+
+        ''' <summary>Removes the item at index (fails when there is none).</summary>
+        Public Sub Remove(index As Integer)
+            List.RemoveAt(index)
+        End Sub
+
+        Public Function Contains(value As BaseItem) As Boolean
+            Return List.Contains(value)
+        End Function
+
+        Public Function Contains(name As String) As Boolean
             Return Item(name) IsNot Nothing
         End Function
 
-        Protected Overrides Sub InsertItem(index As Integer, item As BaseItem)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Parent = _owner
+        Public Function IndexOf(value As BaseItem) As Integer
+            Return List.IndexOf(value)
+        End Function
+
+        Protected Overrides Sub OnInsertComplete(index As Integer, value As Object)
+            Dim it = TryCast(value, BaseItem)
+            If it IsNot Nothing Then it.Parent = _owner
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            Dim it = Me.Items(index)
-            MyBase.RemoveItem(index)
-            If it IsNot Nothing Then it.Parent = Nothing
+        Protected Overrides Sub OnRemoveComplete(index As Integer, value As Object)
+            Dim it = TryCast(value, BaseItem)
+            If it IsNot Nothing AndAlso it.Parent Is _owner Then it.Parent = Nothing
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub ClearItems()
-            For Each it In Me
-                If it IsNot Nothing Then it.Parent = Nothing
+        Protected Overrides Sub OnSetComplete(index As Integer, oldValue As Object, newValue As Object)
+            Dim it = TryCast(newValue, BaseItem)
+            If it IsNot Nothing Then it.Parent = _owner
+            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnClear()
+            For Each it As BaseItem In List
+                If it IsNot Nothing AndAlso it.Parent Is _owner Then it.Parent = Nothing
             Next
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub SetItem(index As Integer, item As BaseItem)
-            MyBase.SetItem(index, item)
-            If item IsNot Nothing Then item.Parent = _owner
+        Protected Overrides Sub OnClearComplete()
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
     End Class
