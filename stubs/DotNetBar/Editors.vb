@@ -56,6 +56,7 @@ Namespace Editors
         Private _value As Double
         Private _updating As Boolean
         Private _leaving As Boolean
+        Private _entered As Boolean
         Private _displayFormat As String = ""
         Private _rtl As RightToLeft = RightToLeft.No
         Private _align As eHorizontalAlignment = eHorizontalAlignment.Right
@@ -197,7 +198,7 @@ Namespace Editors
         Protected Sub UpdateText()
             Dim s As String
             Dim v As Object = BoxValue(_value)
-            If Focused AndAlso Not _leaving AndAlso Not MyBase.ReadOnly Then
+            If _entered AndAlso Not _leaving AndAlso Not MyBase.ReadOnly Then
                 s = Convert.ToString(v, CultureInfo.CurrentCulture)
             ElseIf _displayFormat <> "" Then
                 s = DirectCast(v, IFormattable).ToString(_displayFormat, CultureInfo.CurrentCulture)
@@ -232,7 +233,7 @@ Namespace Editors
             If Not _updating Then
                 Dim d = ParseText(MyBase.Text)
                 Dim v As Double = If(d.HasValue, RoundValue(d.Value), 0)
-                If Not Focused Then
+                If Not _entered Then
                     NumericValue = v
                 ElseIf v >= _min AndAlso v <= _max AndAlso v <> _value Then
                     ' while typing the text stays as typed; the value follows it
@@ -273,8 +274,9 @@ Namespace Editors
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
-            MyBase.OnEnter(e)
+            _entered = True
             UpdateText()
+            MyBase.OnEnter(e)
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
@@ -283,6 +285,7 @@ Namespace Editors
             _leaving = True
             NumericValue = If(d.HasValue, RoundValue(d.Value), 0)
             _leaving = False
+            _entered = False
             MyBase.OnLeave(e)
         End Sub
 

@@ -141,14 +141,27 @@ Namespace Editors.DateTimeAdv
         Public Overrides Property Text As String
             Get
                 If _empty Then Return ""
-                Return MyBase.Text
+                Dim v = MyBase.Value
+                Select Case _format
+                    Case eDateTimePickerFormat.Long : Return v.ToLongDateString()
+                    Case eDateTimePickerFormat.Time : Return v.ToLongTimeString()
+                    Case eDateTimePickerFormat.Custom
+                        If _customFormat <> "" Then Return v.ToString(_customFormat)
+                        Return v.ToString()
+                    Case Else : Return v.ToShortDateString()
+                End Select
             End Get
             Set(s As String)
                 If String.IsNullOrEmpty(s) Then
                     If Not _empty Then
                         _empty = True
-                        ApplyFormat()
-                        OnValueChanged(EventArgs.Empty)
+                        _settingValue = True
+                        Try
+                            ApplyFormat()
+                            OnValueChanged(EventArgs.Empty)
+                        Finally
+                            _settingValue = False
+                        End Try
                     End If
                     Return
                 End If
