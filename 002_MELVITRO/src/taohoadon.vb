@@ -48,7 +48,7 @@ Module taohoadon
         If dthinhthuc.Rows.Count > 0 Then html = html.Replace("$hinhthucnghi", dthinhthuc.Rows(0).Item(0).ToString) Else html = html.Replace("$hinhthucnghi", "")
         html = html.Replace("$loaiphong", lp.tenloaiphong)
         html = html.Replace("$tienphongtiendichvu", themdau(hdtraphong.tiendichvu + hdtraphong.tienphong))
-        html = html.Replace("$tiendichvu", themdau(hdtraphong.tiendichvu))
+        thay("tiendichvu", hdtraphong.tiendichvu, html)
         html = thongtinkhach(html, kh)
         html = html.Replace("$nhanphong", thuephog.nhanphong.ToString("HH:mm dd/MM/yy"))
         html = html.Replace("$ngaynhanphong", thuephog.nhanphong.ToString("dd/MM/yy"))
@@ -519,7 +519,8 @@ Module taohoadon
             sb.Append("</tr>")
         Next
         sb.Append("</table></body></html>")
-        inhtml(sb.ToString, "baocao.html", setting.xemtruocin, 1)
+        ' Wide grids go on a landscape page.
+        inhtml(sb.ToString, "baocao.html", setting.xemtruocin, 1, cot.Count > 6)
     End Sub
 #End Region
 
@@ -674,7 +675,8 @@ Module taohoadon
         Return CInt(Math.Round(tong))
     End Function
     Private Function mahoa(ByVal s As String) As String
-        Return System.Net.WebUtility.HtmlEncode(s)
+        If s Is Nothing Then Return ""
+        Return s.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
     End Function
 #End Region
 
@@ -683,7 +685,7 @@ Module taohoadon
     ''' Writes the filled page to print\&lt;filetemplate&gt; beside the program, then previews it
     ''' or prints it sobanin times (setting.sobanin when sobanin is below 1).
     ''' </summary>
-    Private Sub inhtml(ByVal html As String, ByVal filetemplate As String, ByVal xemtruocin As Boolean, ByVal sobanin As Integer)
+    Private Sub inhtml(ByVal html As String, ByVal filetemplate As String, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, Optional ByVal ngang As Boolean = False)
         If html = "" Then
             thongbaoloi("Không tìm thấy file mẫu " & filetemplate)
             Exit Sub
@@ -691,7 +693,7 @@ Module taohoadon
         Try
             Dim thumuc As String = System.IO.Path.Combine(Application.StartupPath, "print")
             If Not System.IO.Directory.Exists(thumuc) Then System.IO.Directory.CreateDirectory(thumuc)
-            System.IO.File.WriteAllText(System.IO.Path.Combine(thumuc, System.IO.Path.GetFileName(filetemplate)), html, System.Text.Encoding.UTF8)
+            System.IO.File.WriteAllText(System.IO.Path.Combine(thumuc, System.IO.Path.GetFileName(filetemplate)), html, New System.Text.UTF8Encoding(False))
         Catch ex As Exception
             Debug.WriteLine(ex.ToString)
         End Try
@@ -700,6 +702,7 @@ Module taohoadon
         If sobanin < 1 Then sobanin = 1
         Using pd As New System.Drawing.Printing.PrintDocument
             pd.DocumentName = filetemplate
+            pd.DefaultPageSettings.Landscape = ngang
             AddHandler pd.BeginPrint, AddressOf trang.batdau
             AddHandler pd.PrintPage, AddressOf trang.ve
             If xemtruocin Then
@@ -755,6 +758,7 @@ Module taohoadon
                     Dim t As String = System.Text.RegularExpressions.Regex.Replace(System.Net.WebUtility.HtmlDecode(m.Groups(4).Value.Replace("&nbsp", " ")), "\s+", " ")
                     If tronghang Then
                         o.Append(t)
+                        If dam > 0 And t.Trim <> "" And hang IsNot Nothing Then hang.dam = True
                     Else
                         chu.Append(t)
                         If dam > 0 And t.Trim <> "" Then hangdam = True
