@@ -706,11 +706,17 @@ Module taohoadon
             AddHandler pd.BeginPrint, AddressOf trang.batdau
             AddHandler pd.PrintPage, AddressOf trang.ve
             If xemtruocin Then
-                Using xem As New PrintPreviewDialog
-                    xem.Document = pd
-                    xem.WindowState = FormWindowState.Maximized
-                    xem.ShowDialog()
-                End Using
+                If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
+                    Using xem As New PrintPreviewDialog
+                        xem.Document = pd
+                        xem.WindowState = FormWindowState.Maximized
+                        xem.ShowDialog()
+                    End Using
+                Else
+                    ' Mono's print preview needs an installed printer; without one the pages are
+                    ' drawn here on bitmaps and shown in a plain window.
+                    xemtrang(trang, pd)
+                End If
             Else
                 Try
                     For i As Integer = 1 To sobanin
@@ -722,6 +728,51 @@ Module taohoadon
                 End Try
             End If
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Draws every page of the document on a bitmap (page size from the document's default page,
+    ''' A4 when it has none) and shows them one under another.
+    ''' </summary>
+    Private Sub xemtrang(ByVal trang As trangin, ByVal pd As System.Drawing.Printing.PrintDocument)
+        Dim ps As System.Drawing.Printing.PageSettings = Nothing
+        Dim khungtrang As New Rectangle(0, 0, 827, 1169)
+        Dim khungin As New Rectangle(50, 50, 727, 1069)
+        Try
+            ps = pd.DefaultPageSettings
+            If ps.Bounds.Width > 0 And ps.Bounds.Height > 0 Then
+                khungtrang = New Rectangle(0, 0, ps.Bounds.Width, ps.Bounds.Height)
+                khungin = New Rectangle(ps.Margins.Left, ps.Margins.Top, ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom)
+            End If
+        Catch ex As Exception
+            ps = Nothing
+        End Try
+        Dim cactrang As New List(Of Bitmap)
+        trang.batdau(Nothing, Nothing)
+        Dim tiep As Boolean = True
+        Do While tiep And cactrang.Count < 100
+            Dim bmp As New Bitmap(khungtrang.Width, khungtrang.Height)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                Dim e As New System.Drawing.Printing.PrintPageEventArgs(g, khungin, khungtrang, ps)
+                trang.ve(Nothing, e)
+                tiep = e.HasMorePages
+            End Using
+            cactrang.Add(bmp)
+        Loop
+        Using f As New Form
+            f.Text = dich("Xem trước") & " - " & pd.DocumentName
+            f.WindowState = FormWindowState.Maximized
+            Dim pn As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
+            For Each bmp As Bitmap In cactrang
+                pn.Controls.Add(New PictureBox With {.Image = bmp, .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(10)})
+            Next
+            f.Controls.Add(pn)
+            f.ShowDialog()
+        End Using
+        For Each bmp As Bitmap In cactrang
+            bmp.Dispose()
+        Next
     End Sub
 
     ''' <summary>
