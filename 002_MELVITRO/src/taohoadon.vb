@@ -365,7 +365,7 @@ Module taohoadon
         Dim html As String = docfile(filetemplate, chisophu)
         If html = "" Then Return ""
         html = thongtinks(html)
-        Dim dtdp As DataTable = db.filltb("select tendoan, makh, batdau, ketthuc, ghichu from dat_phong where ma_dat_phong = @str", madatphong.ToString)
+        Dim dtdp As DataTable = db.filltb("select tendoan, makh, batdau, ketthuc, ghi_chu from dat_phong where ma_dat_phong = @str", madatphong.ToString)
         Dim kh As New khach(dich("Khách lẻ"), "", "", "", "")
         If dtdp.Rows.Count > 0 Then
             html = html.Replace("$tendoan", dtdp.Rows(0).Item(0).ToString)
