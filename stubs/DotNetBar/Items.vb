@@ -219,13 +219,29 @@ Namespace DotNetBar
                     wanted.Add(v)
                 End If
             Next
-            For i As Integer = Controls.Count - 1 To 0 Step -1
-                If Not wanted.Contains(Controls(i)) Then Controls.RemoveAt(i)
-            Next
-            For i As Integer = 0 To wanted.Count - 1
-                If wanted(i).Parent IsNot Me Then Controls.Add(wanted(i))
-                Controls.SetChildIndex(wanted(i), i)
-            Next
+            ' Items added at the end (the usual case) only add their controls.
+            Dim appended As Boolean = Controls.Count <= wanted.Count
+            If appended Then
+                For i As Integer = 0 To Controls.Count - 1
+                    If Controls(i) IsNot wanted(i) Then
+                        appended = False
+                        Exit For
+                    End If
+                Next
+            End If
+            If appended Then
+                For i As Integer = Controls.Count To wanted.Count - 1
+                    Controls.Add(wanted(i))
+                Next
+            Else
+                For i As Integer = Controls.Count - 1 To 0 Step -1
+                    If Not wanted.Contains(Controls(i)) Then Controls.RemoveAt(i)
+                Next
+                For i As Integer = 0 To wanted.Count - 1
+                    If wanted(i).Parent IsNot Me Then Controls.Add(wanted(i))
+                    Controls.SetChildIndex(wanted(i), i)
+                Next
+            End If
             ResumeLayout(True)
         End Sub
 
