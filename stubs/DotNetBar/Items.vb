@@ -6,11 +6,6 @@ Imports System.ComponentModel
 Namespace DotNetBar
 
     Partial Public Class SubItemsCollection
-        ''' <summary>Removes the item at the index (throws when there is none).</summary>
-        Public Overloads Sub Remove(ByVal index As Integer)
-            RemoveAt(index)
-        End Sub
-
         ''' <summary>
         ''' Walks the items as plain objects, so that a For Each without a type binds each item
         ''' late, by its own class.
