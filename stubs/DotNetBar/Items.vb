@@ -5,21 +5,6 @@ Imports System.ComponentModel
 
 Namespace DotNetBar
 
-    Partial Public Class SubItemsCollection
-        ''' <summary>Removes the item at the index (throws when there is none).</summary>
-        Public Overloads Sub Remove(ByVal index As Integer)
-            RemoveAt(index)
-        End Sub
-
-        ''' <summary>
-        ''' Walks the items as plain objects, so that a For Each without a type binds each item
-        ''' late, by its own class.
-        ''' </summary>
-        Public Shadows Function GetEnumerator() As System.Collections.IEnumerator
-            Return DirectCast(Me, System.Collections.IEnumerable).GetEnumerator()
-        End Function
-    End Class
-
     Partial Public Class BaseItem
 
         Private _view As Control
@@ -125,13 +110,13 @@ Namespace DotNetBar
         End Property
 
         ''' <summary>Builds a drop-down menu of the given items.</summary>
-        Friend Shared Function BuildMenu(ByVal items As IEnumerable(Of BaseItem)) As ContextMenuStrip
+        Friend Shared Function BuildMenu(ByVal items As System.Collections.IEnumerable) As ContextMenuStrip
             Dim menu As New ContextMenuStrip()
             FillMenu(menu.Items, items)
             Return menu
         End Function
 
-        Friend Shared Sub FillMenu(ByVal target As ToolStripItemCollection, ByVal items As IEnumerable(Of BaseItem))
+        Friend Shared Sub FillMenu(ByVal target As ToolStripItemCollection, ByVal items As System.Collections.IEnumerable)
             For Each it As BaseItem In items
                 If it.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator())
                 target.AddRange(it.CreateMenuItems())
