@@ -35,7 +35,7 @@ Module dbonline
         Return SendPostData(0, oSql)
 
     End Function
-    Public Function runquery_online(sql As String, ParamArray str As String()) As Boolean
+    Public Function runquery_online(sql As String, str As String()) As Boolean
         Dim oSql As String = sql
         If str.Length > 0 Then
             For i = str.Length - 1 To 0 Step -1

@@ -49,7 +49,7 @@ Public Class frmthongtinks
             ' failed lookup writes nothing online.
             If filltbonline(dt, "select * from khach_san where online = " & lic.idonline) = True Then
                 If dt.Rows.Count > 0 Then
-                    If runquery_online("update khach_san set tenks = @str1, diachi = @str2, sdt = @str3 where online = " & lic.idonline, tennhanghi, diachinn, sdt) = True Then
+                    If runquery_online("update khach_san set tenks = @str1, diachi = @str2, sdt = @str3 where online = " & lic.idonline, {tennhanghi, diachinn, sdt}) = True Then
                         MsgBox("Update KS Online thành công.")
                         kiemtraphienbanonline()
                     Else
@@ -57,7 +57,7 @@ Public Class frmthongtinks
                     End If
                 Else
                     ' Values bind in order to @str1..@str6; phienban always starts at 0.
-                    If runquery_online("insert into khach_san (`online`, `tenks`, `ipremote`, `iplocal`, `conn`, `phienban`, `diachi`, `sdt`) values (" & lic.idonline & ",@str1,@str2,@str3, @str4, 0, @str5, @str6 )", tennhanghi, getIPremote(), GetIPlocal(), connstr_mysql, diachinn, sdt) = True Then
+                    If runquery_online("insert into khach_san (`online`, `tenks`, `ipremote`, `iplocal`, `conn`, `phienban`, `diachi`, `sdt`) values (" & lic.idonline & ",@str1,@str2,@str3, @str4, 0, @str5, @str6 )", {tennhanghi, getIPremote(), GetIPlocal(), connstr_mysql, diachinn, sdt}) = True Then
                         MsgBox("Thêm KS Online thành công.")
                         kiemtraphienbanonline()
                     Else

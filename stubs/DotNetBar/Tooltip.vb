@@ -24,6 +24,11 @@ Namespace DotNetBar
             Me.FooterImage = footerImage
             Me.Color = color
         End Sub
+
+        ' The designer's form: the look-only flags and size are accepted.
+        Public Sub New(ByVal headerText As String, ByVal footerText As String, ByVal bodyText As String, ByVal bodyImage As Image, ByVal footerImage As Image, ByVal color As eTooltipColor, ByVal headerVisible As Boolean, ByVal footerVisible As Boolean, ByVal customSize As Size)
+            Me.New(headerText, footerText, bodyText, bodyImage, footerImage, color)
+        End Sub
     End Class
 
     ''' <summary>Keeps the rich tooltip set for each control or item.</summary>
