@@ -138,11 +138,11 @@ Partial Public Class frmCaiDat
     Private Sub btngiahopdong_Click(sender As Object, e As EventArgs) Handles btngiahopdong.Click
         ' Acts as a toggle: contract prices are removed when present and added when absent, so a
         ' second press undoes the first.
-        If kiemtragiahopdong() Then
-            Delete_giahopdong()
+        If hinhthucnghi.kiemtragiahopdong() Then
+            hinhthucnghi.Delete_giahopdong()
             thongbao("Xóa giá hợp đồng thành công")
         Else
-            Insert_giahopdong()
+            hinhthucnghi.Insert_giahopdong()
             thongbao("Thêm giá hợp đồng thành công")
         End If
     End Sub
