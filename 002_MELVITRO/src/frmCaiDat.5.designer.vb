@@ -405,8 +405,6 @@ Partial Class frmCaiDat
             so.MinValue = 0
             so.ShowUpDown = True
         Next
-        Me.txtgiokiemtoan.MaxValue = 23
-        Me.txtgiocheckout.MaxValue = 23
         '
         'cbbloaikhoaks: the item index is setting.loaikhoatu (0 = none, 1 to 13 the lock makes)
         '
