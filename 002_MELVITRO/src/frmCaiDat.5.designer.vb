@@ -250,7 +250,7 @@ Partial Class frmCaiDat
         datten(Me.LabelX25, "LabelX25", "phút (tối thiểu 60)", 130)
         datten(Me.btnbackup, "btnbackup", "Sao lưu ngay", 120)
         datten(Me.LinkLabel1, "LinkLabel1", "Xóa dữ liệu cũ", 150)
-        datten(Me.ckbxuatpdf, "ckbxuatpdf", "Xuất báo cáo ra Excel (bỏ chọn: xuất PDF)", 330)
+        datten(Me.ckbxuatpdf, "ckbxuatpdf", "Xuất báo cáo ra PDF", 330)
         datten(Me.ckbnhatkykhach, "ckbnhatkykhach", "Ghi nhật ký khách", 330)
         datten(Me.ckbguimailthanhtoan, "ckbguimailthanhtoan", "Gửi mail khi thanh toán", 330)
         datten(Me.ckbsuatiengiaoca, "ckbsuatiengiaoca", "Cho sửa tiền khi giao ca", 330)
@@ -295,7 +295,7 @@ Partial Class frmCaiDat
         datten(Me.LabelX36, "LabelX36", "Tắt điện trễ (khách sạn)", 200)
         datten(Me.txttattrehotel, "txttattrehotel", "", 70)
         datten(Me.LabelX37, "LabelX37", "giây", 50)
-        datten(Me.ckbkogiamgiathuedo, "ckbkogiamgiathuedo", "Giảm trừ cả tiền thuê đồ", 330)
+        datten(Me.ckbkogiamgiathuedo, "ckbkogiamgiathuedo", "Không giảm trừ tiền thuê đồ", 330)
         ' Tab "Hóa đơn"
         datten(Me.ckinmacdinh, "ckinmacdinh", "In hóa đơn khi thanh toán", 330)
         datten(Me.ckbxemtruocin, "ckbxemtruocin", "Xem trước khi in", 330)

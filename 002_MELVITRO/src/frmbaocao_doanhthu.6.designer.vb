@@ -155,12 +155,12 @@ Partial Class frmbaocao_doanhthu
         'Period group
         '
         datten(Me.LabelX1, "LabelX1", "Thời gian", 60)
-        datten(Me.cbbchonthoigian, "cbbchonthoigian", "", 190)
-        datten(Me.cbbnhanvien, "cbbnhanvien", "", 120)
-        datten(Me.cbbbatdauca, "cbbbatdauca", "", 130)
+        datten(Me.cbbchonthoigian, "cbbchonthoigian", "", 170)
+        datten(Me.cbbnhanvien, "cbbnhanvien", "", 110)
+        datten(Me.cbbbatdauca, "cbbbatdauca", "", 140)
         datten(Me.dtp1, "dtp1", "", 130)
         datten(Me.dtp2, "dtp2", "", 130)
-        datten(Me.btnxem, "btnxem", "Xem", 70)
+        datten(Me.btnxem, "btnxem", "Xem", 60)
         Me.cbbnhanvien.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbbbatdauca.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbbnhanvien.Visible = False
@@ -169,7 +169,7 @@ Partial Class frmbaocao_doanhthu
         Me.dtp1.CustomFormat = "HH:mm dd/MM/yyyy"
         Me.dtp2.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
         Me.dtp2.CustomFormat = "HH:mm dd/MM/yyyy"
-        datvitri(Me.GroupPanel4, "GroupPanel4", "Chọn thời gian", 4, 2, 520, New System.Windows.Forms.Control() {Me.LabelX1, Me.cbbchonthoigian, Me.cbbnhanvien, Me.cbbbatdauca}, New System.Windows.Forms.Control() {Me.dtp1, Me.dtp2, Me.btnxem})
+        datvitri(Me.GroupPanel4, "GroupPanel4", "Chọn thời gian", 4, 2, 420, New System.Windows.Forms.Control() {Me.LabelX1, Me.cbbchonthoigian, Me.cbbnhanvien, Me.btnxem}, New System.Windows.Forms.Control() {Me.dtp1, Me.dtp2, Me.cbbbatdauca})
         '
         'Filter group
         '
@@ -177,14 +177,14 @@ Partial Class frmbaocao_doanhthu
         datten(Me.cbsonguoi, "cbsonguoi", "", 150)
         Me.cbtheloaikinhdoanh.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbsonguoi.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        datvitri(Me.GroupPanel3, "GroupPanel3", "Lọc", 528, 2, 170, New System.Windows.Forms.Control() {Me.cbtheloaikinhdoanh}, New System.Windows.Forms.Control() {Me.cbsonguoi})
+        datvitri(Me.GroupPanel3, "GroupPanel3", "Lọc", 428, 2, 170, New System.Windows.Forms.Control() {Me.cbtheloaikinhdoanh}, New System.Windows.Forms.Control() {Me.cbsonguoi})
         '
         'Search group
         '
         datten(Me.cbbcot, "cbbcot", "", 150)
         datten(Me.txttimkiem, "txttimkiem", "", 150)
         Me.cbbcot.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        datvitri(Me.GroupPanel9, "GroupPanel9", "Tìm kiếm", 702, 2, 170, New System.Windows.Forms.Control() {Me.cbbcot}, New System.Windows.Forms.Control() {Me.txttimkiem})
+        datvitri(Me.GroupPanel9, "GroupPanel9", "Tìm kiếm", 602, 2, 170, New System.Windows.Forms.Control() {Me.cbbcot}, New System.Windows.Forms.Control() {Me.txttimkiem})
         '
         'Print group
         '
@@ -201,13 +201,13 @@ Partial Class frmbaocao_doanhthu
         Me.txtsoban.ShowUpDown = True
         Me.ckbhoadondoan.Enabled = False
         Me.ckblantra.Visible = False
-        datvitri(Me.GroupPanel6, "GroupPanel6", "In hóa đơn", 876, 2, 310, New System.Windows.Forms.Control() {Me.ckxemtruoc, Me.LabelX11, Me.txtsoban, Me.btnin}, New System.Windows.Forms.Control() {Me.cbngonngu, Me.ckbhoadondoan, Me.ckblantra})
+        datvitri(Me.GroupPanel6, "GroupPanel6", "In hóa đơn", 776, 2, 300, New System.Windows.Forms.Control() {Me.ckxemtruoc, Me.LabelX11, Me.txtsoban, Me.btnin}, New System.Windows.Forms.Control() {Me.cbngonngu, Me.ckbhoadondoan, Me.ckblantra})
         '
         'Export group
         '
         datten(Me.btnxuatexcel, "btnxuatexcel", "Xuất excel", 100)
         datten(Me.btnprint, "btnprint", "In báo cáo", 100)
-        datvitri(Me.GroupPanel7, "GroupPanel7", "Xuất", 1190, 2, 120, New System.Windows.Forms.Control() {Me.btnxuatexcel}, New System.Windows.Forms.Control() {Me.btnprint})
+        datvitri(Me.GroupPanel7, "GroupPanel7", "Xuất", 1080, 2, 115, New System.Windows.Forms.Control() {Me.btnxuatexcel}, New System.Windows.Forms.Control() {Me.btnprint})
         '
         'GroupPanel8: the top strip holding the groups above
         '
@@ -404,7 +404,7 @@ Partial Class frmbaocao_doanhthu
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1320, 680)
+        Me.ClientSize = New System.Drawing.Size(1200, 680)
         Me.Controls.Add(Me.GroupPanel2)
         Me.Controls.Add(Me.GroupPanel11)
         Me.Controls.Add(Me.GroupPanel8)
