@@ -233,7 +233,7 @@ Partial Public Class frmtrabancafe
         End If
 
         ' Points are earned on the invoice first, then any points used are taken off.
-        tichdiem.b(d1)
+        tichdiem.tichdiem(d1)
         If ckbsudungdiem.Checked Then tichdiem.sudungdiem(d1, txtsudungdiem.Value)
 
         If ghichuchange Then txtghichu.Text = thuephog.ghichu & txtghichu.Text

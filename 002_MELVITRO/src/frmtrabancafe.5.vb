@@ -329,7 +329,7 @@ Partial Public Class frmtrabancafe
 
     End Sub
 
-    Private Sub btnled_Click(sender As Object, e As EventArgs)
+    Private Sub btnled_Click(sender As Object, e As EventArgs) Handles btnled.Click
         Dim f As New frmSelectCom
         f.led = True
         f.ShowDialog()
