@@ -43,40 +43,37 @@ Partial Public Class frmBanHang
         End If
     End Sub
 
-    Private Sub btnaddkhach_Click(sender As Object, e As EventArgs)
+    Private Sub btnaddkhach_Click(sender As Object, e As EventArgs) Handles btnaddkhach.Click
         Dim f As New frmkhach
         f.khachhang = True
         f.chonkhach = True
         f.ShowDialog()
-        ' The list is reloaded and reselected only when the dialog leaves chonkhach False.
-        If f.chonkhach = False Then
+        ' The list is reloaded so a customer just created in the dialog is there, then the picked
+        ' one (cell 2 of the dialog's grid is the customer id) is selected.
+        If f.OK Then
             Dim dt = filltb("select * from khach")
             cbtenkh.DataSource = dt
-            cbtenkh.ValueMember = "cmnd_passport"
+            cbtenkh.ValueMember = "makhach"
             cbtenkh.DisplayMember = "hoten"
-            ' Quotes are doubled so the ID stays inside the SQL string literal.
-            Dim dtt = filltb("select * from khach where cmnd_passport = '" & f.dgvdskhach.CurrentRow.Cells(2).Value.ToString.Replace("'", "''") & "'")
-            If dtt.Rows.Count > 0 Then
-                cbtenkh.SelectedValue = dtt.Rows(0).Item("cmnd_passport")
-            End If
+            cbtenkh.SelectedValue = CInt(f.dgvdskhach.CurrentRow.Cells(2).Value)
         End If
         f.Dispose()
     End Sub
 
-    Private Sub SuperTabStrip1_SelectedTabChanged(sender As Object, e As SuperTabStripSelectedTabChangedEventArgs)
+    Private Sub SuperTabStrip1_SelectedTabChanged(sender As Object, e As SuperTabStripSelectedTabChangedEventArgs) Handles SuperTabStrip1.SelectedTabChanged
         Try
             cbloaikho_SelectedIndexChanged(sender, e)
         Catch ex As Exception
 
         End Try
     End Sub
-    Private Sub txtthanhtoan_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub txtthanhtoan_ValueChanged(sender As Object, e As EventArgs) Handles txtthanhtoan.ValueChanged
         ' Remainder is the total minus the payment converted at the selected rate; 250000 − 11 ×
         ' 23000 = −3000, so a negative value is the amount overpaid.
         txt_con_no.Value = txt_tong_tien.Value - (txtthanhtoan.Value * cbbngoaite.SelectedValue)
     End Sub
 
-    Private Sub cbloaikho_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbloaikho_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbloaikho.SelectedIndexChanged
         If Not run Then Return
         Dim dt = chitietlohang.filltbkhoban(cbloaikho.SelectedValue, SuperTabStrip1.SelectedTab.Text, lockho)
         ' Clearing first stops a second button column from being added on each reload; the button
@@ -112,7 +109,7 @@ Partial Public Class frmBanHang
     End Sub
 
 
-    Private Sub cbbmathuephong_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbbmathuephong_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbbmathuephong.SelectedIndexChanged
         If Not run Then Return
         loaddv()
         ' Any entry but the first is a room stay, so the guest picker is hidden.
@@ -127,7 +124,7 @@ Partial Public Class frmBanHang
 
     End Sub
 
-    Private Sub cbbngoaite_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbbngoaite_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbbngoaite.SelectedIndexChanged
         If run Then
             Dim num As Double = cbbngoaite.SelectedValue
             ' Integer division then a round-up so the foreign amount always covers the total:
@@ -142,7 +139,7 @@ Partial Public Class frmBanHang
         End If
     End Sub
 
-    Private Sub btnthemhangmoi_Click(sender As Object, e As EventArgs)
+    Private Sub btnthemhangmoi_Click(sender As Object, e As EventArgs) Handles btnthemhangmoi.Click
         Dim f As New frmTaoHangNhanh
         f.ShowDialog()
         If f.OK Then
@@ -151,7 +148,7 @@ Partial Public Class frmBanHang
         f.Dispose()
     End Sub
 
-    Private Sub txttimkiem_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txttimkiem_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttimkiem.KeyPress
         If e.KeyChar = Chr(13) And chucnang(5) Then
             If txttimkiem.Text <> "" Then
                 For i As Integer = 0 To dgvkho.Rows.Count - 1
@@ -171,7 +168,7 @@ Partial Public Class frmBanHang
 
         End If
     End Sub
-    Private Sub frmBanHang_HelpButtonClicked(sender As Object, e As CancelEventArgs)
+    Private Sub frmBanHang_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
         If IsConnectedToInternet() Then
             If license.quanlychinh = 1 Then
                 System.Diagnostics.Process.Start("https://help.example/hdbida/index.htm#t=B%C3%A1n_h%C3%A0ng_l%E1%BA%BB.htm")

@@ -5,7 +5,7 @@ Partial Public Class frmBanHang
     Inherits DevComponents.DotNetBar.OfficeForm
 
 
-    Private Sub btnluu_Click(sender As Object, e As EventArgs)
+    Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
         tb.Text = ""
         If luukq() = False Then
             tb.Text = dich("Bạn chưa có thay đổi nào")
@@ -229,7 +229,7 @@ Partial Public Class frmBanHang
         End If
         tong_tien()
     End Sub
-    Private Sub txttimkiem_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txttimkiem_TextChanged(sender As Object, e As EventArgs) Handles txttimkiem.TextChanged
         ' A DataGridView cannot hide the row holding the current cell, so it is cleared first.
         dgvkho.CurrentCell = Nothing
         If txttimkiem.Text <> "" Then
