@@ -66,16 +66,16 @@ Partial Public Class frmdatphong_grid
             Dim dt As DataTable
             ' Index 0 in cbbkhuvuc applies no area filter.
             If cbbkhuvuc.SelectedIndex = 0 Then
-                dt = fillcomboboxtheloaiphong("where loai_phong.theloai = " & cbtheloaiphong.SelectedValue & " order by ma_phong asc ")
+                dt = phong.fillcomboboxtheloaiphong("where loai_phong.theloai = " & cbtheloaiphong.SelectedValue & " order by ma_phong asc ")
             Else
-                dt = fillcomboboxtheloaiphong("where makhuvuc = " & cbbkhuvuc.SelectedValue & " and loai_phong.theloai = " & cbtheloaiphong.SelectedValue & " order by ma_phong asc ")
+                dt = phong.fillcomboboxtheloaiphong("where makhuvuc = " & cbbkhuvuc.SelectedValue & " and loai_phong.theloai = " & cbtheloaiphong.SelectedValue & " order by ma_phong asc ")
             End If
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     ' Rows were cleared above, so dt row i becomes grid row i. Room rows fill rows
                     ' 0 to sophong - 1.
                     dgv.Rows.Add({dt.Rows(i).Item(0).ToString})
-                    dgv.Rows(i).HeaderCell.Value = dt.Rows(i).Item(_tenphong)
+                    dgv.Rows(i).HeaderCell.Value = dt.Rows(i).Item(phong._tenphong)
                     dgv.Rows(i).Cells(0).Style.BackColor = setcolor1(dt.Rows(i).Item(2))
                     dgv.Rows(i).Cells(0).ToolTipText = "P" & dt.Rows(i).Item(2)
                     dgv.Rows(i).Cells(0).Tag = "P" & dt.Rows(i).Item(2)

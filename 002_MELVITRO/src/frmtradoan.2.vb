@@ -115,7 +115,7 @@ Partial Public Class frmtradoan
 
                     If p.trangthai = 1 Or p.trangthai = 4 Then
                         tientrongphong = tinhtien(p, lp, lt)
-                        tiendv = gettiendichvu(lt.mathuephong)
+                        tiendv = lohang.gettiendichvu(lt.mathuephong)
                         ' A discount from 1 to 100 is a percentage of room plus services. For
                         ' example, 10 on 500,000 + 100,000 becomes 60,000; larger values stay as
                         ' an amount.
@@ -124,7 +124,7 @@ Partial Public Class frmtradoan
                         ' The cell order must match the indices used elsewhere: 2 tick, 4 room, 5
                         ' services, 6 transfer, 7 surcharge, 8 discount, 9 deposit, 10 balance, 12
                         ' debt, 14 card action, 18 power.
-                        dgvphong.Rows.Add(p.mathuephong, p.maphong, False, p.tenphong, tientrongphong, tiendv, lt.chuyenphong, lt.phuthu, lt.giamtru, hoadontraphong.gettiendattruoc(lt.mathuephong), tientrongphong + gettiendichvu(lt.mathuephong) + thuedo.tinhtienthuedo(lt.mathuephong) + lt.chuyenphong + lt.phuthu - lt.giamtru - hoadontraphong.gettiendattruoc(lt.mathuephong), lt.ghichu, lt.Get_congno, so_the, strtheodoi, lt.nhanphong, lp.tenloaiphong, p.trangthai, trangthaidien)
+                        dgvphong.Rows.Add(p.mathuephong, p.maphong, False, p.tenphong, tientrongphong, tiendv, lt.chuyenphong, lt.phuthu, lt.giamtru, hoadontraphong.gettiendattruoc(lt.mathuephong), tientrongphong + lohang.gettiendichvu(lt.mathuephong) + thuedo.tinhtienthuedo(lt.mathuephong) + lt.chuyenphong + lt.phuthu - lt.giamtru - hoadontraphong.gettiendattruoc(lt.mathuephong), lt.ghichu, lt.Get_congno, so_the, strtheodoi, lt.nhanphong, lp.tenloaiphong, p.trangthai, trangthaidien)
 
                     End If
                 Next

@@ -180,7 +180,7 @@ Partial Public Class frmtradoan
                 Me.GroupPanel3.Text = dich("Chi tiết") + " " + g.phong.tenphong
                 Me.GroupPanel3.Visible = True
                 g.Show()
-                AddHandler g.FormClosed, AddressOf formclose
+                AddHandler g.FormClosed, AddressOf dongform
             End If
             If e.ColumnIndex = 14 Then
                 If dgvphong.Rows(e.RowIndex).Cells.Item(13).Value > 0 Then

@@ -395,4 +395,57 @@ Partial Public Class frmtraphong
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Fills dgvtienphong with the breakdown of the room charge: the early, normal and late parts
+    ''' of tp for hotel rooms, the saved lines before an audit cut, the time bands of
+    ''' luutienphongkaraoke for karaoke and billiards. Column 7 is 2 for saved lines, 0 for new ones.
+    ''' </summary>
+    Private Sub chuthich()
+        dgvtienphong.Rows.Clear()
+        If lp.theloai Mod 10 = 0 Then
+            If thuephog.hinhthuc = 7 And thuephog.chuoigia = "" Then
+                dgvtienphong.Rows.Add(cbb_hinh_thuc.Text, thuephog.nhanphong, dtp2.Value, "", thuephog.giatrihopdong, "", "", 0, 0, 0, thuephog.giatrihopdong)
+                Exit Sub
+            End If
+            If thuephog.chotkiemtoan <> 0 Then
+                Dim dtct As DataTable = db.filltb("select date1, date2, kieu, soluong, thanhtien, ghichu, dongia from chitietthuephong where mathuephong = @str order by date1", thuephog.mathuephong)
+                For i As Integer = 0 To dtct.Rows.Count - 1
+                    dgvtienphong.Rows.Add(tenkieutienphong(dtct.Rows(i)("kieu")), dtct.Rows(i)("date1"), dtct.Rows(i)("date2"), dtct.Rows(i)("soluong").ToString, dtct.Rows(i)("thanhtien"), "", dtct.Rows(i)("ghichu").ToString, 2, dtct.Rows(i)("kieu"), dtct.Rows(i)("soluong"), dtct.Rows(i)("dongia"))
+                Next
+                If thuephog.timekiemtoan >= dtp2.Value Then Exit Sub
+            End If
+            themdongtienphong(tp.som, -1)
+            themdongtienphong(tp.tien, 0)
+            themdongtienphong(tp.muon, 1)
+        ElseIf luutienphongkaraoke IsNot Nothing Then
+            For i As Integer = 0 To luutienphongkaraoke.Length - 5 Step 5
+                If luutienphongkaraoke(i) = "" Then Continue For
+                dgvtienphong.Rows.Add(dich("Tiền giờ"), ngaytienphong(luutienphongkaraoke(i)), ngaytienphong(luutienphongkaraoke(i + 1)), luutienphongkaraoke(i + 2) & " " & dich("phút"), strtoint(luutienphongkaraoke(i + 3)), "", "", 0, i \ 5, strtoint(luutienphongkaraoke(i + 2)), strtoint(luutienphongkaraoke(i + 4)))
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' One row of chuthich from an array of tp (amount, start, end, quantity); kieu -1 early, 0 normal, 1 late.
+    ''' </summary>
+    Private Sub themdongtienphong(ByVal mang As String(), ByVal kieu As Integer)
+        If mang Is Nothing OrElse mang(1) = "" Then Exit Sub
+        Dim sotien As Integer = strtoint(mang(0)) * setting.nhantien
+        Dim soluong As Integer = strtoint(mang(3))
+        Dim dongia As Integer = 0
+        If kieu = 0 And soluong <> 0 Then dongia = sotien / soluong
+        dgvtienphong.Rows.Add(tenkieutienphong(kieu), ngaytienphong(mang(1)), ngaytienphong(mang(2)), mang(3), sotien, "", "", 0, kieu, soluong, dongia)
+    End Sub
+
+    Private Function tenkieutienphong(ByVal kieu As Integer) As String
+        If kieu = -1 Then Return dich("Phụ thu vào sớm")
+        If kieu = 1 Then Return dich("Phụ thu ra muộn")
+        Return cbb_hinh_thuc.Text
+    End Function
+
+    Private Function ngaytienphong(ByVal str As String) As Date
+        Dim kq As Date = frmMAIN.ngaygio
+        DateTime.TryParseExact(str, {"HH:mm:ss dd/MM/yyyy", "HH:mm dd/MM/yyyy"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, kq)
+        Return kq
+    End Function
 End Class

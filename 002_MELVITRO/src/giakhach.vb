@@ -9,12 +9,12 @@ Public Class giakhach
 Public Shared _magiakhach As Object = "Mã"
 Public Shared _tengiakhach As Object = "Nội dung"
     Shared Function filltb() As DataTable
-        filltb = Raltavik.db.filltb("select magiakhach as [" & _magiakhach & "], tengiakhach as [" & _tengiakhach & "] from giakhach")
+        filltb = db.filltb("select magiakhach as [" & _magiakhach & "], tengiakhach as [" & _tengiakhach & "] from giakhach")
     End Function
     Shared Function filltb(maloaiphong As Integer) As DataTable
         ' Key 0 is excluded here because it is added back below as the standard price row at index
         ' 0.
-        filltb = Raltavik.db.filltb("select giakhach.magiakhach as [" & _magiakhach & "], tengiakhach as [" & _tengiakhach & "] from giakhach inner join giatheokhach on giakhach.magiakhach = giatheokhach.magiakhach  where giakhach.magiakhach <> 0 and maloaiphong1 = " & maloaiphong)
+        filltb = db.filltb("select giakhach.magiakhach as [" & _magiakhach & "], tengiakhach as [" & _tengiakhach & "] from giakhach inner join giatheokhach on giakhach.magiakhach = giatheokhach.magiakhach  where giakhach.magiakhach <> 0 and maloaiphong1 = " & maloaiphong)
         Dim row As DataRow
         row = filltb.NewRow
         row(0) = 0
