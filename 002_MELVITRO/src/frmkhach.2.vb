@@ -10,7 +10,7 @@ Partial Public Class frmkhach
     ''' fills every field and becomes the kept customer. Each later ticked row only fills fields
     ''' that are still empty.
     ''' </summary>
-    Private Sub btndienthongtin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btndienthongtin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndienthongtin.Click
         If dgvdskhach.Rows.Count > 0 Then
             Dim hasdata As Integer = 0
             For i = 0 To dgvdskhach.Rows.Count - 1
@@ -293,7 +293,7 @@ Partial Public Class frmkhach
         End If
     End Sub
 
-    Private Sub Menuxemthongtinkhach_Click(sender As Object, e As EventArgs)
+    Private Sub Menuxemthongtinkhach_Click(sender As Object, e As EventArgs) Handles Menuxemthongtinkhach.Click
         ' Cell 2 holds the customer id.
         Dim makh As String = dgvdskhach.CurrentRow.Cells(2).Value.ToString
         Dim fr As New frmchitietkhach()
@@ -302,7 +302,7 @@ Partial Public Class frmkhach
         fr.Dispose()
     End Sub
 
-    Private Sub btnaddnhomkhach_Click(sender As Object, e As EventArgs)
+    Private Sub btnaddnhomkhach_Click(sender As Object, e As EventArgs) Handles btnaddnhomkhach.Click
         Dim fr As New frmnhomkhach()
         fr.ShowDialog()
         fr.Dispose()
@@ -313,7 +313,7 @@ Partial Public Class frmkhach
         cbbnhomkhach.DisplayMember = "tennhomkhach"
     End Sub
 
-    Private Sub LabelX22_Click(sender As Object, e As EventArgs)
+    Private Sub LabelX22_Click(sender As Object, e As EventArgs) Handles LabelX22.Click
         ' The webcam needs a saved customer id, which names its folder.
         If txtmakhach.Value <> 0 Then
 
