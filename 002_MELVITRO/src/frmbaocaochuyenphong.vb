@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Room events read back from nhatky by the text each action writes: loaibaocao 0 room moves
 ''' ("Đổi phòng ..."), 1 cleaning ("Dọn ..."), 2 repairs ("Sửa phòng ...").

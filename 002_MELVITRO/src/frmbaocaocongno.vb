@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Debts: rentals still owing (thue_phong.cong_no) or supplier batches not yet paid (lo_hang.conno,
 ''' tllohang 1), over the chosen period.

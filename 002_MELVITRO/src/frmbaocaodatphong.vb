@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Bookings (dat_phong) whose stay starts in the period, with their room count (datloaiphong) and
 ''' the money paid against them (hoa_don_tra_phong.madatphong).

@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Shift handovers (giao_ca). loaibaocao -1 lists the period; 0 lists handovers the receiver nv has
 ''' not settled yet, 1 those the giver nv has not settled (an empty nv means every employee).

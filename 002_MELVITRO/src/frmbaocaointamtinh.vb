@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Provisional bills printed in the period: the lines kept in hdintamtinh for each print.
 ''' </summary>

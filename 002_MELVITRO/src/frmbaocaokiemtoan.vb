@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Night-audit charges: the room-charge lines (chitietthuephong) whose period starts in the range.
 ''' </summary>

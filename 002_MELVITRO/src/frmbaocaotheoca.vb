@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Revenue by shift. A shift runs from one handover (giao_ca) to the next: the receiver of the
 ''' first is the giver of the second. The last shift runs until now.

@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Income and expense summary. bcthangtheongay gives one row per day counted from datetime1 (so a
 ''' cutoff time such as 12:00 starts each day); bctonghopngay gives the whole period as item/amount

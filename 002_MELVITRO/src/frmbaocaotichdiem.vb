@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Loyalty-point entries (tichdiem) in the period: heso 1 earns, heso -1 spends.
 ''' </summary>

@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Every room with its status now (phong.trang_thai, named by trangthaiphong) and the stay it holds.
 ''' </summary>

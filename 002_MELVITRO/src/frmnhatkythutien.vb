@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' The cash-collection log (nhat_ky_thu_tien): each time money was taken from an employee.
 ''' </summary>

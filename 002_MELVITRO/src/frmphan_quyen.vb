@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Rights of one account: the phanquyen digit string on nguoi_dung, one tick per right, read with
 ''' getphanquyen. An empty string makes phanquyen2 use the rights of the account's group.

@@ -1,5 +1,4 @@
 Option Compare Text
-Imports DevComponents.DotNetBar
 ''' <summary>
 ''' Rights of a user group: the phanquyen digit string on nhomnguoidung, one tick per right. The
 ''' accounts of the group use it while their own string is empty.
