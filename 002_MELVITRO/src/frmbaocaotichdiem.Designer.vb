@@ -275,7 +275,6 @@ Partial Class frmbaocaotichdiem
         'btn_xem
         '
         Me.btn_xem.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btn_xem.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btn_xem.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btn_xem.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btn_xem.Image = My.Resources.Resources.search
@@ -289,7 +288,6 @@ Partial Class frmbaocaotichdiem
         'btnxuatexcel
         '
         Me.btnxuatexcel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnxuatexcel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnxuatexcel.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnxuatexcel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnxuatexcel.Image = My.Resources.Resources.Excel
@@ -303,7 +301,6 @@ Partial Class frmbaocaotichdiem
         'btnthoat
         '
         Me.btnthoat.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnthoat.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnthoat.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnthoat.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnthoat.Image = My.Resources.Resources.cancel
@@ -331,7 +328,6 @@ Partial Class frmbaocaotichdiem
         '
         'txttimkiem
         '
-        Me.txttimkiem.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txttimkiem.BackColor = System.Drawing.Color.White
         Me.txttimkiem.Border.Class = "TextBoxBorder"
         Me.txttimkiem.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square

@@ -269,7 +269,6 @@ Partial Class frmnhatkythutien
         'btn_xem
         '
         Me.btn_xem.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btn_xem.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btn_xem.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btn_xem.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btn_xem.Image = My.Resources.Resources.search
@@ -283,7 +282,6 @@ Partial Class frmnhatkythutien
         'btnxuatexcel
         '
         Me.btnxuatexcel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnxuatexcel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnxuatexcel.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnxuatexcel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnxuatexcel.Image = My.Resources.Resources.Excel
@@ -297,7 +295,6 @@ Partial Class frmnhatkythutien
         'btnthoat
         '
         Me.btnthoat.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnthoat.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnthoat.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnthoat.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnthoat.Image = My.Resources.Resources.cancel
@@ -325,7 +322,6 @@ Partial Class frmnhatkythutien
         '
         'txttimkiem
         '
-        Me.txttimkiem.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txttimkiem.BackColor = System.Drawing.Color.White
         Me.txttimkiem.Border.Class = "TextBoxBorder"
         Me.txttimkiem.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square

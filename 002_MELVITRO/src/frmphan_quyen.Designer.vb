@@ -121,7 +121,6 @@ Partial Class frmphan_quyen
         'btnluu
         '
         Me.btnluu.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnluu.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnluu.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnluu.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnluu.Image = My.Resources.Resources.save
@@ -135,7 +134,6 @@ Partial Class frmphan_quyen
         'btnthoat
         '
         Me.btnthoat.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnthoat.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnthoat.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
         Me.btnthoat.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnthoat.Image = My.Resources.Resources.cancel
