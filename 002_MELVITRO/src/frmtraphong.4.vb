@@ -195,7 +195,7 @@ Partial Public Class frmtraphong
             'Tích điểm cho khách
 
 
-            tichdiem.b(hdtp)
+            tichdiem.tichdiem(hdtp)
 
             If ckbsudungdiem.Checked Then
                 tichdiem.sudungdiem(hdtp, txtsudungdiem.Value)
