@@ -232,6 +232,14 @@ Namespace DotNetBar.Controls
     ''' <summary>A text box; Border and the watermark members only change looks.</summary>
     Public Class TextBoxX
         Inherits TextBox
+        Implements System.ComponentModel.ISupportInitialize
+
+        ' Designer initialisation brackets; nothing to defer here.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Public ReadOnly Property Border As New ElementStyle()
         Public Property WatermarkText As String = ""

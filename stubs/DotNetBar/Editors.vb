@@ -52,6 +52,14 @@ Namespace Editors
     <ToolboxItem(False)>
     Public Class NumericInputBase
         Inherits TextBox
+        Implements System.ComponentModel.ISupportInitialize
+
+        ' Designer initialisation brackets; nothing to defer here.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private _value As Double
         Private _updating As Boolean

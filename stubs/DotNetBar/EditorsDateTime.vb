@@ -26,6 +26,14 @@ Namespace Editors.DateTimeAdv
     ''' <summary>Date and time input: Value As Date, Format/CustomFormat, ValueChanged; may be empty.</summary>
     Public Class DateTimeInput
         Inherits DateTimePicker
+        Implements System.ComponentModel.ISupportInitialize
+
+        ' Designer initialisation brackets; nothing to defer here.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private _format As eDateTimePickerFormat = eDateTimePickerFormat.Short
         Private _customFormat As String = ""
