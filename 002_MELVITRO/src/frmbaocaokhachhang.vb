@@ -250,7 +250,7 @@ Public Class frmbaocaokhachhang
         btnxem_Click(sender, e)
     End Sub
 
-    Private Sub dtp1_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub dtp1_ValueChanged(sender As Object, e As EventArgs) Handles dtp1.ValueChanged
         btnxem_Click(sender, e)
     End Sub
 

@@ -246,7 +246,7 @@ Partial Public Class frmnhanbancafe
     End Sub
 
 
-    Private Sub txtthanhtoantruoc_Leave(sender As Object, e As EventArgs)
+    Private Sub txtthanhtoantruoc_Leave(sender As Object, e As EventArgs) Handles txtthanhtoantruoc.Leave
         intergerinput_Leave(txtthanhtoantruoc)
     End Sub
 

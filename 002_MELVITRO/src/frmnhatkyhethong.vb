@@ -18,7 +18,7 @@ Public Class frmnhatkyhethong
         dgv.DataSource = db.filltb("select id as [STT], tai_khoan as [Tài Khoản], tac_dong as [Tác Động], nhatky.thoi_gian as [Thời Gian], ten_phong as [Tên phòng], mathuephong as [Mã thuê phòng] from nhatky left join phong on nhatky.maphong = phong.ma_phong WHERE ( tac_dong like '%" + smartseach(txttimkiem.Text).Replace("'", "''") + "%' or mathuephong like '%" + smartseach(txttimkiem.Text).Replace("'", "''") + "%' ) and nhatky.thoi_gian >= @datetime1 and nhatky.thoi_gian <= @datetime2 order by id desc", dtp1.Value, dtp2.Value)
     End Sub
 
-    Private Sub btnthoat_Click(sender As Object, e As EventArgs)
+    Private Sub btnthoat_Click(sender As Object, e As EventArgs) Handles btnthoat.Click
         Me.Close()
     End Sub
 
