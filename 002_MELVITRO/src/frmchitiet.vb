@@ -69,10 +69,10 @@ Public Class frmchitiet
                     dgv.Columns(6).DefaultCellStyle.Format = "#,###"
                     dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
                 Else
-                    ' The data source is cleared and the button column added before binding, so
-                    ' the button column stays at index 0 and every bound column shifts right by
-                    ' one.
-                    dgv.DataSource = Nothing
+                    ' The data source and old columns are cleared and the button column added before
+                    ' binding, so the button column stays at index 0 and every bound column shifts
+                    ' right by one.
+                    dgv.DataSource = Nothing : dgv.Columns.Clear()
                     Dim c As New DataGridViewButtonColumn
                     c.HeaderText = "Thanh toán"
                     dgv.Columns.Add(c)

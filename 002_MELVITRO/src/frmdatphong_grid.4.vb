@@ -231,7 +231,7 @@ Partial Public Class frmdatphong_grid
             If dgv.SelectedCells.Count > 0 Then
 
                 For i = 0 To dgv.GetCellCount(DataGridViewElementStates.Selected) - 1
-                    If dgv.SelectedCells(i).Style.BackColor = Cac_ham_dung_chung.setcolor(setting.maunendp0) Then
+                    If dgv.SelectedCells(i).Style.ForeColor = Cac_ham_dung_chung.setcolor(setting.mauchudp0) Then
                         btnnhandatphong.Enabled = Cac_ham_dung_chung.phanquyen2(43)
                         btnhuydatphong.Enabled = Cac_ham_dung_chung.phanquyen2(44)
                         ' Edit stays available when either permission 41 (edit booking) or 42

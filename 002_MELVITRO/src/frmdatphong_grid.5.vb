@@ -116,7 +116,7 @@ Partial Public Class frmdatphong_grid
                     ' the first dash. Only the first two parts are used.
                     Dim mang_khach() As String = congty.ToString.Split("-")
                     If mang_khach.Length > 1 Then
-                        makhach = khach.kiemtra(mang_khach(1).Trim)
+                        If khach.kiemtra(mang_khach(1).Trim) Then makhach = mang_khach(1).Trim
                         If makhach = -1 Then '' 1-1 tao khách
                             Dim ktmp As New khach(mang_khach(0).Trim, "", mang_khach(1).Trim, "", "")
                             ktmp.Insert()
@@ -135,7 +135,7 @@ Partial Public Class frmdatphong_grid
                     ''
                     ''
                     '' lưu Datphong
-                    Dim datphongtmp As New datphong(datphong.taoma, makhach, frmMAIN.ngaygio, row_servicedv, "", dt1, dt2, "", "", "", khachhang, manhanvien, nguoilon, 0, treem, lichphong)
+                    Dim datphongtmp As New datphong(datphong.taoma, makhach, frmMAIN.ngaygio, row_servicedv, "", dt1, dt2, "", "", "", khachhang, manhanvien, nguoilon, treem, 0, lichphong)
                     datphongtmp.Insert()
                     ''
                     ''

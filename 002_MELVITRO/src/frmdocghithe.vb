@@ -78,8 +78,8 @@ Public Class frmdocghithe
                             If khoathetu.docthe(mathe) Then
                                 If mathe = dgv.Rows(e.RowIndex).Cells(4).Value.ToString Then
                                     Dim thecu As String = mathe
+                                    thetu.Update_xoathe(thecu, dgv.Rows(e.RowIndex).Cells(2).Value.ToString)
                                     If khoathetu.ghithemoi(dgv.Rows(e.RowIndex).Cells(2).Value.ToString, dgv.Rows(e.RowIndex).Cells(3).Value.ToString, CDate(dgv.Rows(e.RowIndex).Cells(5).Value), mathe) Then
-                                        thetu.Update_xoathe(thecu, dgv.Rows(e.RowIndex).Cells(2).Value.ToString)
                                         dgv.Rows(e.RowIndex).Cells(4).Value = mathe
                                         thuephong.Update_dukientra(dgv.CurrentRow.Cells(2).Value.ToString, CDate(dgv.CurrentRow.Cells(5).Value))
                                         dgv.Rows(e.RowIndex).Cells(6).Value = "Gia hạn thẻ"

@@ -15,6 +15,9 @@ Partial Public Class frmphongao
         cbbtenphong.DisplayMember = "ten_phong"
         ' Leaves no room preselected.
         cbbtenphong.SelectedIndex = -1
+        cbloaikho.DataSource = danhsachkho.filltb("where loaikho = 0")
+        cbloaikho.ValueMember = danhsachkho._makho
+        cbloaikho.DisplayMember = danhsachkho._tenkho
         ' With no warehouse the rest of Load is skipped. With exactly one, the picker and its grid
         ' column are hidden.
         If cbloaikho.Items.Count = 0 Then
@@ -73,9 +76,6 @@ Partial Public Class frmphongao
         btnaddkhach.Location = dgvkhach.Location : btnaddkhach.Size = New Size(dgvkhach.RowHeadersWidth, dgvkhach.ColumnHeadersHeight)
 
         ' nhap hang
-        cbloaikho.DataSource = danhsachkho.filltb("where loaikho = 0")
-        cbloaikho.ValueMember = danhsachkho._makho
-        cbloaikho.DisplayMember = danhsachkho._tenkho
         cbmakho.DataSource = danhsachkho.filltb("where loaikho = 0")
         cbmakho.ValueMember = danhsachkho._makho
         cbmakho.DisplayMember = danhsachkho._tenkho

@@ -184,7 +184,7 @@ Partial Public Class frmtradoan
                             Try
                                 t += kt.nghingayramuon() * setting.nhantien
                             Catch ex As Exception
-                                MsgBox("loi so tien qua lon " & p.tenphong)
+                                MsgBox("loi so tien qua lon " & phong.tenphong)
                             End Try
                         Else
                             t = tp.giatrihopdong
@@ -196,7 +196,7 @@ Partial Public Class frmtradoan
                         Try
                             t += kt.nghingayramuon() * setting.nhantien
                         Catch ex As Exception
-                            MsgBox("loi so tien qua lon " & p.tenphong)
+                            MsgBox("loi so tien qua lon " & phong.tenphong)
                         End Try
                     End If
                 End If

@@ -118,7 +118,7 @@ Partial Public Class frmtradoan
                 ' The group deposit goes only to the first room processed. Setting it to zero
                 ' afterwards stops later rooms from taking it again.
                 If txtdoandat.Value <> 0 Then
-                    If MsgBox(thongbaochuoi("Số tiền đoàn đặt '" & themdau(txtdoandat.Value) & "' sẽ tự động chuyển vào tiền đặt trước $1. Bạn nhấn YES để đồng ý ?", phong.tenphong, "", "", ""), vbAbortRetryIgnore + vbYesNo, dich("Đồng ý")) Then
+                    If MsgBox(thongbaochuoi("Số tiền đoàn đặt '" & themdau(txtdoandat.Value) & "' sẽ tự động chuyển vào tiền đặt trước $1. Bạn nhấn YES để đồng ý ?", phong.tenphong, "", "", ""), vbYesNo, dich("Đồng ý")) = vbYes Then
                         hoadontraphong.Update(tp.mathuephong, cbtendoan.SelectedValue)
                         nhatky.Insert(asset.taikhoan.taikhoan, "Tự động chuyển tiền cọc từ đặt phòng mã " & cbtendoan.SelectedValue & " vào đặt trước " & phong.tenphong & " mã thuê " & tp.mathuephong, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, -1)
                         txtdattruoc.Value = txtdattruoc.Value + txtdoandat.Value

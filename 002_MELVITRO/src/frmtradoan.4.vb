@@ -280,6 +280,7 @@ Partial Public Class frmtradoan
     Private Sub cbbngoaite_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbngoaite.SelectedIndexChanged
         ' Nothing recalculates until run is True.
         If run Then
+            tygia = cbbngoaite.SelectedValue
             txttongtien_ValueChanged(sender, e)
         End If
     End Sub

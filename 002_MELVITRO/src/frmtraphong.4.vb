@@ -225,10 +225,10 @@ Partial Public Class frmtraphong
             ' the same status.
             If (thuephog.traphong - thuephog.nhanphong) > New TimeSpan(0, setting.thoigiantre, 0) And setting.boquadonphong = False Then
                 phong.settrangthai(6)
-                nhatky.Insert(asset.taikhoan.taikhoan, "Khách trả phòng " & phong.tenphong & " = " & themdau(txtthanhtoan.Value) & " " & cbbngoaite.SelectedText, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, 6)
+                nhatky.Insert(asset.taikhoan.taikhoan, "Khách trả phòng " & phong.tenphong & " = " & themdau(txtthanhtoan.Value) & " " & cbbngoaite.Text, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, 6)
             Else
                 phong.settrangthai(0)
-                nhatky.Insert(asset.taikhoan.taikhoan, "Khách trả phòng " & phong.tenphong & " = " & themdau(txtthanhtoan.Value) & " " & cbbngoaite.SelectedText, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, 0)
+                nhatky.Insert(asset.taikhoan.taikhoan, "Khách trả phòng " & phong.tenphong & " = " & themdau(txtthanhtoan.Value) & " " & cbbngoaite.Text, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, 0)
             End If
 
             luuthuephong(thuephog.hinhthuc)

@@ -118,9 +118,8 @@ Partial Public Class frmtraphong
                 Next
             End If
         End If
-        Dim tp = thuephog
-        thuephog.phuthu = txtphuthu.Value
-        thuephog.giamtru = txtgiamtru.Value
+        Dim tp As New thuephong(thuephog.mathuephong, thuephog.taisan, thuephog.ghichu, txtphuthu.Value, txtgiamtru.Value, thuephog.maphong, thuephog.hinhthuc, thuephog.congno, thuephog.chuyenphong, thuephog.hoahong, thuephog.daily, thuephog.connodaily, thuephog.nhanphong, thuephog.traphong, thuephog.giatrihopdong, thuephog.songuoi, thuephog.chuoigia, thuephog.tl, thuephog.kq, thuephog.mathuephong2, thuephog.nguoilon, thuephog.treem, thuephog.ansang, thuephog.madatphong, thuephog.timekiemtoan, thuephog.chotkiemtoan, thuephog.makhach, thuephog.magg)
+        tp.nv = thuephog.nv
         nhatky.Insert(asset.taikhoan.taikhoan, "In tạm tính  " & phong.tenphong, frmMAIN.ngaygio, phong.maphong, thuephog.mathuephong, -1)
         taohoadon.InHoaDontamtinh_TraPhong("hoadon1.html", New hoadontraphong(dich("in tạm tính"), thuephog.mathuephong, "", "", cbbngoaite.Text, "", txtthanhtoan.Value, txttienphong.Value, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtcongno.Value, 0, txtvat.Value, 0, 0, 0, frmMAIN.ngaygio, False, 4), phong, ttk, tp, dtdv, ckxemtruoc.Checked, txtsoban.Value, lp, {cbngonngu.SelectedValue, lp.theloai, lp.maloaiphong}, dtir)
     End Sub

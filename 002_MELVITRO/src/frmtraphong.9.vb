@@ -304,11 +304,10 @@ Partial Public Class frmtraphong
                             timengaymoi = thuephog.timekiemtoan
                         End If
                         ' The price is recomputed only when there is no audit cut or the audit
-                        ' time is already past. The result is added to the current value, not
-                        ' assigned.
+                        ' time is already past.
                         If thuephog.chotkiemtoan = 0 Or thuephog.timekiemtoan < frmMAIN.ngaygio Then
                             tp.Set(thuephog.chuoigia, timengaymoi, frmMAIN.ngaygio, setting.thoigiantrongio, setting.thoigiantre)
-                            txttienphong.Value += tp.nghingayramuon * setting.nhantien + tiencu
+                            txttienphong.Value = tp.nghingayramuon * setting.nhantien + tiencu
                         End If
                     End If
 

@@ -82,9 +82,8 @@ Partial Public Class frmxepphong
     End Function
     Private Sub dgvdatnhanh_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvphong.CellValueChanged
         If run Then
-            ' Column 5 is checked whatever the focus is. Column 6 is checked only for a real row
-            ' while the grid has focus.
-            If e.ColumnIndex = 5 Or e.ColumnIndex = 6 And e.RowIndex >= 0 And dgvphong.Focused Then
+            ' Columns 5 and 6 are checked only for a real row while the grid has focus.
+            If (e.ColumnIndex = 5 Or e.ColumnIndex = 6) And e.RowIndex >= 0 And dgvphong.Focused Then
                 ' gia hdp
                 If strtoint(dgvphong.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString) Mod setting.nhantien <> 0 Then
                     ' A price that is not a multiple of nhantien is multiplied by it, so 350

@@ -97,7 +97,7 @@ Public Class phong
         If DBtype = 0 Then
             Return db.filltb("select dat_phong.ma_dat_phong as [madatphong] , dat_phong.ma_dat_phong & '_' & tendoan as [tendoan] from (( select ma_hd from phong where trang_thai = 1 or trang_thai = 4 ) as A inner join thue_phong on A.ma_hd = thue_phong.hd_thue ) inner join dat_phong on thue_phong.madatphong = dat_phong.ma_dat_phong group by dat_phong.ma_dat_phong, tendoan")
         Else
-            Return db.filltb("select dat_phong.ma_dat_phong as [madatphong] , concat(dat_phong.ma_dat_phong,tendoan) as [tendoan] from (( select ma_hd from phong where trang_thai = 1 or trang_thai = 4 ) as A inner join thue_phong on A.ma_hd = thue_phong.hd_thue ) inner join dat_phong on thue_phong.madatphong = dat_phong.ma_dat_phong group by dat_phong.ma_dat_phong, tendoan")
+            Return db.filltb("select dat_phong.ma_dat_phong as [madatphong] , concat(dat_phong.ma_dat_phong,'_',tendoan) as [tendoan] from (( select ma_hd from phong where trang_thai = 1 or trang_thai = 4 ) as A inner join thue_phong on A.ma_hd = thue_phong.hd_thue ) inner join dat_phong on thue_phong.madatphong = dat_phong.ma_dat_phong group by dat_phong.ma_dat_phong, tendoan")
         End If
     End Function
     ''' <summary>

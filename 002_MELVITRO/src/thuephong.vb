@@ -236,7 +236,7 @@ Public Class thuephong
                         Dim chotkiemtoan As Object = tb.Rows(i)(26)
                         Dim makhach As Integer = strtoint(tb.Rows(i)(27).ToString)
                         Dim magg As Integer = strtoint(tb.Rows(i)(28).ToString)
-                        Dim nv As Integer = strtoint(tb.Rows(i)(29).ToString)
+                        Dim nv As String = tb.Rows(i)(29).ToString
                         If tb.Rows(i).Item("online") = 1 Then
                             If dbonline.runquery_online("update " & license.lic.idonline & "_thue_phong set tai_san = @str1, phu_thu = " & phuthu & ", giam_tru = " & giamtru &
                                 ", ghi_chu = @str2, ma_phong = " & maphong & ", nguoilon = " & nguoilon & ", treem = " & treem & ", ansang = " & ansang & ", madatphong = " & madatphong & ", chuoigia = @str3, mathuephong2 = @str4, nhan_phong = @datetime1, du_kien_tra = @datetime2" &
