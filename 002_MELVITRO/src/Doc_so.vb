@@ -42,10 +42,13 @@ Module Doc_so
                 doc = "KHÔNG ĐỒNG"
                 Exit Function
             End If
+            ng_3 = xau
         End If
         Dim A As String
 
-        If (ng_3 = "000") Then
+        If (tr_4 = "") Then
+            A = docso(ng_3, "don_vi") + " ĐỒNG"
+        ElseIf (ng_3 = "000") Then
             A = docso(tr_4, "nghin") + " NGHÌN ĐỒNG"
         Else
             A = docso(tr_4, "nghin") + " NGHÌN " + docso(ng_3, "don_vi") + " ĐỒNG"
@@ -55,7 +58,7 @@ Module Doc_so
             If (ng_3 = "000") And (tr_4 = "000") Then
                 A = docso(nho_hon_trieu, "trieu") + " TRIỆU ĐỒNG"
             ElseIf (tr_4 = "000") Then
-                A = docso(nho_hon_trieu, "trieu") + " TRIỆU " + docso(ng_3, "don_vi") + " TRĂM ĐỒNG"
+                A = docso(nho_hon_trieu, "trieu") + " TRIỆU " + docso(ng_3, "don_vi") + " ĐỒNG"
             Else
                 A = docso(nho_hon_trieu, "trieu") + " TRIỆU " + A
             End If

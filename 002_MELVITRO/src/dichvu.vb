@@ -171,7 +171,7 @@ Public Class dichvu
 
         runquery("delete from dich_vu where ma_dich_vu = " & madichvu)
 
-        If runquery_online("delete from  dich_vu where ma_dich_vu = " & madichvu & " and online = " & license.lic.idonline) = False Then
+        If runquery_online("delete from  " & license.lic.idonline & "_dich_vu where ma_dich_vu = " & madichvu & " and online = " & license.lic.idonline) = False Then
             xoa.Insert(" dich_vu ", " where ma_dich_vu = " & madichvu)
         End If
     End Sub

@@ -434,7 +434,7 @@ Module exportxls
         End If
 
         If setting.xuatpdf = True Then
-            filename = taoduongdan(Application.StartupPath + "\BC\" + output.Substring(0, output.Length - 4), ".pdf")
+            filename = taoduongdan(Application.StartupPath + "\BC\" + output.Substring(0, output.Length - 5), ".pdf")
             xlWorkbook.ActiveSheet.ExportAsFixedFormat(0, filename)
         Else
             If temFile = "" Then
@@ -884,7 +884,7 @@ Module exportxls
 
         End If
         If setting.xuatpdf = True Then
-            filename = taoduongdan(Application.StartupPath + "\BC\" + output.Substring(0, output.Length - 4), ".pdf")
+            filename = taoduongdan(Application.StartupPath + "\BC\" + output.Substring(0, output.Length - 5), ".pdf")
             xlWorkbook.ActiveSheet.ExportAsFixedFormat(0, filename)
         Else
             If temFile = "" Then

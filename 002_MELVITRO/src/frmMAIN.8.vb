@@ -455,7 +455,7 @@ Partial Public Class frmMAIN
                 ' upload_tenks = 1 marks a pending name upload. It becomes 2, saved through
                 ' setting 74, only on success, so a failed upload is retried on the next pass.
                 If setting.upload_tenks = 1 Then
-                    Dim ok As Boolean = runquery_online("update khach_san set tenks = @str where id = " & license.lic.idonline)
+                    Dim ok As Boolean = runquery_online("update khach_san set tenks = @str where online = " & license.lic.idonline, setting.tennhanghi)
                     If ok Then
                         setting.upload_tenks = 2
                         setting.Update_dk(74, 2)

@@ -370,7 +370,7 @@ Public Class frmbaocaokhachhang
             Case 9 ' Tuần trước ( CN - T7 )
                 ' From a Wednesday, the base is the Wednesday before. dtp1 walks back to that
                 ' week's Sunday and dtp2 forward to the following Sunday at 00:00.
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0) : dtp2.Value = dtp1.Value
+                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0) : dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Sunday
                     dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
                 End While
@@ -378,7 +378,7 @@ Public Class frmbaocaokhachhang
                     dtp2.Value = dtp2.Value + New TimeSpan(1, 0, 0, 0)
                 End While
             Case 10 'TUẦN TRƯỚC (T2-CN)
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0) : dtp2.Value = dtp1.Value
+                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0) : dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
                     dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
                 End While

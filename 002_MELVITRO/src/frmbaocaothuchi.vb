@@ -222,10 +222,10 @@ Public Class frmbaocaothuchi
                 dtp1.Value = dtp2.Value - New TimeSpan(7, 0, 0, 0)
             Case 9
                 ' Both ends start seven days back. The start walks back to Sunday and the end
-                ' walks forward to the next Sunday at 00:00. From Wednesday 13th this gives Sunday
+                ' walks forward from the day after to the next Sunday at 00:00. From Wednesday 13th this gives Sunday
                 ' 3rd to Sunday 10th.
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Sunday
                     dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
                 End While
@@ -234,7 +234,7 @@ Public Class frmbaocaothuchi
                 End While
             Case 10
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
                     dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
                 End While

@@ -498,7 +498,7 @@ Public Class frmcafenhanh
             For i = 0 To dgv_ban_hang.Rows.Count - 1
                 ' Only items whose inhoadon flag is false are listed, as on the checkout bill.
                 If Not db.filltb("select inhoadon from dich_vu where ma_dich_vu = " & dgv_ban_hang.Rows(i).Cells(0).Value).Rows(0)(0) Then
-                    dt1.Rows.Add(dgv_ban_hang.Rows(i).Cells(1).Value, dgv_ban_hang.Rows(i).Cells(4).Value, dgv_ban_hang.Rows(i).Cells(2).Value, dgv_ban_hang.Rows(i).Cells(5).Value, dgv_ban_hang.Rows(i).Cells(3).Value, dgv_ban_hang.Rows(i).Cells(12).Value)
+                    dt1.Rows.Add(dgv_ban_hang.Rows(i).Cells(1).Value, dgv_ban_hang.Rows(i).Cells(4).Value, dgv_ban_hang.Rows(i).Cells(2).Value, dgv_ban_hang.Rows(i).Cells(5).Value, dgv_ban_hang.Rows(i).Cells(3).Value, dgv_ban_hang.Rows(i).Cells(13).Value)
 
                 End If
             Next
@@ -608,7 +608,7 @@ Public Class frmcafenhanh
                 If Not dt.Rows(i)(2).ToString = 0 Then
                     ' Column 6 gets the same quantity as column 2, so the loaded state becomes the
                     ' baseline for the next save.
-                    dgv_ban_hang.Rows.Add(dt.Rows(i)(0).ToString, dt.Rows(i)(1).ToString, dt.Rows(i)(2).ToString, dt.Rows(i)(3).ToString, dt.Rows(i)(4).ToString, dt.Rows(i)(5).ToString, dt.Rows(i)(2).ToString, dt.Rows(i)(6).ToString, "", strtodouble(dt.Rows(i)(8).ToString), dt.Rows(i)(10).ToString, dt.Rows(i)(7).ToString, dt.Rows(i)(11).ToString)
+                    dgv_ban_hang.Rows.Add(dt.Rows(i)(0).ToString, dt.Rows(i)(1).ToString, dt.Rows(i)(2).ToString, dt.Rows(i)(3).ToString, dt.Rows(i)(4).ToString, dt.Rows(i)(5).ToString, dt.Rows(i)(2).ToString, dt.Rows(i)(6).ToString, "", strtodouble(dt.Rows(i)(8).ToString), dt.Rows(i)(10).ToString, dt.Rows(i)(7).ToString, "", dt.Rows(i)(11).ToString)
 
                 End If
             Next

@@ -106,9 +106,9 @@ Public Class frmchi_phi
 
         If ckinhoadon.Checked Then
             If cbthuchi.SelectedIndex = 0 Then
-                Call taohoadon.InPhieuThuChi("phieuchi.html", cp, ckxemtruoc.Checked, txtsoban.Value, {CStr(cbbloaichiphi.SelectedValue), CStr(cbngonngu.SelectedValue)})
+                Call taohoadon.InPhieuThuChi("phieuchi.html", cp, ckxemtruoc.Checked, txtsoban.Value, {CStr(cbngonngu.SelectedValue), CStr(cbbloaichiphi.SelectedValue)})
             Else
-                Call taohoadon.InPhieuThuChi("phieuthu.html", cp, ckxemtruoc.Checked, txtsoban.Value, {CStr(cbbloaichiphi.SelectedValue), CStr(cbngonngu.SelectedValue)})
+                Call taohoadon.InPhieuThuChi("phieuthu.html", cp, ckxemtruoc.Checked, txtsoban.Value, {CStr(cbngonngu.SelectedValue), CStr(cbbloaichiphi.SelectedValue)})
             End If
         End If
 

@@ -36,8 +36,8 @@ Public Class frmphantichdoanhthu
     End Sub
 
     ''' <summary>
-    ''' Only the date part of dtp1 and dtp2 is used, so any hour set by a time preset is dropped
-    ''' here. The end bound is exclusive in every query.
+    ''' Only the date part of dtp1 is used, so any hour set on it by a time preset is dropped
+    ''' here. dtp2 is used as set, except in month mode. The end bound is exclusive in every query.
     ''' </summary>
     Private Sub btnxem_Click(sender As Object, e As EventArgs) Handles btnxem.Click
         Dim datetime1, datetime2 As Date
@@ -51,9 +51,9 @@ Public Class frmphantichdoanhthu
             datetime2 = datetime2.AddMonths(1)
             datetime2 = New Date(datetime2.Year, datetime2.Month, 1)
         Else
-            ' Adds one day because the queries use "< @datetime2", so the whole of dtp2's day is
-            ' included.
-            datetime2 = dtp2.Value.Date + New TimeSpan(1, 0, 0, 0)
+            ' The queries use "< @datetime2" and the presets already end at midnight or at the
+            ' current time, so dtp2 is used as set.
+            datetime2 = dtp2.Value
         End If
         Select Case cbbphantich.SelectedIndex
             Case 0
@@ -192,7 +192,7 @@ Public Class frmphantichdoanhthu
                                            "from dich_vu left join ( " &
                                            "select ma_dich_vu, ten_dich_vu, sum(thanh_tien) as thanhtien, sum(so_luong * giavon) as giavonlh, sum(so_luong) as soluong from chi_tiet_lo_hang " &
                                            "inner join lo_hang on chi_tiet_lo_hang.ma_lo_hang = lo_hang.id where ( tllohang = 2 or tllohang = 6 ) and date >= @datetime1 and date < @datetime2 group by ma_dich_vu, ten_dich_vu " &
-                                           ") as CTLH on dich_vu.ma_dich_vu = CTLH.ma_dich_vu", dtp1.Value.Date, dtp2.Value.Date + New TimeSpan(1, 0, 0, 0))
+                                           ") as CTLH on dich_vu.ma_dich_vu = CTLH.ma_dich_vu", datetime1, datetime2)
                 dgv.Columns(2).ValueType = Type.GetType("System.Double")
                 dgv.Columns(3).ValueType = Type.GetType("System.Double")
         End Select
@@ -274,9 +274,9 @@ Public Class frmphantichdoanhthu
                 dtp1.Value = dtp2.Value - New TimeSpan(7, 0, 0, 0)
             Case 9
                 ' Both ends are found from the same day one week back: the start walks back to a
-                ' Sunday and the end walks forward to a Sunday.
+                ' Sunday and the end walks forward from the day after to the next Sunday.
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 Do Until dtp1.Value.DayOfWeek = DayOfWeek.Sunday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 Loop
@@ -285,7 +285,7 @@ Public Class frmphantichdoanhthu
                 Loop
             Case 10
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
                 Do Until dtp1.Value.DayOfWeek = DayOfWeek.Monday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 Loop

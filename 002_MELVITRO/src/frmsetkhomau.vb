@@ -79,7 +79,7 @@ Public Class frmsetkhomau
 				If chuyensangkhongdau(dgvnhaphang.Rows(r).Cells(1).Value.ToString).ToUpper.Contains(chuyensangkhongdau(txttimkiem.Text).ToUpper) Or strtoint(dgvnhaphang.Rows(r).Cells(2).Value.ToString) <> 0 Or strtoint(dgvnhaphang.Rows(r).Cells(4).Value.ToString) <> 0 Then
 					If SuperTabStrip1.SelectedTab.Text = dich("Tất cả") Or strtoint(dgvnhaphang.Rows(r).Cells(2).Value.ToString) <> 0 Or strtoint(dgvnhaphang.Rows(r).Cells(4).Value.ToString) <> 0 Then
 						dgvnhaphang.Rows(r).Visible = True
-					ElseIf SuperTabStrip1.SelectedTab.Text = dich(dgvnhaphang.Rows(r).Cells(8).Value.ToString) Then
+					ElseIf SuperTabStrip1.SelectedTab.Text = dich(dgvnhaphang.Rows(r).Tag.ToString) Then
 						dgvnhaphang.Rows(r).Visible = True
 					Else
 						dgvnhaphang.Rows(r).Visible = False
@@ -93,12 +93,12 @@ Public Class frmsetkhomau
 
 	Private Sub cbloaikho_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbloaikho.SelectedIndexChanged
 		If run Then
-			Dim dta As DataTable = db.filltb("SELECT ma_dich_vu, ten_dich_vu, soluong, don_vi from dich_vu left join ( select * from khomau where makho = " & cbloaikho.SelectedValue & ") as KM on dich_vu.ma_dich_vu = KM.madichvu where banhang = true order by soluong desc")
+			Dim dta As DataTable = db.filltb("SELECT ma_dich_vu, ten_dich_vu, soluong, don_vi, chung_loai from dich_vu left join ( select * from khomau where makho = " & cbloaikho.SelectedValue & ") as KM on dich_vu.ma_dich_vu = KM.madichvu where banhang = true order by soluong desc")
 			dgvnhaphang.Rows.Clear()
 			For i = 0 To dta.Rows.Count - 1
 				Dim sl = strtoint(dta.Rows(i)(2).ToString)
 				' The same value goes into both columns so the save loop can detect edits.
-				dgvnhaphang.Rows.Add(dta.Rows(i)(0), dta.Rows(i)(1), sl, dta.Rows(i)(3), sl)
+				dgvnhaphang.Rows(dgvnhaphang.Rows.Add(dta.Rows(i)(0), dta.Rows(i)(1), sl, dta.Rows(i)(3), sl)).Tag = dta.Rows(i)(4).ToString
 			Next
 		End If
 	End Sub

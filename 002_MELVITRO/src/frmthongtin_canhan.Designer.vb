@@ -198,7 +198,7 @@ Partial Class frmthongtin_canhan
         '
         Me.btnluu.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.btnluu.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
-        Me.btnluu.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnluu.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnluu.Font = New System.Drawing.Font("Microsoft Sans Serif", 11!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163,Byte))
         Me.btnluu.Image = My.Resources.Resources.save
         Me.btnluu.Location = New System.Drawing.Point(54, 217)

@@ -46,9 +46,9 @@ Public Class frmthutienthe
                     ' Only ticked rows are marked as collected, by invoice number.
                     If dgvthutien.Rows(i).Cells(dgvthutien.Columns.Count - 1).Value Then
                         hoadontraphong.Updatett_tienthe(dgvthutien.Rows(i).Cells(0).Value.ToString)
-                        nhatkythutien.Insert(frmMAIN.ngaygio, 0, txt_tong_tien.Value, 0, "Tất cả tài khoản thẻ", 0, asset.taikhoan.taikhoan)
                     End If
                 Next
+                If txt_tong_tien.Value <> 0 Then nhatkythutien.Insert(frmMAIN.ngaygio, 0, txt_tong_tien.Value, 0, "Tất cả tài khoản thẻ", 0, asset.taikhoan.taikhoan)
 
             End If
             thongbao("Lưu dữ liệu thành công")

@@ -62,8 +62,8 @@ Public Class khach
         Me.dienthoai = dienthoai
         Me.cmnd = mabooking
         Me.diachi = diachi + " " + city + " " + state
-        nghenghiep = nghenghiep
-        Me.email = ""
+        nghenghiep = ""
+        Me.email = email
         gioitinh = ""
         quoctich = Country
         ghichu = "potalcode : " & postalcode
@@ -189,7 +189,7 @@ Public Class khach
 
     Public Shared Sub Delete(ByVal makhach As Integer)
         db.runquery("delete from khach where makhach = " & makhach)
-        If dbonline.runquery_online("delete from  khach where makhach = " & makhach & " and online = " & license.lic.idonline) = False Then
+        If dbonline.runquery_online("delete from  " & license.lic.idonline & "_khach where makhach = " & makhach & " and online = " & license.lic.idonline) = False Then
             xoa.Insert(" khach ", " where makhach = " & makhach)
         End If
 

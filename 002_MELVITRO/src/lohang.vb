@@ -132,6 +132,10 @@ Public Class lohang
         db.runquery("delete from lo_hang where ten_lo_hang = @str1", {mathuephong})
         xoa.Insert(" lo_hang ", " where ten_lo_hang = '" & chuoisql(mathuephong) & "'")
     End Sub
+    Public Shared Sub Delete(malohang As Integer)
+        db.runquery("delete from lo_hang where id = @str1", {CStr(malohang)})
+        xoa.Insert(" lo_hang ", " where id = " & malohang)
+    End Sub
     Public Shared Function gettiendichvu(mathuephong As String) As Integer
         Dim tien As Integer
         ' Sums every batch of the stay, then adds thuedo.tongthuedo for the same stay.
