@@ -24,7 +24,8 @@ Module gmail
             body.HtmlBody = noidung
             If files IsNot Nothing Then
                 For Each f As String In files
-                    If f <> "" AndAlso File.Exists(f) Then body.Attachments.Add(f)
+                    ' The program builds its paths with "\"; the attachment is named by the file alone.
+                    If f <> "" AndAlso File.Exists(f) Then body.Attachments.Add(Path.GetFileName(f.Replace("\"c, "/"c)), File.ReadAllBytes(f))
                 Next
             End If
             thu.Body = body.ToMessageBody()
