@@ -29,6 +29,11 @@ Public Class DevicesTests
         Return cu
     End Function
 
+    ' The administrator signed in, as after the login form (the forms read asset.taikhoan).
+    Private Shared Sub dangnhap()
+        MELVITRO.asset.taikhoan = New MELVITRO.nguoidung("admin")
+    End Sub
+
     Private Shared Function thecuaphong(mathuephong As String) As DataTable
         Return MELVITRO.db.filltb("select mathe, makhoaphong, ngaybatdau, hansudung, xoa from thetu where mathuephong = '" & mathuephong & "'")
     End Function
@@ -43,20 +48,32 @@ Public Class DevicesTests
 
     <Fact>
     Public Sub Each_lock_type_writes_reads_and_erases_the_card_of_an_occupied_room()
+        ' The trial has no card locks: frmCaiDat hides the lock tab.
+        dangnhap()
         Assert.False(MELVITRO.license.tichhopkhoatu())
+        Using cd As New MELVITRO.frmCaiDat
+            cd.Show()
+            Assert.False(cd.tabkhoatu.Visible)
+        End Using
         Dim cu = banquyenthietbi()
         Dim loaicu = MELVITRO.setting.loaikhoatu
+        Dim cd2 As New MELVITRO.frmCaiDat
         Try
             Assert.True(MELVITRO.license.tichhopkhoatu())
-            MELVITRO.setting.makhoaks = "123456"
-            MELVITRO.setting.idkhoaks = "1"
-            MELVITRO.setting.portkhoatu = 3
+            cd2.Show()
+            Assert.True(cd2.tabkhoatu.Visible)
+            cd2.txtmakhoaks.Text = "123456"
+            cd2.txtidkhoaks.Text = "1"
             Dim nhan As Date = MELVITRO.frmMAIN.ngaygio
             Dim tra As Date = nhan.Date.AddDays(2).AddHours(12)
             For loai As Integer = 1 To 13
                 Dim mathuephong = "THE" & loai
                 phongcokhach(900 + loai, mathuephong, nhan, tra)
-                MELVITRO.setting.loaikhoatu = loai
+                ' The lock type chosen and saved on frmCaiDat's lock tab (setting row 79).
+                cd2.cbbloaikhoaks.SelectedIndex = loai
+                goi(cd2, "luukhoaks")
+                Assert.Equal(loai, MELVITRO.setting.loaikhoatu)
+                Assert.Equal(loai.ToString, MELVITRO.db.filltb("select value1 from setting where id = 79").Rows(0)(0).ToString)
 
                 Dim mathe As String = ""
                 Assert.True(MELVITRO.khoathetu.ghithemoi(mathuephong, makhoa, tra, mathe), "write, lock type " & loai)
@@ -80,7 +97,9 @@ Public Class DevicesTests
                 Assert.Equal(0, MELVITRO.thetu.maphong(docduoc))
             Next
         Finally
+            cd2.Dispose()
             MELVITRO.setting.loaikhoatu = loaicu
+            MELVITRO.setting.Update_value1(79, loaicu)
             MELVITRO.license.lic = cu
         End Try
     End Sub
@@ -142,11 +161,11 @@ Public Class DevicesTests
             Assert.Contains("7.7.0=0", trangthairelay())
 
             ' frmsos switches the power of every room with a board and a port (room 941: board 1, port 2).
+            dangnhap()
             phongcokhach(941, "SOS1", MELVITRO.frmMAIN.ngaygio, MELVITRO.frmMAIN.ngaygio.AddDays(1))
             Using f As New MELVITRO.frmsos
                 f.Show()
-                If MELVITRO.asset.taikhoan Is Nothing Then MELVITRO.asset.taikhoan = New MELVITRO.nguoidung("admin")
-                f.btnbatdien.PerformClick()
+                    f.btnbatdien.PerformClick()
                 Assert.Contains("P941 2 OK", f.txtthongbao.Text)
                 Assert.Contains("1.2.0=1", trangthairelay())
                 f.btntatdien.PerformClick()
