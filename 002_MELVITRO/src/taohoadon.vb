@@ -16,7 +16,7 @@ Module taohoadon
         inhtml(html, filetemplate, xemtruocin, sobanin)
     End Sub
     ''' <summary>
-    ''' Same bill with the room-charge lines given by the caller (columns as chitietthuephong:
+    ''' Same bill with the room-charge lines given by the caller (columns by position:
     ''' mathuephong, date1, date2, kieu, soluong, thanhtien, dongia) instead of the stored ones.
     ''' </summary>
     Public Sub InHoaDon_TraPhong(ByVal filetemplate As String, ByVal hdtraphong As hoadontraphong, ByVal phog As phong, ByVal kh As khach, ByVal thuephog As thuephong, ByVal dtdichvu As DataTable, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, ByVal lp As loaiphong, ByVal chisophu() As Object, ByVal dtphongct As DataTable)
@@ -66,7 +66,7 @@ Module taohoadon
         Dim solieutt As Integer = 0
         If Not (html.IndexOf("$tienphongct") = -1) Then
             If dtphongct Is Nothing Then
-                dtphongct = db.filltb("select * from chitietthuephong where mathuephong = @str order by date1", thuephog.mathuephong)
+                dtphongct = db.filltb("select mathuephong, date1, date2, kieu, soluong, thanhtien, dongia from chitietthuephong where mathuephong = @str order by date1", thuephog.mathuephong)
             Else
                 dtphongct = dtphongct.Copy
             End If
