@@ -30,7 +30,7 @@ Public Class frmInMaVach
         For Each item As String In PrinterSettings.InstalledPrinters
             cbbchonmayin.Items.Add(item)
         Next
-        cbbchonmayin.SelectedIndex = 0
+        If cbbchonmayin.Items.Count > 0 Then cbbchonmayin.SelectedIndex = 0
         ' A value of 0 means no batch, so the grid stays empty. The query's columns follow the
         ' grid order: name, code, price, quantity.
         If manhaphang <> 0 Then
@@ -118,18 +118,34 @@ Public Class frmInMaVach
 
     Private Sub btnin_Click(sender As Object, e As EventArgs) Handles btnin.Click
         printDocument.PrinterSettings.PrinterName = cbbchonmayin.Text
+        ' With no printer installed the pages are drawn on bitmaps and shown in a preview.
+        Dim cactrang As New List(Of Bitmap)
         For i As Integer = 0 To dgv.RowCount - 1
             If dgv.Rows(i).Cells(1).Value.ToString <> "" And dgv.Rows(i).Cells(3).Value > 0 Then
                 Dim l_so_luong_in = dgv.Rows(i).Cells(3).Value
                 ' Each Print call lowers the grid quantities itself. A quantity of 5 with two
                 ' across takes 3 calls, and the quantities read 0 afterwards.
                 While l_so_luong_in > 0
-                    printDocument.Print()
+                    If cbbchonmayin.Items.Count > 0 Then printDocument.Print() Else cactrang.Add(vetrang())
                     l_so_luong_in = l_so_luong_in - sotem1lanin
                 End While
             End If
         Next
+        If cactrang.Count > 0 Then taohoadon.xemanh(cactrang, Me.Text)
     End Sub
+
+    ''' <summary>
+    ''' Draws the next page of stickers (one row across) on a bitmap of the sticker row's size.
+    ''' </summary>
+    Friend Function vetrang() As Bitmap
+        Dim khung As New Rectangle(0, 0, CInt(chieurong * tyle), CInt(chieucao * tyle))
+        Dim bmp As New Bitmap(khung.Width, khung.Height)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            PrintDocument_PrintPage(printDocument, New PrintPageEventArgs(g, khung, khung, Nothing))
+        End Using
+        Return bmp
+    End Function
 
 
     Private Sub frmInMaVach_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked

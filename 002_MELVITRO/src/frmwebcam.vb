@@ -15,6 +15,13 @@ Public Class frmwebcam
     ''' Index into files of the picture shown in PictureBox3.
     ''' </summary>
     Dim dem As Integer = 0
+    ''' <summary>
+    ''' A path built with "\" written with this system's separator: images are saved and read by
+    ''' GDI+ itself, which does not map "\" the way the framework's file calls do under Mono.
+    ''' </summary>
+    Private Function duongdan(ByVal s As String) As String
+        Return s.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
+    End Function
     Private Sub frmwebcam_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Label1.Text = "File in folder App/" & fordel
         cams = New FilterInfoCollection(FilterCategory.VideoInputDevice)
@@ -36,7 +43,7 @@ Public Class frmwebcam
         End If
         files = New String() {}
         If System.IO.Directory.Exists(Application.StartupPath & "\" & fordel) Then
-            files = IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg"))
+            files = Array.ConvertAll(IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg")), AddressOf duongdan)
         End If
 
         If files.Length = 0 Or files Is Nothing Then
@@ -71,10 +78,10 @@ Public Class frmwebcam
         Try
             ' If nothing has been captured, PictureBox2.Image is Nothing and the Catch shows the
             ' message. "hh" is a 12-hour clock: 2:05:09 PM gives "_020509.jpg".
-            PictureBox2.Image.Save(Application.StartupPath & "\" & fordel & "\" & Date.Now.ToString("yyMMdd_hhmmss") & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            PictureBox2.Image.Save(duongdan(Application.StartupPath & "\" & fordel & "\" & Date.Now.ToString("yyMMdd_hhmmss") & ".jpg"), System.Drawing.Imaging.ImageFormat.Jpeg)
             files = New String() {}
             If System.IO.Directory.Exists(Application.StartupPath & "\" & fordel) Then
-                files = IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg"))
+                files = Array.ConvertAll(IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg")), AddressOf duongdan)
             End If
 
             If files.Length = 0 Or files Is Nothing Then
@@ -170,7 +177,7 @@ Public Class frmwebcam
                 My.Computer.FileSystem.DeleteFile(files(dem))
                 files = New String() {}
                 If System.IO.Directory.Exists(Application.StartupPath & "\" & fordel) Then
-                    files = IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg"))
+                    files = Array.ConvertAll(IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg")), AddressOf duongdan)
                 End If
 
                 If files.Length = 0 Or files Is Nothing Then
@@ -215,7 +222,7 @@ Public Class frmwebcam
 
             files = New String() {}
             If System.IO.Directory.Exists(Application.StartupPath & "\" & fordel) Then
-                files = IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg"))
+                files = Array.ConvertAll(IO.Directory.GetFiles(Application.StartupPath & "\" & fordel, String.Format("*.{0}", "jpg", "png", "jpeg")), AddressOf duongdan)
             End If
 
             If files.Length = 0 Or files Is Nothing Then

@@ -760,8 +760,15 @@ Module taohoadon
             End Using
             cactrang.Add(bmp)
         Loop
+        xemanh(cactrang, pd.DocumentName)
+    End Sub
+
+    ''' <summary>
+    ''' Shows pages already drawn on bitmaps one under another in a window, then frees them.
+    ''' </summary>
+    Public Sub xemanh(ByVal cactrang As List(Of Bitmap), ByVal tieude As String)
         Using f As New Form
-            f.Text = dich("Xem trước") & " - " & pd.DocumentName
+            f.Text = dich("Xem trước") & " - " & tieude
             f.WindowState = FormWindowState.Maximized
             Dim pn As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
             For Each bmp As Bitmap In cactrang

@@ -1,4 +1,5 @@
 Imports System.Text.RegularExpressions
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports MELVITRO
 
@@ -233,5 +234,81 @@ Public Class PrintTests
         Assert.Contains("Ít đá", html)
         Assert.Matches("Cà phê sữa đá</td><td[^>]*>25[.,]000</td><td[^>]*>2 ly", html)
         Assert.Matches("80[.,]000", html)
+    End Sub
+
+    <Fact>
+    Public Sub Revenue_analysis_charts_the_days_in_the_database()
+        Hotel()
+        Dim ngay As Date = Now.Date.AddDays(-1).AddHours(10)
+        Call New hoadontraphong(hoadontraphong.sinhmahoadon, "", "", "admin", "VNĐ", "", 640000, 640000, 0, 0, 640000, 0, 0, 0, 640000, 0, 0, ngay, False, 1).Insert()
+        Using f As New frmphantichdoanhthu
+            f.Show()
+            Application.DoEvents()
+            ' The form opens on a preset range that takes in the last days and charts it.
+            Assert.True(f.ccchart.Series.Count > 0)
+            Dim diem = f.ccchart.Series(0).Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().ToList()
+            Assert.Contains(diem, Function(p) p.Values.Contains(640000.0))
+            Using bmp As New Bitmap(f.ccchart.Width, f.ccchart.Height)
+                f.ccchart.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                Dim mau As New HashSet(Of Integer)
+                For x = 0 To bmp.Width - 1 Step 4
+                    For y = 0 To bmp.Height - 1 Step 4
+                        mau.Add(bmp.GetPixel(x, y).ToArgb)
+                    Next
+                Next
+                Assert.True(mau.Count > 3, "chart drawn blank")
+            End Using
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Barcode_labels_of_a_goods_receipt_are_code_128()
+        Hotel()
+        db.runquery("insert into dich_vu (ma_dich_vu, ten_dich_vu, don_vi, don_gia, chung_loai, mavach) values (901, @str1, 'gói', 12000, '', '8935049500018')", {"Mì Hảo Hảo"})
+        Dim lh As New lohang(0, "", 0, 120000, "", Now, "admin", 0, 0, 1, 0)
+        lh.Insert()
+        Call New chitietlohang(901, 2, 10000, lh.malohang, 0, 0, 0, "Mì Hảo Hảo", "gói", 0, 1, "0").Insert()
+        Using f As New frmInMaVach
+            f.manhaphang = lh.malohang
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(1, f.dgv.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            Using trang = f.vetrang()
+                Dim kq = New ZXing.BarcodeReader().Decode(trang)
+                Assert.NotNull(kq)
+                Assert.Equal(ZXing.BarcodeFormat.CODE_128, kq.BarcodeFormat)
+                Assert.Equal("8935049500018", kq.Text)
+            End Using
+            ' Each page uses up one label of the quantity.
+            Assert.Equal(1, CInt(f.dgv.Rows(0).Cells(3).Value))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_saves_a_photo_for_a_stay_and_shows_it_again()
+        Dim thumuc = "tp\" & thuephong.taoma()
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Dim het = Now.AddSeconds(10)
+            Do While f.PictureBox1.Image Is Nothing And Now < het
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.NotNull(f.PictureBox1.Image)
+            f.btnchuphinhvaluu.PerformClick()
+            Assert.Single(Directory.GetFiles(Path.Combine(Application.StartupPath, "tp", thumuc.Substring(3)), "*.jpg"))
+            f.Close()
+        End Using
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            Assert.NotNull(f.PictureBox3.Image)
+            Assert.Equal("1/1", f.lblanh.Text)
+            f.Close()
+        End Using
     End Sub
 End Class
