@@ -741,8 +741,11 @@ Module taohoadon
         Try
             ps = pd.DefaultPageSettings
             If ps.Bounds.Width > 0 And ps.Bounds.Height > 0 Then
-                khungtrang = New Rectangle(0, 0, ps.Bounds.Width, ps.Bounds.Height)
-                khungin = New Rectangle(ps.Margins.Left, ps.Margins.Top, ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom)
+                ' Both from the page or neither: without a printer Mono gives bounds but its
+                ' margins throw.
+                Dim ktrang As New Rectangle(0, 0, ps.Bounds.Width, ps.Bounds.Height)
+                Dim kin As New Rectangle(ps.Margins.Left, ps.Margins.Top, ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom)
+                khungtrang = ktrang : khungin = kin
             End If
         Catch ex As Exception
             ps = Nothing
@@ -770,6 +773,8 @@ Module taohoadon
         Using f As New Form
             f.Text = dich("Xem trước") & " - " & tieude
             f.WindowState = FormWindowState.Maximized
+            ' Without a window manager the maximized state is not applied; the size still is.
+            f.Size = Screen.PrimaryScreen.WorkingArea.Size
             Dim pn As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
             For Each bmp As Bitmap In cactrang
                 pn.Controls.Add(New PictureBox With {.Image = bmp, .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(10)})
