@@ -289,6 +289,9 @@ Public Class PrintTests
     <Fact>
     Public Sub Webcam_saves_a_photo_for_a_stay_and_shows_it_again()
         Dim thumuc = "tp\" & thuephong.taoma()
+        ' The test database is new on each run, so a stay code can come back: start from no photos.
+        Dim that = Path.Combine(Application.StartupPath, "tp", thumuc.Substring(3))
+        If Directory.Exists(that) Then Directory.Delete(that, True)
         Using f As New frmwebcam
             f.fordel = thumuc
             f.Show()
@@ -299,7 +302,7 @@ Public Class PrintTests
             Loop
             Assert.NotNull(f.PictureBox1.Image)
             f.btnchuphinhvaluu.PerformClick()
-            Assert.Single(Directory.GetFiles(Path.Combine(Application.StartupPath, "tp", thumuc.Substring(3)), "*.jpg"))
+            Assert.Single(Directory.GetFiles(that, "*.jpg"))
             f.Close()
         End Using
         Using f As New frmwebcam
