@@ -16,7 +16,7 @@ Module taohoadon
         inhtml(html, filetemplate, xemtruocin, sobanin)
     End Sub
     ''' <summary>
-    ''' Same bill with the room-charge lines given by the caller (columns as chitietthuephong:
+    ''' Same bill with the room-charge lines given by the caller (columns by position:
     ''' mathuephong, date1, date2, kieu, soluong, thanhtien, dongia) instead of the stored ones.
     ''' </summary>
     Public Sub InHoaDon_TraPhong(ByVal filetemplate As String, ByVal hdtraphong As hoadontraphong, ByVal phog As phong, ByVal kh As khach, ByVal thuephog As thuephong, ByVal dtdichvu As DataTable, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, ByVal lp As loaiphong, ByVal chisophu() As Object, ByVal dtphongct As DataTable)
@@ -66,7 +66,7 @@ Module taohoadon
         Dim solieutt As Integer = 0
         If Not (html.IndexOf("$tienphongct") = -1) Then
             If dtphongct Is Nothing Then
-                dtphongct = db.filltb("select * from chitietthuephong where mathuephong = @str order by date1", thuephog.mathuephong)
+                dtphongct = db.filltb("select mathuephong, date1, date2, kieu, soluong, thanhtien, dongia from chitietthuephong where mathuephong = @str order by date1", thuephog.mathuephong)
             Else
                 dtphongct = dtphongct.Copy
             End If
@@ -741,8 +741,11 @@ Module taohoadon
         Try
             ps = pd.DefaultPageSettings
             If ps.Bounds.Width > 0 And ps.Bounds.Height > 0 Then
-                khungtrang = New Rectangle(0, 0, ps.Bounds.Width, ps.Bounds.Height)
-                khungin = New Rectangle(ps.Margins.Left, ps.Margins.Top, ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom)
+                ' Both from the page or neither: without a printer Mono gives bounds but its
+                ' margins throw.
+                Dim ktrang As New Rectangle(0, 0, ps.Bounds.Width, ps.Bounds.Height)
+                Dim kin As New Rectangle(ps.Margins.Left, ps.Margins.Top, ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom)
+                khungtrang = ktrang : khungin = kin
             End If
         Catch ex As Exception
             ps = Nothing
@@ -760,9 +763,18 @@ Module taohoadon
             End Using
             cactrang.Add(bmp)
         Loop
+        xemanh(cactrang, pd.DocumentName)
+    End Sub
+
+    ''' <summary>
+    ''' Shows pages already drawn on bitmaps one under another in a window, then frees them.
+    ''' </summary>
+    Public Sub xemanh(ByVal cactrang As List(Of Bitmap), ByVal tieude As String)
         Using f As New Form
-            f.Text = dich("Xem trước") & " - " & pd.DocumentName
+            f.Text = dich("Xem trước") & " - " & tieude
             f.WindowState = FormWindowState.Maximized
+            ' Without a window manager the maximized state is not applied; the size still is.
+            f.Size = Screen.PrimaryScreen.WorkingArea.Size
             Dim pn As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
             For Each bmp As Bitmap In cactrang
                 pn.Controls.Add(New PictureBox With {.Image = bmp, .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(10)})
