@@ -48,14 +48,16 @@ Partial Public Class frmBanHang
         f.khachhang = True
         f.chonkhach = True
         f.ShowDialog()
-        ' The list is reloaded so a customer just created in the dialog is there, then the picked
-        ' one (cell 2 of the dialog's grid is the customer id) is selected.
+        ' The list is reloaded and the picked customer (cell 2 of the dialog's grid: makhach) selected.
         If f.OK Then
             Dim dt = filltb("select * from khach")
             cbtenkh.DataSource = dt
             cbtenkh.ValueMember = "makhach"
             cbtenkh.DisplayMember = "hoten"
-            cbtenkh.SelectedValue = CInt(f.dgvdskhach.CurrentRow.Cells(2).Value)
+            Dim dtt = filltb("select * from khach where makhach = @str", f.dgvdskhach.CurrentRow.Cells(2).Value.ToString)
+            If dtt.Rows.Count > 0 Then
+                cbtenkh.SelectedValue = dtt.Rows(0).Item("makhach")
+            End If
         End If
         f.Dispose()
     End Sub

@@ -213,7 +213,7 @@ Partial Public Class frmBanHang
                     ' Zero-quantity rows are skipped. Column 6 gets the same quantity as column 2,
                     ' so a loaded row counts as unchanged until edited.
                     If tb.Rows(i)(2).ToString <> 0 Then
-                        dgv_ban_hang.Rows.Add(tb.Rows(i)(0).ToString, tb.Rows(i)(1).ToString, tb.Rows(i)(2).ToString, tb.Rows(i)(3).ToString, tb.Rows(i)(4).ToString, tb.Rows(i)(5).ToString, tb.Rows(i)(2).ToString, tb.Rows(i)(6).ToString, "", strtodouble(tb.Rows(i)(8).ToString), 0, tb.Rows(i)(7).ToString, tb.Rows(i)(11).ToString)
+                        dgv_ban_hang.Rows.Add(tb.Rows(i)(0).ToString, tb.Rows(i)(1).ToString, tb.Rows(i)(2).ToString, tb.Rows(i)(3).ToString, tb.Rows(i)(4).ToString, tb.Rows(i)(5).ToString, tb.Rows(i)(2).ToString, tb.Rows(i)(6).ToString, "", strtodouble(tb.Rows(i)(8).ToString), tb.Rows(i)(10).ToString, tb.Rows(i)(7).ToString, tb.Rows(i)(11).ToString)
                     End If
                 Next
             End If

@@ -81,8 +81,8 @@ Partial Public Class frmkhach
                         txtgdkh.Value = (nhom_khach.solanthuephong(txtmakhach.Value) + lohang.solanmuahang(txtmakhach.Value))
                         ' These counts are computed only for the first ticked row, which is the
                         ' customer that is kept.
-                        txtgdncc.Value = thuephong.solangioithieukhach(txtmakhach.Value)
-                        txtgdaily.Value = lohang.solannhaphang(txtmakhach.Value)
+                        txtgdncc.Value = lohang.solannhaphang(txtmakhach.Value)
+                        txtgdaily.Value = thuephong.solangioithieukhach(txtmakhach.Value)
                         ' From here on, later ticked rows only fill in fields left empty by the
                         ' rows before them.
                         hasdata = 1

@@ -148,8 +148,8 @@ Partial Public Class frmkhach
             Next
         End If
         txtgdkh.Value = (nhom_khach.solanthuephong(txtmakhach.Value) + lohang.solanmuahang(txtmakhach.Value))
-        txtgdncc.Value = thuephong.solangioithieukhach(txtmakhach.Value)
-        txtgdaily.Value = lohang.solannhaphang(txtmakhach.Value)
+        txtgdncc.Value = lohang.solannhaphang(txtmakhach.Value)
+        txtgdaily.Value = thuephong.solangioithieukhach(txtmakhach.Value)
     End Sub
 
     ''' <summary>The customer in the edit fields; makhach is the id it is saved under.</summary>

@@ -1153,7 +1153,7 @@ Partial Class frmkhach
         Me.btnxuatexcel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.btnxuatexcel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnxuatexcel.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.btnxuatexcel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnxuatexcel.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnxuatexcel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
         Me.btnxuatexcel.Image = My.Resources.Resources.Excel
         Me.btnxuatexcel.Location = New System.Drawing.Point(213, 638)

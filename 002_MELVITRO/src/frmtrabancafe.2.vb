@@ -306,7 +306,7 @@ Partial Public Class frmtrabancafe
         ckbvatdichvu_CheckedChanged(sender, e)
         ' A stored discount from 1 to 100 is read as a percentage; any other value is read as an
         ' amount. Example: 10 means 10%, while 150 means 150.
-        If thuephog.giamtru <= 100 And thuephog.giamtru > 0 Then txgiamtruphantram_Leave(sender, e) Else txtgiamtru_ValueChanged(sender, e)
+        If thuephog.giamtru <= 100 And thuephog.giamtru > 0 Then txtgiamtruphantram.Value = thuephog.giamtru : txgiamtruphantram_Leave(sender, e) Else txtgiamtru_ValueChanged(sender, e)
         txttongtien.Value = txtdichvu.Value + txtvat.Value + txtphuthu.Value - txtgiamtru.Value
     End Sub
 
