@@ -146,7 +146,6 @@ Partial Public Class frmhanghoa
     ''' </summary>
     Private Sub btnedt_Click(sender As Object, e As EventArgs) Handles btnedt.Click
         tb.Text = ""
-        If txttendichvu.Text.Trim = "" Then tb.Text = dich("Bạn chưa nhập tên hàng hóa") : txttendichvu.Focus() : Exit Sub
         If dichvu.kiemtra(txtmadichvu.Value) Or txtmadichvu.Value = 0 Then
             Cac_ham_dung_chung.MsgBox("Mã hàng đã tồn tại. Vui lòng chọn mã khác")
             txtmadichvu.Value = dichvu.taoma()
@@ -164,7 +163,6 @@ Partial Public Class frmhanghoa
     Private Sub btnsua_Click(sender As Object, e As EventArgs) Handles btnsua.Click
         tb.Text = ""
         If Not dichvu.kiemtra(txtmadichvu.Value) Then tb.Text = dich("Mã hàng không tồn tại") : Exit Sub
-        If txttendichvu.Text.Trim = "" Then tb.Text = dich("Bạn chưa nhập tên hàng hóa") : txttendichvu.Focus() : Exit Sub
         dichvu.Update(txtmadichvu.Value, txtdongia.Value, cbtheloai.SelectedValue, txttendichvu.Text.Trim, cbdonvi.Text, cbchungloai.Text, cbnhaphang.Checked, cbbanhang.Checked, cbthaydoigia.Checked, cbnguyenlieu.Checked, cbsanpham.Checked, ckbinhoadon.Checked, chuoichothue(), txtgiavon.Value, txtmavach.Text.Trim)
         luuanh(txtmadichvu.Value)
         nhatky.Insert(asset.taikhoan.taikhoan, "Sửa hàng hóa mã " & txtmadichvu.Value, frmMAIN.ngaygio, 0, "", -1)
