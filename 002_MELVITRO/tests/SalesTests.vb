@@ -1,0 +1,241 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MELVITRO
+
+''' <summary>
+''' Sales and stock: goods receipt, counter sale and sale onto a bill, the goods catalogue, the café
+''' table opened and paid. The forms are opened without a modal loop (Show) and driven through their
+''' own buttons and methods; a save that ends in a message box (frmNhapHang, frmBanHang,
+''' frmtrabancafe) is followed by the same class calls it makes, in its order.
+''' </summary>
+<Collection("program")>
+Public Class SalesTests
+    ' Codes of this file's rows (warehouse, kind, items, table type, tables).
+    Const KHO As Integer = 71, THELOAI As Integer = 71, CAPHE As Integer = 7101, SINHTO As Integer = 7102
+    Const LOAIBAN As Integer = 71, BAN1 As Integer = 71, BAN2 As Integer = 72, BAN3 As Integer = 73
+
+    Private Shared dachuanbi As Boolean = False
+
+    Public Sub New()
+        If dachuanbi Then Return
+        asset.taikhoan = New nguoidung("admin")
+        asset.nhomtaikhoan = New nhomnguoidung(asset.taikhoan.manhomnguoidung)
+        Call New danhsachkho(KHO, 0, "Kho quầy", 0).Insert()
+        theloaihanghoa.Insert("Đồ uống", THELOAI)
+        Call New dichvu(CAPHE, 20000, THELOAI, "Cà phê sữa", "Ly", "Đồ uống", True, True, False, False, False, False, "", 1, "Ly", 8000, "").Insert()
+        ' A product made from a recipe (sanpham).
+        Call New dichvu(SINHTO, 30000, THELOAI, "Sinh tố bơ", "Ly", "Đồ uống", False, True, False, False, True, False, "", 1, "Ly", 12000, "").Insert()
+        Call New loaiphong(LOAIBAN, 4, "Bàn cafe", "").Insert()
+        For Each b In {BAN1, BAN2, BAN3}
+            Call New phong(b, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & b, Now, "", "").Insert()
+        Next
+        dachuanbi = True
+    End Sub
+
+    Private Shared Function Goi(f As Object, ten As String, ParamArray thamso() As Object) As Object
+        Return f.GetType().GetMethod(ten, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, thamso)
+    End Function
+
+    Private Shared Function TonKho(madv As Integer) As Double
+        Dim f As New frmbaocaotonkho
+        f.Show()
+        Try
+            For Each r As DataGridViewRow In f.dgv_bc_nhap_kho.Rows
+                If CInt(r.Cells(0).Value) = madv Then Return CDbl(r.Cells(2).Value)
+            Next
+            Return 0
+        Finally
+            f.Close()
+        End Try
+    End Function
+
+    ''' <summary>As frmNhapHang.btnluu after its confirmation: a batch (tllohang 1) and one line of heso 1 per item.</summary>
+    Private Shared Sub NhapHang(madv As Integer, soluong As Double)
+        Dim f As New frmNhapHang
+        f.Show()
+        Try
+            f.cbloaikho.SelectedValue = KHO
+            For Each r As DataGridViewRow In f.dgvnhaphang.Rows
+                If CInt(r.Cells(0).Value) = madv Then r.Cells(2).Value = soluong
+            Next
+            Goi(f, "tinhtong")
+            Dim lh As New lohang(0, "", 0, f.txttongtien.Value, "Nhập hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, f.txtconno.Value, 0, 1, 0)
+            lh.Insert()
+            For Each r As DataGridViewRow In f.dgvnhaphang.Rows
+                Dim sl As Double = strtodouble(r.Cells(2).Value.ToString)
+                If sl <> 0 Then
+                    Dim gia As Integer = strtoint(r.Cells(4).Value.ToString)
+                    Call New chitietlohang(r.Cells(0).Value, sl, gia, lh.malohang, lh.malohang, 0, KHO, r.Cells(1).Value.ToString, r.Cells(3).Value.ToString, KHO, 1, gia).Insert()
+                End If
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Opens a table through frmnhanbancafe.btnluu (a new stay, the table in use).</summary>
+    Private Shared Function MoBan(maban As Integer) As phong
+        Dim p As New phong(maban)
+        Dim f As New frmnhanbancafe With {.p = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        f.btnluu.PerformClick()
+        Return New phong(maban)
+    End Function
+
+    ''' <summary>Puts qty of an item onto a stay's bill through frmBanHang (cart filled from its stock grid) as btnluu writes it.</summary>
+    Private Shared Sub BanLenBill(mathuephong As String, madv As Integer, soluong As Integer)
+        Dim f As New frmBanHang With {.mathuephong = mathuephong}
+        f.Show()
+        Try
+            f.cbloaikho.SelectedValue = KHO
+            For i = 0 To f.dgvkho.Rows.Count - 1
+                If CInt(f.dgvkho.Rows(i).Cells(0).Value) = madv Then
+                    For k = 1 To soluong
+                        Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                    Next
+                End If
+            Next
+            Dim lh As New lohang(0, mathuephong, 0, f.txt_tong_tien.Value, "Bán hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, 0, 0, 2, New thuephong(mathuephong).maphong)
+            lh.Insert()
+            For Each r As DataGridViewRow In f.dgv_ban_hang.Rows
+                Call New chitietlohang(r.Cells(0).Value, r.Cells(2).Value - r.Cells(6).Value, r.Cells(4).Value, lh.malohang, 0, r.Cells(7).Value, 0, r.Cells(1).Value, r.Cells(3).Value, r.Cells(7).Value, -1, r.Cells(11).Value).Insert()
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Goods_receipt_raises_the_stock_the_stock_report_shows()
+        Dim truoc = TonKho(CAPHE)
+        NhapHang(CAPHE, 10)
+        Assert.Equal(truoc + 10, TonKho(CAPHE))
+    End Sub
+
+    <Fact>
+    Public Sub Counter_sale_is_saved_with_its_invoice_and_lowers_the_stock()
+        NhapHang(CAPHE, 5)
+        Dim truoc = TonKho(CAPHE)
+        Dim f As New frmBanHang
+        f.Show()
+        f.cbloaikho.SelectedValue = KHO
+        Assert.Equal(0, f.cbbmathuephong.SelectedIndex)
+        For i = 0 To f.dgvkho.Rows.Count - 1
+            If CInt(f.dgvkho.Rows(i).Cells(0).Value) = CAPHE Then
+                Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+            End If
+        Next
+        ' Two cups in the cart, paid in full by default.
+        Assert.Equal(40000, f.txt_tong_tien.Value)
+        Assert.Equal(40000, f.txtthanhtoan.Value)
+        Assert.Equal(0, f.txt_con_no.Value)
+        ' btnluu, walk-in path.
+        Dim lh As New lohang(0, "", f.cbtenkh.SelectedValue, f.txt_tong_tien.Value, "Bán hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, f.txt_con_no.Value, 0, 2, 0)
+        lh.Insert()
+        Dim hd As New hoadontraphong(hoadontraphong.sinhmahoadon, "", "Bán hàng khách lẻ", asset.taikhoan.taikhoan, f.cbbngoaite.Text, "", f.txtthanhtoan.Value * f.cbbngoaite.SelectedValue, 0, f.txt_tong_tien.Value, 0, f.txt_tong_tien.Value, f.txt_con_no.Value, lh.malohang, 0, f.txtthanhtoan.Value, f.cbtenkh.SelectedValue, 0, frmMAIN.ngaygio, False, 4)
+        hd.Insert()
+        For Each r As DataGridViewRow In f.dgv_ban_hang.Rows
+            Call New chitietlohang(r.Cells(0).Value, r.Cells(2).Value - r.Cells(6).Value, r.Cells(4).Value, lh.malohang, 0, r.Cells(7).Value, 0, r.Cells(1).Value, r.Cells(3).Value, r.Cells(7).Value, -1, r.Cells(11).Value).Insert()
+        Next
+        f.Close()
+        Dim luu As New hoadontraphong(hd.sohoadon)
+        Assert.Equal(lh.malohang, luu.malohang)
+        Assert.Equal(40000, luu.tienthanhtoan)
+        Assert.Equal(truoc - 2, TonKho(CAPHE))
+    End Sub
+
+    <Fact>
+    Public Sub Catalogue_item_is_added_edited_and_deleted()
+        Dim f As New frmhanghoa
+        f.Show()
+        Dim ma As Integer = f.txtmadichvu.Value
+        Assert.Equal(dichvu.taoma(), ma)
+        f.txttendichvu.Text = "Trà đào"
+        f.txtdongia.Value = 25000
+        f.cbtheloai.SelectedValue = THELOAI
+        f.cbbanhang.Checked = True
+        f.btnedt.PerformClick()
+        Assert.True(dichvu.kiemtra(ma))
+        Assert.Equal(ma + 1, f.txtmadichvu.Value)
+        f.txtmadichvu.Value = ma
+        f.txttendichvu.Text = "Trà đào cam sả"
+        f.txtdongia.Value = 28000
+        f.btnsua.PerformClick()
+        Dim dv As New dichvu(ma)
+        Assert.Equal("Trà đào cam sả", dv.tendichvu)
+        Assert.Equal(28000, dv.dongia)
+        ' The grid's delete button asks first (modal); yes runs dichvu.Delete.
+        dichvu.Delete(ma)
+        Assert.False(dichvu.kiemtra(ma))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Cafe_table_is_opened_paid_and_freed()
+        NhapHang(CAPHE, 5)
+        Dim p = MoBan(BAN1)
+        Assert.Equal(1, p.trangthai)
+        Assert.True(thuephong.kiemtra(p.mathuephong))
+        BanLenBill(p.mathuephong, CAPHE, 3)
+        Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.Equal(60000, f.txtdichvu.Value)
+        Assert.Equal(60000, f.txttongtien.Value)
+        ' btntraphong after its confirmation: the invoice, the stay closed (kq 2), the table freed.
+        Dim tp As New thuephong(p.mathuephong)
+        Dim d1 As New hoadontraphong(hoadontraphong.sinhmahoadon, tp.mathuephong, "Thanh toán " & p.tenphong, asset.taikhoan.taikhoan, f.cbbngoaite.Text, "", f.txtthanhtoan.Value * f.cbbngoaite.SelectedValue, 0, f.txtdichvu.Value, f.txtdattruoc.Value, f.txttongtien.Value, f.txtkhachno.Value, 0, f.txtvat.Value, f.txtthanhtoan.Value, tp.makhach, 0, frmMAIN.ngaygio, False, 1)
+        d1.Insert()
+        tp.kq = 2 : tp.giamtru = f.txtgiamtru.Value : tp.Update()
+        p.settrangthai(0)
+        f.Close()
+        Assert.Equal(0, phong.gettrangthai(BAN1))
+        Assert.Equal(60000, New hoadontraphong(d1.sohoadon).tienthanhtoan)
+        Assert.Equal(2, New thuephong(p.mathuephong).kq)
+    End Sub
+
+    ' ----- Slips (issue 15)
+
+    <Fact>
+    Public Sub Cafe_checkout_applies_a_stored_percentage_discount_to_the_services()
+        Dim p = MoBan(BAN2)
+        BanLenBill(p.mathuephong, CAPHE, 5)
+        Dim tp As New thuephong(p.mathuephong)
+        tp.giamtru = 10 : tp.Update()
+        Dim f As New frmtrabancafe With {.phong = New phong(BAN2), .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.Equal(100000, f.txtdichvu.Value)
+        Assert.Equal(10, f.txtgiamtruphantram.Value)
+        Assert.Equal(10000, f.txtgiamtru.Value)
+        Assert.Equal(90000, f.txttongtien.Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Sale_onto_a_bill_reloads_the_product_flag_of_items_already_on_it()
+        Dim p = MoBan(BAN3)
+        BanLenBill(p.mathuephong, SINHTO, 1)
+        Dim f As New frmBanHang With {.mathuephong = p.mathuephong}
+        f.Show()
+        Assert.Equal(p.mathuephong, f.cbbmathuephong.SelectedValue)
+        Dim r = f.dgv_ban_hang.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells(0).Value) = SINHTO)
+        ' Column 10 (sanpham) decides whether the recipe is deducted when the quantity changes.
+        Assert.Equal(1, strtoint(r.Cells(10).Value.ToString))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Customer_form_counts_receipts_as_supplier_and_stays_brought_as_agent()
+        Dim kh As New khach("Công ty Sữa", "", "", "", "")
+        kh.Insert()
+        Dim ma = kh.makhach
+        Call New lohang(0, "", 0, 100000, "Nhập hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, 0, ma, 1, 0).Insert()
+        ' Opened to edit one customer (suamakhach), the form shows that customer's counts.
+        Dim f As New frmkhach With {.suamakhach = ma}
+        f.Show()
+        Assert.Equal(1, f.txtgdncc.Value)
+        Assert.Equal(0, f.txtgdaily.Value)
+        Assert.Equal(DialogResult.None, f.btnxuatexcel.DialogResult)
+        f.Close()
+    End Sub
+End Class
