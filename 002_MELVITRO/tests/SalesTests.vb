@@ -194,6 +194,41 @@ Public Class SalesTests
         Assert.Equal(2, New thuephong(p.mathuephong).kq)
     End Sub
 
+    ''' <summary>The sheet the export wrote (Application.StartupPath\BC\name), every cell as text.</summary>
+    Private Shared Function DocBaoCao(ten As String) As List(Of String)
+        Dim duongdan = Path.Combine(Application.StartupPath, "BC", ten)
+        Assert.True(File.Exists(duongdan), duongdan)
+        Dim kq As New List(Of String)
+        Using fs = File.OpenRead(duongdan)
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            For r = 0 To sh.LastRowNum
+                If sh.GetRow(r) Is Nothing Then Continue For
+                For Each c In sh.GetRow(r).Cells
+                    kq.Add(c.ToString())
+                Next
+            Next
+        End Using
+        Return kq
+    End Function
+
+    <Fact>
+    Public Sub Stock_report_and_customer_list_export_their_grid_rows_to_a_workbook()
+        NhapHang(CAPHE, 1)
+        Dim f As New frmbaocaotonkho
+        f.Show()
+        f.btnxuatexcel.PerformClick()
+        Dim o = DocBaoCao("baocaotonkho.xls")
+        Assert.Contains("Cà phê sữa", o)
+        Assert.Contains(f.dgv_bc_nhap_kho.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = CAPHE).Cells(2).Value.ToString, o)
+        f.Close()
+        Call New khach("Nguyễn Văn Xuất", "079123", "0909", "Huế", "").Insert()
+        Dim k As New frmkhach
+        k.Show()
+        k.btnxuatexcel.PerformClick()
+        Assert.Contains("Nguyễn Văn Xuất", DocBaoCao("danhsachkhach.xls"))
+        k.Close()
+    End Sub
+
     ' ----- Slips (issue 15)
 
     <Fact>
