@@ -70,7 +70,7 @@ Partial Public Class frmBanHang
                 hd = New hoadontraphong(hoadontraphong.sinhmahoadon, cbbmathuephong.SelectedValue, "Khách đặt trước lô hàng " & lh.malohang, asset.taikhoan.taikhoan, cbbngoaite.Text, "", 0, 0, 0, 0, 0, 0, lh.malohang, 0, txtthanhtoan.Value, 0, 0, frmMAIN.ngaygio, False, 0)
 
             End If
-            frmMAIN.update_item(cbbmathuephong.SelectedValue)
+            frmMAIN.update_item(ma_phong)
             Dim tp As New thuephong(cbbmathuephong.SelectedValue)
             nhatky.Insert(asset.taikhoan.taikhoan, "Cập nhật dịch vụ " & cbbmathuephong.Text, frmMAIN.ngaygio, tp.maphong, tp.mathuephong, -1)
         End If
