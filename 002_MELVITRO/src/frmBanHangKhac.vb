@@ -78,22 +78,23 @@ Public Class frmBanHangKhac
         dgvbanhang.EndEdit()
         tinhtong()
         If cbloaikho.SelectedValue Is Nothing Then Exit Sub
-        Dim co As Boolean = False
-        For i = 0 To dgvbanhang.Rows.Count - 1
-            If strtodouble(dgvbanhang.Rows(i).Cells(3).Value.ToString) <> 0 Then co = True
-        Next
-        If Not co Then
-            thongbao("Chưa có mặt hàng nào")
-            Exit Sub
-        End If
         Dim makhach As Integer = 0
         If cbtenkh.SelectedIndex >= 0 Then makhach = CInt(cbtenkh.SelectedValue)
-        ' Debt needs a named customer.
+        ' Debt needs a named customer, as in the sales form.
         If txtconno.Value <> 0 And makhach = 0 Then
             thongbao("Khách lẻ không được nợ")
             Exit Sub
         End If
-        If MsgBox(dich("Bạn chắc chắn muốn lưu lại phải không ?"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, dich("Bán hàng khác")) = MsgBoxResult.No Then Exit Sub
+        luu(makhach)
+        thongbao("Lưu thành công")
+        txtthanhtoan.Value = 0
+        loadhang()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the sale of the quantities typed in the grid: the batch, its lines and the invoice.
+    ''' </summary>
+    Friend Sub luu(makhach As Integer)
         Dim makho As Integer = CInt(cbloaikho.SelectedValue)
         Dim noidung As String = txtnoidung.Text.Trim
         If noidung = "" Then noidung = "Bán hàng khác"
@@ -112,8 +113,5 @@ Public Class frmBanHangKhac
             hd.Insert()
         End If
         nhatky.Insert(asset.taikhoan.taikhoan, noidung & " mã " & lh.malohang, frmMAIN.ngaygio, 0, "", -1)
-        thongbao("Lưu thành công")
-        txtthanhtoan.Value = 0
-        loadhang()
     End Sub
 End Class

@@ -22,23 +22,27 @@ Public Class frmTaoPhongNhanh
         cbbmakho.ValueMember = danhsachkho._makho
         cbbmakho.DisplayMember = danhsachkho._tenkho
         txttiento.Text = dich("Phòng") & " "
-        ' As in the room list, a room needs a room type and an area.
-        If cbbmaloaiphong.Items.Count = 0 Or cbbmakhuvuc.Items.Count = 0 Then
-            thongbao("Yêu cầu thêm loại phòng và khu vực trước")
-            btnluu.Enabled = False
-        End If
         dich(Me)
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
-        If txtden.Value < txttu.Value Then
-            thongbao("Số bắt đầu phải nhỏ hơn số kết thúc")
-            Exit Sub
+        Dim boqua As String = ""
+        Dim dem As Integer = taophong(boqua)
+        If boqua <> "" Then
+            MsgBox(dich("Đã tạo") & " " & dem & " " & dich("phòng. Mã đã tồn tại:") & boqua)
+        Else
+            MsgBox(dich("Đã tạo") & " " & dem & " " & dich("phòng"))
         End If
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Inserts the rooms and returns how many were made; the codes skipped go to boqua.
+    ''' </summary>
+    Friend Function taophong(ByRef boqua As String) As Integer
         Dim makho As Integer = 0
         If cbbmakho.SelectedValue IsNot Nothing Then makho = CInt(cbbmakho.SelectedValue)
         Dim dem As Integer = 0
-        Dim boqua As String = ""
         For so As Integer = txttu.Value To txtden.Value
             If phong.kiemtra(so) Then
                 boqua &= " " & so
@@ -49,11 +53,6 @@ Public Class frmTaoPhongNhanh
                 dem += 1
             End If
         Next
-        If boqua <> "" Then
-            MsgBox(dich("Đã tạo") & " " & dem & " " & dich("phòng. Mã đã tồn tại:") & boqua)
-        Else
-            MsgBox(dich("Đã tạo") & " " & dem & " " & dich("phòng"))
-        End If
-        Me.Close()
-    End Sub
+        Return dem
+    End Function
 End Class

@@ -46,12 +46,16 @@ Public Class frmchebienthucong
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
-        If cbbsanpham.SelectedValue Is Nothing Or cbloaikho.SelectedValue Is Nothing Or dgvnguyenlieu.Rows.Count = 0 Then Exit Sub
-        If txtsoluong.Value = 0 Then
-            thongbao("Vui lòng nhập số lượng")
-            Exit Sub
-        End If
-        If MsgBox(dich("Bạn chắc chắn muốn chế biến không ?"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, dich("Chế biến")) = MsgBoxResult.No Then Exit Sub
+        If cbbsanpham.SelectedValue Is Nothing Or cbloaikho.SelectedValue Is Nothing Then Exit Sub
+        chebien()
+        thongbao("Chế biến thành công")
+        loaddgv()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the processing batch of the chosen product, store and quantity.
+    ''' </summary>
+    Friend Sub chebien()
         Dim makho As Integer = CInt(cbloaikho.SelectedValue)
         Dim masp As Integer = CInt(cbbsanpham.SelectedValue)
         Dim sl As Double = txtsoluong.Value
@@ -80,7 +84,5 @@ Public Class frmchebienthucong
         Dim ct2 As New chitietlohang(masp, sl, 0, lh.malohang, 0, 0, makho, cbbsanpham.Text, drv("don_vi").ToString, makho, 1, giavonsp.ToString)
         ct2.Insert()
         nhatky.Insert(asset.taikhoan.taikhoan, "Chế biến " & doubletostring(sl) & " " & cbbsanpham.Text & " mã lô " & lh.malohang, frmMAIN.ngaygio, 0, "", -1)
-        thongbao("Chế biến thành công")
-        loaddgv()
     End Sub
 End Class

@@ -18,13 +18,7 @@ Public Class frmchonkhomau
         cbbkhomau.ValueMember = danhsachkho._makho
         cbbkhomau.DisplayMember = danhsachkho._tenkho
         run = True
-        If cbbkhomau.Items.Count = 0 Then
-            btnok.Enabled = False
-            thongbao("Xin vui lòng tạo kho mẫu trước khi set kho ( trong danh sách kho )")
-        Else
-            cbbkhomau.SelectedIndex = 0
-            cbbkhomau_SelectedIndexChanged(sender, e)
-        End If
+        cbbkhomau_SelectedIndexChanged(sender, e)
         dich(Me)
     End Sub
 

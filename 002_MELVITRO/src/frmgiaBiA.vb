@@ -18,12 +18,7 @@ Public Class frmgiaBiA
         cbbmaloaiphong.DataSource = loaiphong.filltb("where theloai Mod 10 <> 0")
         cbbmaloaiphong.ValueMember = loaiphong._maloaiphong
         cbbmaloaiphong.DisplayMember = loaiphong._tenloaiphong
-        If cbbmaloaiphong.Items.Count = 0 Then
-            btnluu.Enabled = False
-            thongbao("Chưa có loại phòng nào. Vui lòng thêm loại phòng trước khi cài giá")
-        Else
-            dientt()
-        End If
+        dientt()
         dich(Me)
     End Sub
 
@@ -51,14 +46,16 @@ Public Class frmgiaBiA
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
         If cbbmaloaiphong.SelectedValue Is Nothing Then Exit Sub
-        ' A package price needs the package length.
-        If cbbtheloaitinhtien.SelectedIndex = 1 And txtthoigian1goi.Value = 0 Then
-            thongbao("Vui lòng nhập thời gian 1 gói")
-            Exit Sub
-        End If
+        luugia()
+        thongbao("Lưu giá thành công")
+    End Sub
+
+    ''' <summary>
+    ''' Writes the price string of the chosen kind from the inputs.
+    ''' </summary>
+    Friend Sub luugia()
         Dim chuoi As String = txtgia1h.Value & ";" & txtdonvilamtron.Value & ";" & cbbcachlamtron.SelectedIndex & ";" & txtthoigiantre.Value & ";" & txttienmoban.Value & ";" & txtthoigian1goi.Value & ";" & cbbtheloaitinhtien.SelectedIndex
         loaiphong.Update(CInt(cbbmaloaiphong.SelectedValue), chuoi)
         nhatky.Insert(asset.taikhoan.taikhoan, "Sửa giá loại phòng " & cbbmaloaiphong.Text & " : " & chuoi, frmMAIN.ngaygio, 0, "", -1)
-        thongbao("Lưu giá thành công")
     End Sub
 End Class

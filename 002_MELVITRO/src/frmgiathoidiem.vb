@@ -33,7 +33,6 @@ Public Class frmgiathoidiem
         cbbthu2.SelectedIndex = 0
         dtp1.Value = frmMAIN.ngaygio.Date
         dtp2.Value = frmMAIN.ngaygio.Date + New TimeSpan(23, 59, 0)
-        If Not setting.chucnang(1) Then thongbao("Chức năng giá theo thời điểm đang tắt trong cài đặt")
         loaddgv()
         dich(Me)
     End Sub
@@ -71,19 +70,10 @@ Public Class frmgiathoidiem
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
-        If cbbmaloaiphong1.SelectedValue Is Nothing Or cbbmaloaiphong2.SelectedValue Is Nothing Then
-            MsgBox(dich("Vui lòng nhập đầy đủ thông tin"))
-            Exit Sub
-        End If
         Dim kieu As Integer = cbbkieu.SelectedIndex
         Dim nhanphong2 As Integer = 0
         Dim traphong2 As Integer = 0
-        If kieu = 0 Then
-            If dtp2.Value < dtp1.Value Then
-                thongbao("Thời gian kết thúc phải sau thời gian bắt đầu")
-                Exit Sub
-            End If
-        ElseIf kieu = 1 Then
+        If kieu = 1 Then
             ' traphong2 = 1 marks a daily span that runs past midnight, e.g. 22:00 to 06:00.
             If dtp1.Value.TimeOfDay > dtp2.Value.TimeOfDay Then traphong2 = 1
         Else

@@ -45,6 +45,15 @@ Public Class frmlockho
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
         If cbloaikho.SelectedValue Is Nothing Then Exit Sub
+        luu()
+        thongbao("Lưu thành công")
+        loaddgv()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the ticks changed in the grid as lockho rows of the chosen store.
+    ''' </summary>
+    Friend Sub luu()
         dgvlockho.EndEdit()
         Dim makho As Integer = CInt(cbloaikho.SelectedValue)
         For i = 0 To dgvlockho.Rows.Count - 1
@@ -58,7 +67,5 @@ Public Class frmlockho
             End If
         Next
         nhatky.Insert(asset.taikhoan.taikhoan, "Sửa hàng bán ở kho " & cbloaikho.Text, frmMAIN.ngaygio, 0, "", -1)
-        thongbao("Lưu thành công")
-        loaddgv()
     End Sub
 End Class

@@ -47,14 +47,7 @@ Public Class frmota_booking
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
-        If cbbrateplan.SelectedIndex < 0 Then
-            thongbao("Vui lòng chọn rate plan")
-            Exit Sub
-        End If
-        If dtp2.Value.Date < dtp1.Value.Date Then
-            thongbao("Ngày kết thúc phải sau ngày bắt đầu")
-            Exit Sub
-        End If
+        If cbbrateplan.SelectedValue Is Nothing Then Exit Sub
         Dim tu As Date = dtp1.Value.Date
         Dim den As Date = dtp2.Value.Date
         Dim maota As String = cbbrateplan.SelectedValue.ToString

@@ -25,6 +25,14 @@ Public Class frmota_setting
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
+        luu()
+        thongbao("Lưu thành công")
+    End Sub
+
+    ''' <summary>
+    ''' Writes rows 96 and 97 and the room type codes and rate plans typed in the grid.
+    ''' </summary>
+    Friend Sub luu()
         dgvloaiphong.EndEdit()
         setting.ota_user = txtuser.Text.Trim
         setting.ota_pass = txtpass.Text.Trim
@@ -49,6 +57,5 @@ Public Class frmota_setting
             End If
         Next
         nhatky.Insert(asset.taikhoan.taikhoan, "Sửa cài đặt OTA", frmMAIN.ngaygio, 0, "", -1)
-        thongbao("Lưu thành công")
     End Sub
 End Class

@@ -43,10 +43,6 @@ Public Class frmsuathanhtoan
     End Sub
 
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
-        If cbbngoaite.SelectedIndex < 0 Then
-            thongbao("Vui lòng chọn hình thức thanh toán")
-            Exit Sub
-        End If
         Dim cu As String = hdtp.mangoaite & " " & hdtp.quydoi & " (" & hdtp.tienthanhtoan & ")"
         hdtp.mangoaite = cbbngoaite.Text
         hdtp.quydoi = CInt(txtquydoi.Value)

@@ -33,6 +33,15 @@ Public Class frmxoadulieu
     Private Sub btnxoa_Click(sender As Object, e As EventArgs) Handles btnxoa.Click
         Dim ngay As Date = dtp1.Value.Date
         If MsgBox(dich("Bạn muốn xóa dữ liệu trước ngày " & ngay.ToString("dd/MM/yyyy") & " phải không ?"), vbQuestion + vbYesNo, dich("Đồng ý")) <> vbYes Then Exit Sub
+        xoa(ngay)
+        Cac_ham_dung_chung.MsgBox("xóa dữ liệu thành công")
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Archives (with ckbluutru) and deletes the data dated before ngay.
+    ''' </summary>
+    Friend Sub xoa(ngay As Date)
         Dim tien As String = ngay.ToString("dd_MM_yyyy")
         If ckbluutru.Checked Then
             If db.DBtype = 0 Then
@@ -69,7 +78,5 @@ Public Class frmxoadulieu
             db.runquery("delete from " & b(0) & " where " & b(1), ngay)
         Next
         nhatky.Insert(asset.taikhoan.taikhoan, "Xóa dữ liệu trước ngày " & ngay.ToString("dd/MM/yyyy"), frmMAIN.ngaygio, 0, "", -1)
-        Cac_ham_dung_chung.MsgBox("xóa dữ liệu thành công")
-        Me.Close()
     End Sub
 End Class
