@@ -76,7 +76,7 @@ Public Class frmgiathoidiem
         If kieu = 1 Then
             ' traphong2 = 1 marks a daily span that runs past midnight, e.g. 22:00 to 06:00.
             If dtp1.Value.TimeOfDay > dtp2.Value.TimeOfDay Then traphong2 = 1
-        Else
+        ElseIf kieu = 2 Then
             nhanphong2 = cbbthu1.SelectedIndex
             traphong2 = cbbthu2.SelectedIndex
         End If
