@@ -9,6 +9,14 @@ Imports MELVITRO
 <Collection("program")>
 Public Class SlipsTests
 
+    ''' <summary>The screens read the signed-in account, as the login leaves it.</summary>
+    Public Sub New()
+        If asset.taikhoan Is Nothing Then
+            asset.taikhoan = New nguoidung("admin")
+            asset.nhomtaikhoan = New nhomnguoidung(asset.taikhoan.manhomnguoidung)
+        End If
+    End Sub
+
     Private Shared Function Gt(sql As String) As Object
         Return db.filltb(sql).Rows(0)(0)
     End Function
@@ -77,5 +85,59 @@ Public Class SlipsTests
         lohang.Delete(id)
         Assert.Equal(0L, CLng(Gt("select count(*) from lo_hang where id = " & id)))
         Assert.Equal(1L, CLng(Gt("select count(*) from lo_hang where id = " & khac)))
+    End Sub
+
+    ''' <summary>Picks the preset on a shown report form, as the user does, and reads the range.</summary>
+    Private Shared Function Khoang(chon As ComboBox, dtp1 As Object, dtp2 As Object, ngay As Date, so As Integer) As Tuple(Of Date, Date)
+        frmMAIN.ngaygio = ngay
+        chon.SelectedIndex = 3
+        chon.SelectedIndex = so
+        Return Tuple.Create(CDate(dtp1.Value), CDate(dtp2.Value))
+    End Function
+
+    <Fact>
+    Public Sub Last_week_presets_span_the_whole_week_on_Sunday_and_Monday()
+        Dim chunhat As New Date(2026, 3, 15, 10, 30, 0)
+        Dim thuhai As New Date(2026, 3, 16, 10, 30, 0)
+        Dim giu = frmMAIN.ngaygio
+        Try
+            Using thuchi As New frmbaocaothuchi, phantich As New frmphantichdoanhthu, khachhang As New frmbaocaokhachhang
+                ' The guest report is not shown: its Load runs the stay list, whose "Khach" table name
+                ' fails on a case-sensitive MySQL server. No report is picked, so presets only set the range.
+                thuchi.Show() : phantich.Show()
+                For Each f In {Function(ng As Date, so As Integer) Khoang(thuchi.cbbchonthoigian, thuchi.dtp1, thuchi.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(phantich.cbbchonthoigian, phantich.dtp1, phantich.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(khachhang.cbbchonthoigian, khachhang.dtp1, khachhang.dtp2, ng, so)}
+                    ' 9: last week, Sunday to Sunday; 10: last week, Monday to Monday.
+                    Assert.Equal(Tuple.Create(New Date(2026, 3, 8), New Date(2026, 3, 15)), f(chunhat, 9))
+                    Assert.Equal(Tuple.Create(New Date(2026, 3, 9), New Date(2026, 3, 16)), f(thuhai, 10))
+                    ' A mid-week day gives the same week as before the mend.
+                    Assert.Equal(Tuple.Create(New Date(2026, 3, 8), New Date(2026, 3, 15)), f(New Date(2026, 3, 18, 9, 0, 0), 9))
+                Next
+            End Using
+        Finally
+            frmMAIN.ngaygio = giu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Revenue_analysis_for_yesterday_lists_yesterday_only()
+        Dim giu = frmMAIN.ngaygio
+        Try
+            frmMAIN.ngaygio = New Date(2026, 3, 18, 9, 0, 0)
+            db.runquery("insert into hoa_don_tra_phong (so_hoa_don, tien_thanh_toan, date) values ('HD-HQ', 300000, @datetime1)", {}, {New Date(2026, 3, 17, 20, 0, 0)})
+            db.runquery("insert into hoa_don_tra_phong (so_hoa_don, tien_thanh_toan, date) values ('HD-HN', 500000, @datetime1)", {}, {New Date(2026, 3, 18, 8, 0, 0)})
+            Using f As New frmphantichdoanhthu
+                f.Show()
+                f.cbbchonthoigian.SelectedIndex = 5
+                Assert.Equal(New Date(2026, 3, 17), CDate(f.dtp1.Value))
+                Assert.Equal(New Date(2026, 3, 18), CDate(f.dtp2.Value))
+                Assert.Equal(1, f.dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                Assert.Equal(New Date(2026, 3, 17), CDate(f.dgv.Rows(0).Cells(0).Value))
+                Assert.Equal(300000.0, CDbl(f.dgv.Rows(0).Cells(2).Value))
+            End Using
+        Finally
+            frmMAIN.ngaygio = giu
+        End Try
     End Sub
 End Class
