@@ -177,7 +177,7 @@ Partial Public Class frmbaocao_doanhthu
             ' A malohang of 0 means the invoice has no batch to delete, so it is refused.
             If hdtp.malohang <> 0 Then
                 hoadontraphong.Delete_lohang(hdtp.malohang)
-                lohang.Delete(CStr(hdtp.malohang))
+                lohang.Delete(hdtp.malohang)
                 chitietlohang.Delete(hdtp.malohang)
 
                 thongbao("Xóa dữ liệu thành công")
