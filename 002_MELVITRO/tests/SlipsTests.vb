@@ -140,4 +140,61 @@ Public Class SlipsTests
             frmMAIN.ngaygio = giu
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Pdf_exports_of_xlsx_reports_are_named_after_the_report()
+        Dim giu = setting.xuatpdf
+        Try
+            setting.xuatpdf = True
+            Directory.CreateDirectory(Path.Combine(Application.StartupPath, "BC"))
+            Dim dt As New DataTable
+            dt.Columns.Add("Ngày") : dt.Columns.Add("Thu", GetType(Double))
+            dt.Rows.Add("01/03/2026", 100000.0)
+            Dim kiemtoan = exportxls.export_bckiemtoan("slipkiemtoan.xlsx", 0, dt, {"Báo cáo"}, {0}, False, "")
+            Assert.Equal("slipkiemtoan.pdf", Path.GetFileName(kiemtoan.Replace("\", "/")))
+            Assert.True(File.Exists(kiemtoan))
+            Using dgv As New DataGridView
+                dgv.Columns.Add("a", "Phòng") : dgv.Rows.Add("101")
+                Dim datphong = exportxls.exportdgv_datphong("slipdatphong.xlsx", dgv, {"Báo cáo đặt phòng"}, New Integer() {}, False, False, "")
+                Assert.Equal("slipdatphong.pdf", Path.GetFileName(datphong.Replace("\", "/")))
+            End Using
+        Finally
+            setting.xuatpdf = giu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Bill_list_of_a_stay_keeps_one_button_column_on_reload()
+        Dim id = CInt(db.queryinsertreturnID("insert into lo_hang (ten_lo_hang, so_tien, tllohang, date) values ('TP-CT', 120000, 2, @datetime1)", {}, {New Date(2026, 3, 17, 20, 0, 0)}))
+        Using f As New frmchitiet
+            f.cbb_chon.SelectedIndex = 0
+            f.txtvalue.Text = "TP-CT"
+            f.Show()
+            f.cbbthuephong2.SelectedIndex = 2
+            f.btn_xem.PerformClick()
+            f.btn_xem.PerformClick()
+            Assert.Equal(4, f.dgv.Columns.Count)
+            ' The pay click reads the batch id from cell 1 and the amount from cell 3.
+            Assert.Equal(id, CInt(f.dgv.Rows(0).Cells(1).Value))
+            Assert.Equal(120000.0, CDbl(f.dgv.Rows(0).Cells(3).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Room_prices_set_by_code_are_not_scaled_like_typed_ones()
+        ' A booking in the window, so the form loads it as it opens.
+        db.runquery("insert into dat_phong (ma_dat_phong, tendoan, batdau, ketthuc, time) values (8201, 'Doan X', @datetime1, @datetime2, @datetime1)", frmMAIN.ngaygio.AddDays(-1), frmMAIN.ngaygio.AddDays(1))
+        ' Not disposed: under Mono, disposing the form clears the booking grid's selection, whose
+        ' handler then reloads a booking from grids already torn down.
+        Dim f As New frmxepphong
+        f.Show()
+        f.txttimkiem.Focus()
+        Dim r = f.dgvphong.Rows.Add(Nothing, Nothing, False, "", Nothing, 0, 0, "", "", 0, 0)
+        ' As the auto-assign fills in the room type's prices while the grid has no focus.
+        f.dgvphong.Rows(r).Cells(5).Value = 350500
+        f.dgvphong.Rows(r).Cells(6).Value = 350500
+        Assert.Equal(350500, CInt(f.dgvphong.Rows(r).Cells(5).Value))
+        Assert.Equal(350500, CInt(f.dgvphong.Rows(r).Cells(6).Value))
+        f.Hide()
+    End Sub
 End Class
