@@ -13,7 +13,11 @@ DBPORT="${MELVITRO_DB_PORT:-3306}"
 SCHEMA="$ROOT/002_MELVITRO/src/sql/schema.sql"
 BIN="$ROOT/002_MELVITRO/src/bin/Debug/net48"
 
-# 1. MariaDB on 127.0.0.1 (root through the unix socket).
+# 1. MariaDB on 127.0.0.1 (root through the unix socket). The queries name tables in mixed case
+#    (as on Windows), so table names are case-insensitive; this takes effect when the server starts.
+if [ -d /etc/mysql/mariadb.conf.d ] && [ ! -f /etc/mysql/mariadb.conf.d/99-melvitro.cnf ]; then
+  printf '[mysqld]\nlower_case_table_names = 1\nsql_mode = NO_ENGINE_SUBSTITUTION\nbind-address = 127.0.0.1\n' > /etc/mysql/mariadb.conf.d/99-melvitro.cnf
+fi
 if ! mysqladmin ping >/dev/null 2>&1; then
   service mariadb start >/dev/null 2>&1 || service mysql start >/dev/null 2>&1 || \
     (mysqld_safe --bind-address=127.0.0.1 --port="$DBPORT" >/dev/null 2>&1 &)

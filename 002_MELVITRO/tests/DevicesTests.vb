@@ -10,6 +10,7 @@ Imports System.Windows.Forms
 ''' </summary>
 <Collection("program")>
 Public Class DevicesTests
+    Implements IClassFixture(Of ProgramFixture)
     ' Lock code of the test rooms: building 01, floor 02, room 015, lock number 1.
     Private Const makhoa As String = "0102015;1"
 

@@ -9,6 +9,7 @@ Imports System.Windows.Forms
 ''' </summary>
 <Collection("program")>
 Public Class FormsTests
+    Implements IClassFixture(Of ProgramFixture)
 
     ' The administrator signed in, as after the login form (the forms log asset.taikhoan).
     Private Shared Sub dangnhap()

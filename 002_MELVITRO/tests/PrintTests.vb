@@ -10,6 +10,7 @@ Imports MELVITRO
 ''' </summary>
 <Collection("program")>
 Public Class PrintTests
+    Implements IClassFixture(Of ProgramFixture)
     Private Shared ReadOnly Placeholder As New Regex("\$[a-zA-Z]")
 
     Private Shared Function Printed(template As String) As String

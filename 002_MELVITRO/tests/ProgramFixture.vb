@@ -40,7 +40,7 @@ Public Class ProgramFixture
     End Sub
 End Class
 
-<CollectionDefinition("program")>
+' Each test class takes the fixture anew (a fresh database); the classes of the collection run one at a time.
+<CollectionDefinition("program", DisableParallelization:=True)>
 Public Class ProgramCollection
-    Implements ICollectionFixture(Of ProgramFixture)
 End Class

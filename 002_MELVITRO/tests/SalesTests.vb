@@ -10,6 +10,7 @@ Imports MELVITRO
 ''' </summary>
 <Collection("program")>
 Public Class SalesTests
+    Implements IClassFixture(Of ProgramFixture)
     ' Codes of this file's rows (warehouse, kind, items, table type, tables).
     Const KHO As Integer = 71, THELOAI As Integer = 71, CAPHE As Integer = 7101, SINHTO As Integer = 7102
     Const LOAIBAN As Integer = 71, BAN1 As Integer = 71, BAN2 As Integer = 72, BAN3 As Integer = 73

@@ -8,6 +8,7 @@ Imports MELVITRO
 ''' </summary>
 <Collection("program")>
 Public Class SlipsTests
+    Implements IClassFixture(Of ProgramFixture)
 
     ''' <summary>The screens read the signed-in account, as the login leaves it.</summary>
     Public Sub New()

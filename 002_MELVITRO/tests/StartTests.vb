@@ -1,6 +1,7 @@
 ''' <summary>The start: settings read from the default rows, and the login check.</summary>
 <Collection("program")>
 Public Class StartTests
+    Implements IClassFixture(Of ProgramFixture)
     <Fact>
     Public Sub Default_rows_give_the_settings_the_start_reads()
         Assert.Equal(1, MELVITRO.db.DBtype)
