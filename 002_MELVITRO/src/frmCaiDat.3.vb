@@ -42,7 +42,7 @@ Partial Public Class frmCaiDat
             db.runquery("ALTER TABLE ngonngudich DROP PRIMARY KEY")
             db.runquery("ALTER TABLE nguoi_dung DROP PRIMARY KEY")
             db.runquery("ALTER TABLE nhat_ky_thu_tien DROP PRIMARY KEY")
-            db.runquery("ALTER TABLE nhat_ky DROP PRIMARY KEY")
+            db.runquery("ALTER TABLE nhatky DROP PRIMARY KEY")
             db.runquery("ALTER TABLE nhom_khach DROP PRIMARY KEY")
             db.runquery("ALTER TABLE nhomnguoidung DROP PRIMARY KEY")
             db.runquery("ALTER TABLE phong DROP PRIMARY KEY")
