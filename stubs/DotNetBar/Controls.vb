@@ -109,13 +109,42 @@ Namespace DotNetBar.Controls
             End Get
         End Property
 
+        ''' <summary>The inner panel takes the inside at once, also while the layout is suspended (the designer
+        ''' adds the children before it sizes the GroupPanel): the anchors of the children count from its
+        ''' real size, so a Right-anchored child stays where the designer put it.</summary>
+        Private Sub SyncContent()
+            If _content IsNot Nothing Then _content.Bounds = DisplayRectangle
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            SyncContent()
+            MyBase.OnSizeChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnPaddingChanged(e As EventArgs)
+            SyncContent()
+            MyBase.OnPaddingChanged(e)
+        End Sub
+
+        ''' <summary>Scrolling is done by the inner panel, which holds the children.</summary>
+        Public Overrides Property AutoScroll As Boolean
+            Get
+                Return _content IsNot Nothing AndAlso _content.AutoScroll
+            End Get
+            Set(value As Boolean)
+                If _content IsNot Nothing Then _content.AutoScroll = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnTextChanged(e As EventArgs)
+            SyncContent()
             MyBase.OnTextChanged(e)
             PerformLayout()
             Invalidate()
         End Sub
 
         Protected Overrides Sub OnFontChanged(e As EventArgs)
+            SyncContent()
             MyBase.OnFontChanged(e)
             PerformLayout()
         End Sub
