@@ -390,12 +390,50 @@ Namespace DotNetBar
                     Dim f As Font = If(sel, SelectedTabFont, TabFont)
                     TextRenderer.DrawText(g, If(kv.Key.Text, ""), f, r, If(kv.Key.Enabled, SystemColors.ControlText, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
                 Next
+                If MenuBoxShown() Then
+                    Dim mb As Rectangle = MenuBoxRect()
+                    g.FillRectangle(SystemBrushes.ControlLight, mb)
+                    g.DrawRectangle(line, mb)
+                    TextRenderer.DrawText(g, ChrW(&H25BC), Font, mb, SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
+                End If
             End Using
+        End Sub
+
+        ''' <summary>The menu box at the end of a single-line strip whose tabs run past its width: it lists
+        ''' every visible tab, and picking one selects it.</summary>
+        Private Function MenuBoxShown() As Boolean
+            If _layoutType = eSuperTabLayoutType.MultiLine Then Return False
+            For Each r As Rectangle In _rects.Values
+                If r.Right > Width - 2 Then Return True
+            Next
+            Return False
+        End Function
+
+        Private Function MenuBoxRect() As Rectangle
+            Return New Rectangle(Width - 20, 2, 18, Math.Max(10, Height - 5))
+        End Function
+
+        Private Sub ShowTabMenu()
+            Dim m As New ContextMenuStrip()
+            For Each it As BaseItem In _tabs
+                Dim t As SuperTabItem = TryCast(it, SuperTabItem)
+                If t Is Nothing OrElse Not t.Visible Then Continue For
+                Dim mi As New ToolStripMenuItem(If(t.Text, ""))
+                mi.Checked = t Is _selected
+                mi.Enabled = t.Enabled
+                AddHandler mi.Click, Sub(s, e) SelectTab(t, True)
+                m.Items.Add(mi)
+            Next
+            m.Show(Me, New Point(Width - m.PreferredSize.Width, Height))
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             MyBase.OnMouseDown(e)
             If e.Button <> MouseButtons.Left Then Return
+            If MenuBoxShown() AndAlso MenuBoxRect().Contains(e.Location) Then
+                ShowTabMenu()
+                Return
+            End If
             For Each kv As KeyValuePair(Of SuperTabItem, Rectangle) In _rects
                 If kv.Value.Contains(e.Location) AndAlso kv.Key.Enabled Then
                     SelectTab(kv.Key, True)
