@@ -25,8 +25,6 @@ Public Class frmphan_quyen
             pq = dt.Rows(0)(0).ToString
             manhom = strtoint(dt.Rows(0)(1).ToString)
         End If
-        ' The technician account (ktvoxu) has every right and keeps its marker, so it is not saved here.
-        btnluu.Enabled = (pq <> "ktvoxu")
         cktheonhom.Checked = (pq = "")
         If pq = "" And nhomnguoidung.kiemtra(manhom) Then
             pq = New nhomnguoidung(manhom).phanquyen
