@@ -1,0 +1,164 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MELVITRO
+
+''' <summary>
+''' Reports, settings and rights: the revenue report and the income/expense summary over stays and
+''' invoices written through the program's classes, the debt report, a setting saved by frmCaiDat and
+''' read again at start, a right taken away in frmphan_quyen and read by phanquyen2 at the next login.
+''' The forms are opened without a modal loop (Show) and driven through their own buttons; the notice
+''' that a save ends with (frmthongbao) closes itself after a second.
+''' Every row of this file lies in March 2031 and uses rooms 8101.., so other files' rows stay out.
+''' </summary>
+<Collection("program")>
+Public Class ReportsTests
+    Const LOAI As Integer = 81, P1 As Integer = 8101, P2 As Integer = 8102
+    Shared ReadOnly NGAY As New DateTime(2031, 3, 10, 0, 0, 0)
+    Private Shared dachuanbi As Boolean = False
+
+    Public Sub New()
+        If dachuanbi Then Return
+        asset.taikhoan = New nguoidung("admin")
+        asset.nhomtaikhoan = New nhomnguoidung(asset.taikhoan.manhomnguoidung)
+        Call New loaiphong(LOAI, 0, "Phòng báo cáo", "").Insert()
+        Call New phong(P1, LOAI, 0, 0, 0, "", 0, 0, "R8101", NGAY, "", "").Insert()
+        Call New phong(P2, LOAI, 0, 0, 0, "", 0, 0, "R8102", NGAY, "", "").Insert()
+        ' Two stays checked out on the 10th (the second leaves a debt of 100 000), one on the 12th.
+        TraPhong("BC1", P1, NGAY.AddHours(8), NGAY.AddHours(11), "BCHD1", 500000, 500000, 0)
+        TraPhong("BC2", P2, NGAY.AddHours(9), NGAY.AddHours(15), "BCHD2", 300000, 200000, 100000)
+        TraPhong("BC3", P1, NGAY.AddDays(2).AddHours(8), NGAY.AddDays(2).AddHours(10), "BCHD3", 400000, 400000, 0)
+        ' On the 11th: an expense, an outside income, and goods bought with 400 000 still owed.
+        db.runquery("insert into chi_phi (nv, chiphi, noi_dung, tt, malohang, maloaichiphi, manhacungcap, conno, mathuephong, thungoai, date) values ('admin', 150000, 'Mua nước', 0, 0, 0, 0, 0, '', 0, @datetime)", NGAY.AddDays(1).AddHours(9))
+        db.runquery("insert into chi_phi (nv, chiphi, noi_dung, tt, malohang, maloaichiphi, manhacungcap, conno, mathuephong, thungoai, date) values ('admin', 0, 'Thu ngoài', 0, 0, 0, 0, 0, '', 80000, @datetime)", NGAY.AddDays(1).AddHours(10))
+        Call New lohang(0, "", 0, 1000000, "Nhập hàng", NGAY.AddDays(1).AddHours(11), "admin", 400000, 0, 1, 0).Insert()
+        dachuanbi = True
+    End Sub
+
+    ''' <summary>A stay and its checkout invoice, as the checkout writes them (thue_phong kq 1, invoice tlhd 1).</summary>
+    Private Shared Sub TraPhong(mathue As String, maphong As Integer, vao As DateTime, ra As DateTime, sohd As String, tong As Integer, thu As Integer, no As Integer)
+        Call New thuephong(mathue, "", "", 0, 0, maphong, 3, no, 0, 0, 0, 0, vao, ra, 0, 0, "", 0, 1, "", 1, 0, 0, 0, vao, 0, 0, "").Insert()
+        Call New hoadontraphong(sohd, mathue, "", "admin", "VNĐ", "", thu, tong, 0, 0, tong, no, 0, 0, thu, 0, 0, ra, False, 1).Insert()
+    End Sub
+
+    Private Shared Function Goi(f As Object, ten As String, ParamArray thamso() As Object) As Object
+        Return f.GetType().GetMethod(ten, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, thamso)
+    End Function
+
+    Private Shared Function Bam(f As Object, ten As String) As Object
+        Return Goi(f, ten, Nothing, EventArgs.Empty)
+    End Function
+
+    <Fact>
+    Public Sub Revenue_report_lists_the_invoices_of_a_period_with_their_total()
+        Dim f As New frmbaocao_doanhthu
+        f.Show()
+        Try
+            f.dtp1.Value = NGAY
+            f.dtp2.Value = NGAY.AddDays(1)
+            Bam(f, "btn_xem_Click")
+            Dim so As New List(Of String)
+            For Each r As DataGridViewRow In f.dgv.Rows
+                so.Add(r.Cells("Số hóa đơn").Value.ToString)
+            Next
+            so.Sort()
+            Assert.Equal({"BCHD1", "BCHD2"}, so.ToArray)
+            Assert.Equal(700000.0, CDbl(f.txt_tong_tien.Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Debt_report_lists_the_stays_still_owing_with_their_totals()
+        Dim f As New frmbaocaocongno
+        f.Show()
+        Try
+            f.cbbloai.SelectedIndex = 0
+            f.dtp1.Value = NGAY
+            f.dtp2.Value = NGAY.AddDays(3)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal(1, f.dgv.Rows.Count)
+            Assert.Equal("BC2", f.dgv.Rows(0).Cells("Mã thuê phòng").Value.ToString)
+            Assert.Equal(300000.0, CDbl(f.txttongtien.Value))
+            Assert.Equal(100000.0, CDbl(f.txtconno.Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Income_and_expense_summary_by_day_and_for_the_period()
+        Dim theongay = frmbaocaothuchitonghop.bcthangtheongay(NGAY, NGAY.AddDays(3))
+        Assert.Equal(3, theongay.Rows.Count)
+        Assert.Equal(2.0, theongay.Rows(0)("Số hóa đơn"))
+        Assert.Equal(700000.0, theongay.Rows(0)("Thu thực"))
+        Assert.Equal(100000.0, theongay.Rows(0)("Nợ"))
+        Assert.Equal(150000.0, theongay.Rows(1)("Chi phí"))
+        Assert.Equal(80000.0, theongay.Rows(1)("Tổng thu"))
+        Assert.Equal(-70000.0, theongay.Rows(1)("Chênh lệch"))
+        Assert.Equal(400000.0, theongay.Rows(1)("Nợ nhà cung cấp"))
+        Assert.Equal(1.0, theongay.Rows(2)("Số hóa đơn"))
+
+        Dim tong = frmbaocaothuchitonghop.bctonghopngay(NGAY, NGAY.AddDays(3))
+        Dim khoan As Func(Of String, Double) = Function(ten) CDbl(tong.Select("[Khoản mục] = '" & ten & "'")(0)(1))
+        Assert.Equal(3.0, khoan("Số hóa đơn"))
+        Assert.Equal(1100000.0, khoan("Thu thực"))
+        Assert.Equal(1030000.0, khoan("Chênh lệch"))
+        Assert.Equal(1100000.0, khoan("Thu thực - VNĐ"))
+    End Sub
+
+    <Fact>
+    Public Sub Setting_saved_in_frmCaiDat_is_read_again_at_start()
+        Dim truoc As Boolean = setting.nhatkykhach
+        Try
+            Dim f As New frmCaiDat
+            f.Show()
+            f.ckbnhatkykhach.Checked = Not truoc
+            Bam(f, "btnluu_Click")
+            setting.nhatkykhach = truoc
+            setting.laythongtinnhanghi()
+            Assert.Equal(Not truoc, setting.nhatkykhach)
+        Finally
+            db.runquery("update setting set dk = @str where id = 16", If(truoc, "1", "0"))
+            setting.laythongtinnhanghi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Right_taken_away_in_frmphan_quyen_is_off_after_the_next_login()
+        Dim nhom As Integer = asset.taikhoan.manhomnguoidung
+        Call New nguoidung("bcnv", Raltavik.mahoa.md5("1"), "Nhân viên báo cáo", "", NGAY, 0, nhom).Insert()
+        Dim admin = asset.taikhoan
+        Try
+            Dim f As New frmphan_quyen
+            f.Show()
+            f.cbbchon.SelectedValue = "bcnv"
+            Assert.True(f.cktheonhom.Checked)
+            f.cktheonhom.Checked = False
+            f.clbquyen.SetItemChecked(10, False)
+            Bam(f, "btnluu_Click")
+            f.Close()
+
+            ' The next login reads the account again.
+            asset.taikhoan = New nguoidung("bcnv")
+            asset.nhomtaikhoan = New nhomnguoidung(asset.taikhoan.manhomnguoidung)
+            Assert.False(phanquyen2(10))
+            Assert.True(phanquyen2(9))
+
+            ' Ticked back to the group's rights, the account follows the group again.
+            f = New frmphan_quyen
+            f.Show()
+            f.cbbchon.SelectedValue = "bcnv"
+            Assert.False(f.clbquyen.GetItemChecked(10))
+            f.cktheonhom.Checked = True
+            Bam(f, "btnluu_Click")
+            f.Close()
+            asset.taikhoan = New nguoidung("bcnv")
+            Assert.Equal("", asset.taikhoan.phanquyen)
+            Assert.True(phanquyen2(10))
+        Finally
+            asset.taikhoan = admin
+            asset.nhomtaikhoan = New nhomnguoidung(admin.manhomnguoidung)
+        End Try
+    End Sub
+End Class
