@@ -12,6 +12,7 @@ Imports MELVITRO
 ''' </summary>
 <Collection("program")>
 Public Class ReportsTests
+    Implements IClassFixture(Of ProgramFixture)
     Const LOAI As Integer = 81, P1 As Integer = 8101, P2 As Integer = 8102
     Shared ReadOnly NGAY As New DateTime(2031, 3, 10, 0, 0, 0)
     Private Shared dachuanbi As Boolean = False
