@@ -144,8 +144,8 @@ CREATE TABLE IF NOT EXISTS `hinhthucnghi` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS `hinhthucthanhtoan` (
-  `tygia` DOUBLE NULL DEFAULT 0,
   `mangoaite` VARCHAR(255) NOT NULL DEFAULT '',
+  `tygia` DOUBLE NULL DEFAULT 0,
   `loaitien` INT NULL DEFAULT 0,
   PRIMARY KEY (`mangoaite`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
