@@ -165,11 +165,6 @@ Partial Public Class frmkhach
     End Function
 
     Private Sub btnedt_Click(sender As Object, e As EventArgs) Handles btnedt.Click
-        If txttenkh.Text.Trim = "" Then
-            thongbao("Vui lòng nhập tên khách")
-            txttenkh.Focus()
-            Exit Sub
-        End If
         Dim kh As khach = khachtunhap(0)
         kh.Insert()
         txtmakhach.Value = kh.makhach
