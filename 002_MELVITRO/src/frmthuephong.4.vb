@@ -707,8 +707,8 @@ Partial Public Class frmthuephong
             dgvkhach.Rows(e.RowIndex).Cells(3).Value = ""
             dgvkhach.Rows(e.RowIndex).Cells(4).Value = ""
         End If
-        ' Any edit outside column 5 flags the row for luukhach (column 7 is the flag itself).
-        If e.ColumnIndex <> 5 And e.ColumnIndex <> 7 And e.RowIndex >= 0 Then
+        ' Any edit outside column 5 flags the row for luukhach.
+        If e.ColumnIndex <> 5 And e.RowIndex >= 0 Then
             dgvkhach.Rows(e.RowIndex).Cells(7).Value = 1
         End If
     End Sub

@@ -15,6 +15,29 @@ Namespace DotNetBar.Controls
         Public Property SelectAllSignVisible As Boolean = True
         Public Property HighlightSelectedColumnHeaders As Boolean = True
         Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+
+        ''' <summary>Cells whose CellValueChanged is being handled, with the value it was raised for.</summary>
+        Private ReadOnly _dangxuly As New List(Of Tuple(Of Integer, Integer, Object))
+
+        ''' <summary>
+        ''' A handler that writes the same value back into the cell it is handling raises no second
+        ''' CellValueChanged, as in the .NET grid, which raises the event only for a changed value
+        ''' (Mono's raises it on every write, so such a handler would call itself without end).
+        ''' </summary>
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            Dim giatri As Object = Nothing
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso e.RowIndex < Rows.Count AndAlso e.ColumnIndex < Columns.Count Then giatri = Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            For Each t In _dangxuly
+                If t.Item1 = e.RowIndex AndAlso t.Item2 = e.ColumnIndex AndAlso Object.Equals(t.Item3, giatri) Then Return
+            Next
+            Dim muc = Tuple.Create(e.RowIndex, e.ColumnIndex, giatri)
+            _dangxuly.Add(muc)
+            Try
+                MyBase.OnCellValueChanged(e)
+            Finally
+                _dangxuly.Remove(muc)
+            End Try
+        End Sub
     End Class
 
     ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>
