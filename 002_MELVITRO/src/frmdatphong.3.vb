@@ -242,7 +242,7 @@ Partial Public Class frmdatphong
             phong.mathuephong = thuephong.mathuephong
             phong.Update()
             nhatky.Insert(asset.taikhoan.taikhoan, "Khách thuê " & phong.tenphong, frmMAIN.ngaygio, phong.maphong, phong.mathuephong, phong.trangthai)
-            frmMAIN.update_item(maphong)
+            frmMAIN.update_item(CInt(maphong))
         Else
             tb.Text = dich("Thuê phòng thất bại vì không thể kết nối đến phần cứng. Thử lại")
             tb.Show()

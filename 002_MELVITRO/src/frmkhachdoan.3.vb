@@ -173,7 +173,7 @@ Partial Public Class frmkhachdoan
                 ' The main screen is refreshed for every row, including rows that were skipped or
                 ' left unchanged.
                 frmMAIN.update_item_datphong(dgvphong.Rows(i).Cells(0).Value)
-                frmMAIN.update_item(dgvphong.Rows(i).Cells(0).Value)
+                frmMAIN.update_item(CInt(dgvphong.Rows(i).Cells(0).Value))
             Next
             thongbao("Lưu dữ liệu thành công !")
             Me.Close()

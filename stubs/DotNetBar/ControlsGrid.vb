@@ -16,6 +16,58 @@ Namespace DotNetBar.Controls
         Public Property HighlightSelectedColumnHeaders As Boolean = True
         Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
 
+        ''' <summary>The rows, whose Add(values) fills the new row before it joins the grid.</summary>
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New DataGridViewXRowCollection(Me)
+        End Function
+
+        ''' <summary>
+        ''' The bound list. Mono takes the old columns away one at a time while the old rows are still there,
+        ''' sizing the columns left from those rows after each (and so raising CellFormatting for rows whose
+        ''' columns are half gone); the .NET grid drops the rows first. The sizing waits until the new
+        ''' columns are in.
+        ''' </summary>
+        <DefaultValue(CType(Nothing, String)), AttributeProvider(GetType(IListSource))>
+        Public Shadows Property DataSource As Object
+            Get
+                Return MyBase.DataSource
+            End Get
+            Set(value As Object)
+                Dim cu = AutoSizeColumnsMode
+                If cu <> DataGridViewAutoSizeColumnsMode.None AndAlso cu <> DataGridViewAutoSizeColumnsMode.Fill Then AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+                Try
+                    MyBase.DataSource = value
+                Finally
+                    AutoSizeColumnsMode = cu
+                End Try
+            End Set
+        End Property
+
+        Private _hoan As Boolean
+        Private _cho As Boolean
+
+        ''' <summary>Set while Rows.Add(values) runs: SelectionChanged is kept back and raised once when it ends.</summary>
+        Friend Property HoanSelectionChanged As Boolean
+            Get
+                Return _hoan
+            End Get
+            Set(value As Boolean)
+                _hoan = value
+                If Not value AndAlso _cho Then
+                    _cho = False
+                    OnSelectionChanged(EventArgs.Empty)
+                End If
+            End Set
+        End Property
+
+        Protected Overrides Sub OnSelectionChanged(e As EventArgs)
+            If _hoan Then
+                _cho = True
+                Return
+            End If
+            MyBase.OnSelectionChanged(e)
+        End Sub
+
         ''' <summary>Cells whose CellValueChanged is being handled, with the value it was raised for.</summary>
         Private ReadOnly _dangxuly As New List(Of Tuple(Of Integer, Integer, Object))
 
@@ -38,6 +90,31 @@ Namespace DotNetBar.Controls
                 _dangxuly.Remove(muc)
             End Try
         End Sub
+    End Class
+
+    ''' <summary>
+    ''' Rows of DataGridViewX. While Add(values) runs, SelectionChanged waits until the new row holds its
+    ''' values, as in the .NET grid, which fills the row before adding it (Mono's adds the empty row, makes
+    ''' it current, raises SelectionChanged and fills it afterwards).
+    ''' </summary>
+    Public Class DataGridViewXRowCollection
+        Inherits DataGridViewRowCollection
+
+        Private ReadOnly _grid As DataGridViewX
+
+        Public Sub New(grid As DataGridViewX)
+            MyBase.New(grid)
+            _grid = grid
+        End Sub
+
+        Public Overrides Function Add(ParamArray values() As Object) As Integer
+            _grid.HoanSelectionChanged = True
+            Try
+                Return MyBase.Add(values)
+            Finally
+                _grid.HoanSelectionChanged = False
+            End Try
+        End Function
     End Class
 
     ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>
@@ -379,6 +456,77 @@ Namespace DotNetBar.Controls
         Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
     End Class
 
+    ''' <summary>Cell of DataGridViewCheckBoxXColumn. Ticked for True, the column's CheckValueChecked or a
+    ''' number other than 0 (1, -1, "1"), as the .NET cell shows them (Mono's ticks only a Boolean value); a
+    ''' click turns the shown tick over, and the new tick is stored in the cell's own type (1/0 for a number).</summary>
+    Public Class DataGridViewCheckBoxXCell
+        Inherits DataGridViewCheckBoxCell
+
+        Private Function Danhdau(value As Object) As Boolean
+            If value Is Nothing OrElse IsDBNull(value) Then Return False
+            If TrueValue IsNot Nothing AndAlso String.Equals(Convert.ToString(value), Convert.ToString(TrueValue), StringComparison.OrdinalIgnoreCase) Then Return True
+            If FalseValue IsNot Nothing AndAlso String.Equals(Convert.ToString(value), Convert.ToString(FalseValue), StringComparison.OrdinalIgnoreCase) Then Return False
+            If TypeOf value Is Boolean Then Return CBool(value)
+            If TypeOf value Is CheckState Then Return CType(value, CheckState) = CheckState.Checked
+            Dim d As Double
+            If Double.TryParse(Convert.ToString(value, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d) Then Return d <> 0
+            Dim b As Boolean
+            Return Boolean.TryParse(Convert.ToString(value), b) AndAlso b
+        End Function
+
+        ''' <summary>The tick shown: the edited one while the cell is being changed, else the value's.</summary>
+        Private Function Dangchon(rowIndex As Integer) As Boolean
+            If EditingCellValueChanged Then Return CBool(EditingCellFormattedValue)
+            Return Danhdau(GetValue(rowIndex))
+        End Function
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            If ThreeState Then Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            Return Danhdau(value)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle,
+                                                      formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            If ThreeState OrElse Not TypeOf formattedValue Is Boolean Then Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            Dim b = CBool(formattedValue)
+            If b AndAlso TrueValue IsNot Nothing Then Return TrueValue
+            If Not b AndAlso FalseValue IsNot Nothing Then Return FalseValue
+            Dim cu = If(RowIndex >= 0, GetValue(RowIndex), Nothing)
+            Dim t = If(cu IsNot Nothing AndAlso Not IsDBNull(cu), cu.GetType(), ValueType)
+            If t Is Nothing OrElse t Is GetType(Object) OrElse t Is GetType(Boolean) Then Return b
+            If t Is GetType(String) Then Return If(b, "1", "0")
+            Return Convert.ChangeType(If(b, 1, 0), t, CultureInfo.InvariantCulture)
+        End Function
+
+        Protected Overrides Sub OnContentClick(e As DataGridViewCellEventArgs)
+            If Me.ReadOnly OrElse ThreeState Then
+                MyBase.OnContentClick(e)
+                Return
+            End If
+            If Not IsInEditMode Then DataGridView.BeginEdit(False)
+            Dim chon = Not Dangchon(e.RowIndex)
+            EditingCellFormattedValue = chon
+            EditingCellValueChanged = True
+            DataGridView.InvalidateCell(Me)
+        End Sub
+
+        Protected Overrides Sub Paint(graphics As Graphics, clipBounds As Rectangle, cellBounds As Rectangle, rowIndex As Integer,
+                                      elementState As DataGridViewElementStates, value As Object, formattedValue As Object,
+                                      errorText As String, cellStyle As DataGridViewCellStyle,
+                                      advancedBorderStyle As DataGridViewAdvancedBorderStyle, paintParts As DataGridViewPaintParts)
+            If ThreeState Then
+                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+                Return
+            End If
+            MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
+            If (paintParts And DataGridViewPaintParts.ContentForeground) = 0 Then Return
+            Dim p As New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2)
+            CheckBoxRenderer.DrawCheckBox(graphics, p, If(Dangchon(rowIndex), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+        End Sub
+    End Class
+
     ''' <summary>A column of check boxes; a click raises the grid's CellContentClick. CheckValueChecked and
     ''' CheckValueUnchecked, when not the Boolean values, are the values the cells hold.</summary>
     Public Class DataGridViewCheckBoxXColumn
@@ -389,6 +537,7 @@ Namespace DotNetBar.Controls
 
         Public Sub New()
             MyBase.New()
+            CellTemplate = New DataGridViewCheckBoxXCell()
         End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
@@ -426,12 +575,55 @@ Namespace DotNetBar.Controls
         End Property
     End Class
 
+    ''' <summary>Cell of DataGridViewComboBoxExColumn. Shows the DisplayMember of the item whose ValueMember is
+    ''' the cell's value, and stores the ValueMember of the item picked, as the .NET cell does (Mono's shows and
+    ''' stores the text itself).</summary>
+    Public Class DataGridViewComboBoxExCell
+        Inherits DataGridViewComboBoxCell
+
+        Private Function Danhsach() As IList
+            If DataSource Is Nothing OrElse String.IsNullOrEmpty(ValueMember) Then Return Nothing
+            If TypeOf DataSource Is IListSource Then Return CType(DataSource, IListSource).GetList()
+            Return TryCast(DataSource, IList)
+        End Function
+
+        Private Shared Function Truong(item As Object, ten As String) As Object
+            If String.IsNullOrEmpty(ten) Then Return item
+            Dim pd = TypeDescriptor.GetProperties(item).Find(ten, True)
+            Return If(pd Is Nothing, Nothing, pd.GetValue(item))
+        End Function
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            Dim ds = Danhsach()
+            If ds IsNot Nothing AndAlso value IsNot Nothing AndAlso Not IsDBNull(value) Then
+                For Each item In ds
+                    If String.Equals(Convert.ToString(Truong(item, ValueMember)), Convert.ToString(value)) Then Return Convert.ToString(Truong(item, DisplayMember))
+                Next
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle,
+                                                      formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim ds = Danhsach()
+            If ds IsNot Nothing Then
+                For Each item In ds
+                    If String.Equals(Convert.ToString(Truong(item, DisplayMember)), Convert.ToString(formattedValue)) Then Return Truong(item, ValueMember)
+                Next
+            End If
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+    End Class
+
     ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
     Public Class DataGridViewComboBoxExColumn
         Inherits DataGridViewComboBoxColumn
 
         Public Sub New()
             MyBase.New()
+            CellTemplate = New DataGridViewComboBoxExCell()
         End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
