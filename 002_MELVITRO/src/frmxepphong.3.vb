@@ -216,8 +216,8 @@ Partial Public Class frmxepphong
     End Sub
 
     Private Sub dgvdatphong_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvdatphong.SelectionChanged
-        ' Selection changes do not reload anything until run is true.
-        If run Then
+        ' Selection changes do not reload anything until run is true, nor while no booking is listed.
+        If run And dgvdatphong.CurrentRow IsNot Nothing Then
             loaddatphong()
 
         End If

@@ -60,7 +60,17 @@ Namespace DotNetBar.Controls
             End Set
         End Property
 
+        Private _huy As Boolean
+
+        ''' <summary>Mono's grid clears its selection while it is disposed and raises SelectionChanged; the .NET
+        ''' grid raises nothing then.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            _huy = True
+            MyBase.Dispose(disposing)
+        End Sub
+
         Protected Overrides Sub OnSelectionChanged(e As EventArgs)
+            If _huy Then Return
             If _hoan Then
                 _cho = True
                 Return
