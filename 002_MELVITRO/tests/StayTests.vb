@@ -7,6 +7,7 @@ Imports System.Windows.Forms
 ''' </summary>
 <Collection("program")>
 Public Class StayTests
+    Implements IClassFixture(Of ProgramFixture)
     Private Shared ReadOnly khoa As New Object
     Private Shared dagieo As Boolean = False
 
