@@ -438,7 +438,8 @@ Module Cac_ham_dung_chung
     End Function
 
     Public Function ResizeImage(ByVal fromfile As String, ByVal size As Size) As Image
-        Dim anh As Image = Image.FromFile(Application.StartupPath & "\img\" & fromfile, True)
+        ' Read through File, whose paths MONO_IOMAP maps: GDI+ under Mono opens a path as given.
+        Dim anh As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Application.StartupPath & "\img\" & fromfile)), True)
         Dim newImage As New Bitmap(size.Width, size.Height)
         Using g As Graphics = Graphics.FromImage(newImage)
             g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic

@@ -15,6 +15,28 @@ Namespace DotNetBar.Controls
         Public Property SelectAllSignVisible As Boolean = True
         Public Property HighlightSelectedColumnHeaders As Boolean = True
         Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New RowCollection(Me)
+        End Function
+
+        ''' <summary>Rows.Add(values) fills the new row before it is added, so that the events raised while
+        ''' it is added (SelectionChanged, RowsAdded) see its values, as on .NET (Mono adds the row first
+        ''' and fills it afterwards).</summary>
+        Private Class RowCollection
+            Inherits DataGridViewRowCollection
+
+            Public Sub New(ByVal grid As DataGridView)
+                MyBase.New(grid)
+            End Sub
+
+            Public Overrides Function Add(ByVal ParamArray values() As Object) As Integer
+                If values Is Nothing OrElse DataGridView.DataSource IsNot Nothing OrElse DataGridView.VirtualMode Then Return MyBase.Add(values)
+                Dim row As DataGridViewRow = CType(DataGridView.RowTemplate.Clone(), DataGridViewRow)
+                row.CreateCells(DataGridView, values)
+                Return MyBase.Add(row)
+            End Function
+        End Class
     End Class
 
     ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>

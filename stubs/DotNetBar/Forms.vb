@@ -1,6 +1,7 @@
 ' Stands in for DevComponents DotNetBar: the styled forms (OfficeForm, Office2007Form,
 ' Office2007RibbonForm). They are plain Windows Forms; the corner and caption look settings are
-' kept and have no effect.
+' kept and have no effect. A form that opens maximized takes the screen's working area itself, as
+' the styled forms draw their own frame: on a display with no window manager nobody else maximizes it.
 
 Namespace DotNetBar
 
@@ -13,6 +14,11 @@ Namespace DotNetBar
         Public Property BottomRightCornerSize As Integer
         Public Property RenderFormIcon As Boolean = True
         Public Property RenderFormText As Boolean = True
+
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            If TopLevel AndAlso WindowState = FormWindowState.Maximized Then Bounds = Screen.FromPoint(Location).WorkingArea
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class Office2007Form
@@ -25,6 +31,11 @@ Namespace DotNetBar
         Public Property RenderFormIcon As Boolean = True
         Public Property RenderFormText As Boolean = True
         Public Property EnableGlass As Boolean
+
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            If TopLevel AndAlso WindowState = FormWindowState.Maximized Then Bounds = Screen.FromPoint(Location).WorkingArea
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class Office2007RibbonForm
