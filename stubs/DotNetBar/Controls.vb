@@ -20,6 +20,11 @@ Namespace DotNetBar.Controls
             _content.Dock = DockStyle.Fill
             _content.BackColor = Color.Transparent
             MyBase.Controls.Add(_content)
+            ' The inner panel keeps its layout suspended until the GroupPanel is first laid out at its
+            ' own size, so that anchored controls added before then keep their distances to the
+            ' GroupPanel's edges (Mono measures them against the inner panel's size when they are added).
+            _content.SuspendLayout()
+            _contentSuspended = True
             ' a click on the inside is a click on the GroupPanel
             AddHandler _content.Click, Sub(s, e) OnClick(e)
             AddHandler _content.DoubleClick, Sub(s, e) OnDoubleClick(e)
@@ -68,6 +73,17 @@ Namespace DotNetBar.Controls
         Protected Overrides Function CreateControlsInstance() As Control.ControlCollection
             Return New GroupPanelControls(Me)
         End Function
+
+        Private _contentSuspended As Boolean
+
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            MyBase.OnLayout(levent)
+            If _contentSuspended AndAlso IsHandleCreated Then
+                _contentSuspended = False
+                _content.ResumeLayout(False)
+                _content.PerformLayout()
+            End If
+        End Sub
 
         Public ReadOnly Property Style As New ElementStyle()
         Public ReadOnly Property StyleMouseDown As New ElementStyle()

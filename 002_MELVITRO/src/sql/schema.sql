@@ -144,8 +144,8 @@ CREATE TABLE IF NOT EXISTS `hinhthucnghi` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS `hinhthucthanhtoan` (
-  `tygia` DOUBLE NULL DEFAULT 0,
   `mangoaite` VARCHAR(255) NOT NULL DEFAULT '',
+  `tygia` DOUBLE NULL DEFAULT 0,
   `loaitien` INT NULL DEFAULT 0,
   PRIMARY KEY (`mangoaite`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -934,7 +934,6 @@ INSERT IGNORE INTO `hinhthucnghi` (`hinhthuc`, `noidung`) VALUES
 (4, 'Theo tuần'),
 (5, 'Theo tháng');
 -- Home currency (setting row 64 value1).
-INSERT IGNORE INTO `hinhthucthanhtoan` (`tygia`, `mangoaite`, `loaitien`) VALUES (1, 'VNĐ', 0);
 INSERT IGNORE INTO `mauhoadon` (`kyhieu`, `ngonngu`, `macdinh`) VALUES ('vi', 'Tiếng Việt', 1);
 -- Administrator group: may log in (dangnhap 1) and holds every right (phanquyen digits 0..63 = 1).
 INSERT IGNORE INTO `nhomnguoidung` (`manhomnguoidung`, `tennhom`, `phanquyen`, `dangnhap`) VALUES (1, 'Quản trị', '1111111111111111111111111111111111111111111111111111111111111111', 1);
