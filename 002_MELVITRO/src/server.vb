@@ -5,12 +5,10 @@ Imports System.Text
 
 ''' <summary>
 ''' Reload service between the copies of the program on a LAN. The copy that runs on the machine
-''' at ipsever:port (setting row 93, default 127.0.0.1:1234) listens there; the other copies send it
+''' at setting.ipsever:setting.port (setting row 93, default 127.0.0.1:1234) listens there; the other copies send it
 ''' "reload" when they change a room, and its main window then refreshes its tiles.
 ''' </summary>
 Module server
-    Public ipsever As String = "127.0.0.1"
-    Public port As Integer = 1234
     Private listener As TcpListener
     Private frm As frmMAIN
 
@@ -25,9 +23,9 @@ Module server
 
     Private Function diachi() As IPAddress
         Dim ip As IPAddress = Nothing
-        If IPAddress.TryParse(ipsever.Trim, ip) Then Return ip
+        If IPAddress.TryParse(setting.ipsever.Trim, ip) Then Return ip
         Try
-            For Each a As IPAddress In Dns.GetHostAddresses(ipsever.Trim)
+            For Each a As IPAddress In Dns.GetHostAddresses(setting.ipsever.Trim)
                 If a.AddressFamily = AddressFamily.InterNetwork Then Return a
             Next
         Catch ex As Exception
@@ -45,7 +43,7 @@ Module server
         Dim ip As IPAddress = diachi()
         If ip Is Nothing Then Exit Sub
         Try
-            Dim l As New TcpListener(ip, port)
+            Dim l As New TcpListener(ip, CInt(setting.port))
             l.Start()
             listener = l
         Catch ex As Exception
@@ -82,7 +80,7 @@ Module server
         If dangnghe Then Exit Sub
         Dim ip As IPAddress = diachi()
         If ip Is Nothing Then Exit Sub
-        Dim cong As Integer = port
+        Dim cong As Integer = CInt(setting.port)
         Threading.ThreadPool.QueueUserWorkItem(Sub()
                                                    Try
                                                        Using client As New TcpClient()
