@@ -27,12 +27,19 @@ Module license
     ''' </summary>
     Public khoaphanmem As Boolean = False
 
+    ''' <summary>
+    ''' Length of the trial in days, counted from its start (setting row 20, written on the first
+    ''' run). The code keeps the start date but names no length: 30 days is this build's choice.
+    ''' </summary>
     Public Const songaydungthu As Integer = 30
-    Public Const sophongdungthu As Integer = 1000
+    ''' <summary>
+    ''' The code names no room count for the trial, so the trial does not cap the tiles.
+    ''' </summary>
+    Public Const sophongdungthu As Integer = Integer.MaxValue
 
     ''' <summary>
-    ''' Trial licence: the rooms of the business type in quanlychinh, up to sophongdungthu, valid
-    ''' songaydungthu days from the trial start (setting row 20). No hardware, card lock or online id.
+    ''' Trial licence: the rooms of the business type in quanlychinh, valid songaydungthu days from
+    ''' the trial start (setting row 20). No hardware, card lock or online id.
     ''' </summary>
     Public Function lic_dungthu() As active
         Dim loaiquanly As String = New String("0"c, 10)
