@@ -426,11 +426,39 @@ Namespace DotNetBar.Controls
     End Class
 
     ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
+    ''' <summary>Cell of DataGridViewComboBoxExColumn: a value found in the column's DataSource shows as its
+    ''' DisplayMember text, as on .NET (Mono shows the value itself).</summary>
+    Public Class DataGridViewComboBoxExCell
+        Inherits DataGridViewComboBoxCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            Dim col = TryCast(OwningColumn, DataGridViewComboBoxColumn)
+            If col IsNot Nothing AndAlso col.DataSource IsNot Nothing AndAlso value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso
+               Not String.IsNullOrEmpty(col.ValueMember) AndAlso Not String.IsNullOrEmpty(col.DisplayMember) Then
+                Dim list = TryCast(ListBindingHelper.GetList(col.DataSource), IList)
+                If list IsNot Nothing Then
+                    For Each item In list
+                        Dim props = TypeDescriptor.GetProperties(item)
+                        Dim pv = props.Find(col.ValueMember, True)
+                        Dim pd = props.Find(col.DisplayMember, True)
+                        If pv IsNot Nothing AndAlso pd IsNot Nothing AndAlso Convert.ToString(pv.GetValue(item), CultureInfo.InvariantCulture) = Convert.ToString(value, CultureInfo.InvariantCulture) Then
+                            Return Convert.ToString(pd.GetValue(item))
+                        End If
+                    Next
+                End If
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+    End Class
+
     Public Class DataGridViewComboBoxExColumn
         Inherits DataGridViewComboBoxColumn
 
         Public Sub New()
             MyBase.New()
+            CellTemplate = New DataGridViewComboBoxExCell()
         End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
