@@ -219,9 +219,9 @@ Namespace DotNetBar.Metro
                 Dim p As Point = AlignIn(inner, isz, _item.ImageTextAlignment)
                 g.DrawImage(_item.Image, New Rectangle(p, isz))
             End If
-            ' Body text
+            ' Body text, placed like the image by ImageTextAlignment
             If Not String.IsNullOrEmpty(_item.Text) Then
-                MarkupText.Draw(g, _item.Text, Font, textColor, inner, ContentAlignment.TopLeft)
+                MarkupText.Draw(g, _item.Text, Font, textColor, inner, _item.ImageTextAlignment)
             End If
             ' Title
             If Not String.IsNullOrEmpty(_item.TitleText) Then
