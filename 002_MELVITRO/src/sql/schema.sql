@@ -933,7 +933,6 @@ INSERT IGNORE INTO `hinhthucnghi` (`hinhthuc`, `noidung`) VALUES
 (3, 'Theo ngày'),
 (4, 'Theo tuần'),
 (5, 'Theo tháng');
--- Home currency (setting row 64 value1).
 INSERT IGNORE INTO `mauhoadon` (`kyhieu`, `ngonngu`, `macdinh`) VALUES ('vi', 'Tiếng Việt', 1);
 -- Administrator group: may log in (dangnhap 1) and holds every right (phanquyen digits 0..63 = 1).
 INSERT IGNORE INTO `nhomnguoidung` (`manhomnguoidung`, `tennhom`, `phanquyen`, `dangnhap`) VALUES (1, 'Quản trị', '1111111111111111111111111111111111111111111111111111111111111111', 1);
