@@ -20,9 +20,20 @@ Namespace DotNetBar.Controls
             Return New RowCollection(Me)
         End Function
 
-        ''' <summary>Rows.Add(values) fills the new row before it is added, so that the events raised while
-        ''' it is added (SelectionChanged, RowsAdded) see its values, as on .NET (Mono adds the row first
-        ''' and fills it afterwards).</summary>
+        Private _dangThemDong As Boolean
+        Private _choSelectionChanged As Boolean
+
+        Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
+            If _dangThemDong Then
+                _choSelectionChanged = True
+                Return
+            End If
+            MyBase.OnSelectionChanged(e)
+        End Sub
+
+        ''' <summary>Rows.Add(values): SelectionChanged raised while the row is added is held until its
+        ''' values are in, so that handlers see them as on .NET (Mono adds the row first and fills it
+        ''' afterwards).</summary>
         Private Class RowCollection
             Inherits DataGridViewRowCollection
 
@@ -31,10 +42,18 @@ Namespace DotNetBar.Controls
             End Sub
 
             Public Overrides Function Add(ByVal ParamArray values() As Object) As Integer
-                If values Is Nothing OrElse DataGridView.DataSource IsNot Nothing OrElse DataGridView.VirtualMode Then Return MyBase.Add(values)
-                Dim row As DataGridViewRow = CType(DataGridView.RowTemplate.Clone(), DataGridViewRow)
-                row.CreateCells(DataGridView, values)
-                Return MyBase.Add(row)
+                Dim grid = TryCast(DataGridView, DataGridViewX)
+                If grid Is Nothing OrElse grid._dangThemDong Then Return MyBase.Add(values)
+                grid._dangThemDong = True
+                Try
+                    Return MyBase.Add(values)
+                Finally
+                    grid._dangThemDong = False
+                    If grid._choSelectionChanged Then
+                        grid._choSelectionChanged = False
+                        grid.OnSelectionChanged(EventArgs.Empty)
+                    End If
+                End Try
             End Function
         End Class
     End Class
