@@ -38,6 +38,47 @@ Namespace DotNetBar.Controls
                 _dangxuly.Remove(muc)
             End Try
         End Sub
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New RowCollection(Me)
+        End Function
+
+        Private _dangThemDong As Boolean
+        Private _choSelectionChanged As Boolean
+
+        Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
+            If _dangThemDong Then
+                _choSelectionChanged = True
+                Return
+            End If
+            MyBase.OnSelectionChanged(e)
+        End Sub
+
+        ''' <summary>Rows.Add(values): SelectionChanged raised while the row is added is held until its
+        ''' values are in, so that handlers see them as on .NET (Mono adds the row first and fills it
+        ''' afterwards).</summary>
+        Private Class RowCollection
+            Inherits DataGridViewRowCollection
+
+            Public Sub New(ByVal grid As DataGridView)
+                MyBase.New(grid)
+            End Sub
+
+            Public Overrides Function Add(ByVal ParamArray values() As Object) As Integer
+                Dim grid = TryCast(DataGridView, DataGridViewX)
+                If grid Is Nothing OrElse grid._dangThemDong Then Return MyBase.Add(values)
+                grid._dangThemDong = True
+                Try
+                    Return MyBase.Add(values)
+                Finally
+                    grid._dangThemDong = False
+                    If grid._choSelectionChanged Then
+                        grid._choSelectionChanged = False
+                        grid.OnSelectionChanged(EventArgs.Empty)
+                    End If
+                End Try
+            End Function
+        End Class
     End Class
 
     ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>
@@ -427,11 +468,39 @@ Namespace DotNetBar.Controls
     End Class
 
     ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
+    ''' <summary>Cell of DataGridViewComboBoxExColumn: a value found in the column's DataSource shows as its
+    ''' DisplayMember text, as on .NET (Mono shows the value itself).</summary>
+    Public Class DataGridViewComboBoxExCell
+        Inherits DataGridViewComboBoxCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
+                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
+                                                       context As DataGridViewDataErrorContexts) As Object
+            Dim col = TryCast(OwningColumn, DataGridViewComboBoxColumn)
+            If col IsNot Nothing AndAlso col.DataSource IsNot Nothing AndAlso value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso
+               Not String.IsNullOrEmpty(col.ValueMember) AndAlso Not String.IsNullOrEmpty(col.DisplayMember) Then
+                Dim list = TryCast(ListBindingHelper.GetList(col.DataSource), IList)
+                If list IsNot Nothing Then
+                    For Each item In list
+                        Dim props = TypeDescriptor.GetProperties(item)
+                        Dim pv = props.Find(col.ValueMember, True)
+                        Dim pd = props.Find(col.DisplayMember, True)
+                        If pv IsNot Nothing AndAlso pd IsNot Nothing AndAlso Convert.ToString(pv.GetValue(item), CultureInfo.InvariantCulture) = Convert.ToString(value, CultureInfo.InvariantCulture) Then
+                            Return Convert.ToString(pd.GetValue(item))
+                        End If
+                    Next
+                End If
+            End If
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+    End Class
+
     Public Class DataGridViewComboBoxExColumn
         Inherits DataGridViewComboBoxColumn
 
         Public Sub New()
             MyBase.New()
+            CellTemplate = New DataGridViewComboBoxExCell()
         End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
