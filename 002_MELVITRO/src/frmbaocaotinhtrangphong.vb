@@ -3,12 +3,14 @@ Option Compare Text
 ''' Every room with its status now (phong.trang_thai, named by trangthaiphong) and the stay it holds.
 ''' </summary>
 Public Class frmbaocaotinhtrangphong
-    Private Sub frmbaocaotinhtrangphong_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        btn_xem_Click(sender, e)
-        dich(Me)
+    ''' <summary>
+    ''' The status now: no period, the period controls stay hidden.
+    ''' </summary>
+    Protected Overrides Sub batdau()
+        btn_xem_Click(Me, EventArgs.Empty)
     End Sub
 
-    Private Sub btn_xem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_xem.Click
+    Protected Overrides Sub btn_xem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim dt As DataTable = db.filltb("select phong.ten_phong as [Tên phòng], loai_phong.ten_loai_phong as [Loại phòng], trangthaiphong.noidung as [Tình trạng], phong.thoi_gian as [Từ lúc], thue_phong.hd_thue as [Mã thuê phòng], khach.hoten as [Tên khách], thue_phong.nhan_phong as [Nhận phòng], thue_phong.du_kien_tra as [Dự kiến trả], phong.trang_thai as [Mã tình trạng] from (((( phong left join loai_phong on phong.ma_loai_phong = loai_phong.ma_loai_phong ) left join trangthaiphong on phong.trang_thai = trangthaiphong.trangthai ) left join thue_phong on phong.ma_hd = thue_phong.hd_thue ) left join khach on thue_phong.makhach = khach.makhach ) order by phong.ma_phong asc")
         dgv.DataSource = dt
         ' State 0 is a free room; states 1 and 4 hold a guest (guest out keeps the stay).
@@ -19,23 +21,7 @@ Public Class frmbaocaotinhtrangphong
         choncot(cbbcot, dgv, txttimkiem, True)
     End Sub
 
-    Private Sub btnxuatexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnxuatexcel.Click
-        Dim dt = DirectCast(dgv.DataSource, DataTable)
-        If dt Is Nothing Then Exit Sub
-        exportxls.export("baocaotinhtrangphong.xls", dt, {"Tình trạng phòng", "Thời gian : " & frmMAIN.ngaygio.ToString("HH:mm dd/MM/yy"), setting.tennhanghi, setting.diachinn, setting.sdt}, New Integer() {}, True, True, "")
-    End Sub
-
-    Private Sub txttimkiem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txttimkiem.TextChanged
-        timkiem(cbbcot, dgv, txttimkiem)
-    End Sub
-
-    Private Sub btnthoat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnthoat.Click
-        Me.Close()
-    End Sub
-
-    Private Sub frmbaocaotinhtrangphong_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyValue = System.Windows.Forms.Keys.Escape Then
-            Me.Close()
-        End If
+    Protected Overrides Sub btnxuatexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        xuatexcel("baocaotinhtrangphong.xls", "Tình trạng phòng", New Integer() {}, "Thời gian : " & frmMAIN.ngaygio.ToString("HH:mm dd/MM/yy"))
     End Sub
 End Class
