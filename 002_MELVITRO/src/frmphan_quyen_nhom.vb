@@ -1,24 +1,36 @@
 Option Compare Text
 ''' <summary>
 ''' Rights of a user group: the phanquyen digit string on nhomnguoidung, one tick per right. The
-''' accounts of the group use it while their own string is empty.
+''' accounts of the group use it while their own string is empty. frmphan_quyen shows the same list
+''' for one account (napdanhsach, docquyen and luuquyen overridden).
 ''' </summary>
 Public Class frmphan_quyen_nhom
-    Dim run As Boolean = False
+    Protected run As Boolean = False
 
     Private Sub frmphan_quyen_nhom_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        cbbchon.DataSource = nhomnguoidung.filltb()
-        cbbchon.ValueMember = nhomnguoidung._manhomnguoidung
-        cbbchon.DisplayMember = nhomnguoidung._tennhom
+        napdanhsach()
         run = True
         hienquyen()
         dich(Me)
     End Sub
 
+    Protected Overridable Sub napdanhsach()
+        cbbchon.DataSource = nhomnguoidung.filltb()
+        cbbchon.ValueMember = nhomnguoidung._manhomnguoidung
+        cbbchon.DisplayMember = nhomnguoidung._tennhom
+    End Sub
+
+    ''' <summary>
+    ''' The rights string of the entry picked in cbbchon.
+    ''' </summary>
+    Protected Overridable Function docquyen() As String
+        Return New nhomnguoidung(CInt(cbbchon.SelectedValue)).phanquyen
+    End Function
+
     Private Sub hienquyen()
         If cbbchon.SelectedIndex < 0 Then Exit Sub
         run = False
-        Dim pq As String = New nhomnguoidung(CInt(cbbchon.SelectedValue)).phanquyen
+        Dim pq As String = docquyen()
         For i As Integer = 0 To clbquyen.Items.Count - 1
             clbquyen.SetItemChecked(i, getphanquyen(pq, i))
         Next
@@ -36,14 +48,26 @@ Public Class frmphan_quyen_nhom
         Next
     End Sub
 
-    Private Sub btnluu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnluu.Click
-        If cbbchon.SelectedIndex < 0 Then Exit Sub
-        Dim nhom As New nhomnguoidung(CInt(cbbchon.SelectedValue))
-        nhom.phanquyen = ""
+    ''' <summary>
+    ''' The ticks as a rights string: digit i is 1 when right i is ticked.
+    ''' </summary>
+    Protected Function quyenchon() As String
+        Dim pq As String = ""
         For i As Integer = 0 To clbquyen.Items.Count - 1
-            nhom.phanquyen &= If(clbquyen.GetItemChecked(i), "1", "0")
+            pq &= If(clbquyen.GetItemChecked(i), "1", "0")
         Next
+        Return pq
+    End Function
+
+    Protected Overridable Sub luuquyen()
+        Dim nhom As New nhomnguoidung(CInt(cbbchon.SelectedValue))
+        nhom.phanquyen = quyenchon()
         nhom.Update()
+    End Sub
+
+    Protected Sub btnluu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnluu.Click
+        If cbbchon.SelectedIndex < 0 Then Exit Sub
+        luuquyen()
         thongbao("Lưu thành công")
     End Sub
 
