@@ -87,93 +87,13 @@ Partial Public Class frmbaocao_doanhthu
     Private Sub cbbchonthoigian_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbbchonthoigian.SelectedIndexChanged
         cbbnhanvien.Visible = False
         cbbbatdauca.Visible = False
-        Select Case cbbchonthoigian.SelectedIndex
-            Case 0
-                dtp1.Value = setting.chondate1
-                dtp2.Value = setting.chondate2
-            Case 1
-                Dim mailtime As String = setting.mailngay_chot & (frmMAIN.ngaygio.ToString(" dd/MM/yyyy"))
-                dtp2.Value = DateTime.ParseExact(mailtime, "HH:mm dd/MM/yyyy", Nothing)
-                If dtp2.Value < frmMAIN.ngaygio Then
-                    dtp2.Value = dtp2.Value + New TimeSpan(1, 0, 0, 0)
-                End If
-                dtp1.Value = dtp2.Value - New TimeSpan(1, 0, 0, 0)
-            Case 2
-                Dim mailtime As String = setting.mailngay_chot & (frmMAIN.ngaygio.ToString(" dd/MM/yyyy"))
-                dtp2.Value = DateTime.ParseExact(mailtime, "HH:mm dd/MM/yyyy", Nothing)
-                If dtp2.Value > frmMAIN.ngaygio Then
-                    dtp2.Value = dtp2.Value - New TimeSpan(1, 0, 0, 0)
-                End If
-                dtp1.Value = dtp2.Value - New TimeSpan(1, 0, 0, 0)
-            Case 3
-                dtp1.Value = frmMAIN.ngaygio.Date
-                dtp2.Value = frmMAIN.ngaygio + New TimeSpan(0, 1, 0)
-            Case 4
-                dtp2.Value = frmMAIN.ngaygio
-                dtp1.Value = frmMAIN.ngaygio - New TimeSpan(24, 0, 0)
-            Case 5
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(1, 0, 0, 0)
-                dtp2.Value = frmMAIN.ngaygio.Date
-            Case 6
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(1, 0, 0, 0)
-                dtp2.Value = frmMAIN.ngaygio
-                While dtp1.Value.DayOfWeek <> DayOfWeek.Sunday
-                    dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
-                End While
-            Case 7
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(1, 0, 0, 0)
-                dtp2.Value = frmMAIN.ngaygio
-                While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
-                    dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
-                End While
-            Case 8
-                dtp2.Value = frmMAIN.ngaygio.Date
-                dtp1.Value = dtp2.Value - New TimeSpan(7, 0, 0, 0)
-            Case 9
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
-                While dtp1.Value.DayOfWeek <> DayOfWeek.Sunday
-                    dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
-                End While
-                While dtp2.Value.DayOfWeek <> DayOfWeek.Sunday
-                    dtp2.Value = dtp2.Value + New TimeSpan(1, 0, 0, 0)
-                End While
-            Case 10
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
-                While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
-                    dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
-                End While
-                While dtp2.Value.DayOfWeek <> DayOfWeek.Monday
-                    dtp2.Value = dtp2.Value + New TimeSpan(1, 0, 0, 0)
-                End While
-            Case 11
-                dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
-                While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
-                    dtp1.Value = dtp1.Value - New TimeSpan(1, 0, 0, 0)
-                End While
-                While dtp2.Value.DayOfWeek <> DayOfWeek.Saturday
-                    dtp2.Value = dtp2.Value + New TimeSpan(1, 0, 0, 0)
-                End While
-            Case 12
-                dtp2.Value = frmMAIN.ngaygio.Date
-                dtp1.Value = dtp2.Value - New TimeSpan(14, 0, 0, 0)
-            Case 13
-                dtp2.Value = frmMAIN.ngaygio
-                dtp1.Value = New DateTime(dtp2.Value.Year, dtp2.Value.Month, 1)
-            Case 14
-                dtp2.Value = frmMAIN.ngaygio.Date
-                dtp1.Value = dtp2.Value - New TimeSpan(30, 0, 0, 0)
-            Case 15
-                dtp2.Value = New DateTime(frmMAIN.ngaygio.Year, frmMAIN.ngaygio.Month, 1)
-                dtp1.Value = dtp2.Value - New TimeSpan(1, 0, 0, 0, 0)
-                dtp1.Value = New DateTime(dtp1.Value.Year, dtp1.Value.Month, 1)
-            Case 16
-                ' Shift mode keeps the current range until a shift is picked in cbbbatdauca.
-                cbbnhanvien.Visible = True
-                cbbnhanvien.Text = Nothing
-        End Select
+        If cbbchonthoigian.SelectedIndex = 16 Then
+            ' Shift mode keeps the current range until a shift is picked in cbbbatdauca.
+            cbbnhanvien.Visible = True
+            cbbnhanvien.Text = Nothing
+        Else
+            frmbaocaomau.chonthoigian(cbbchonthoigian.SelectedIndex, dtp1, dtp2)
+        End If
         btn_xem_Click(sender, e)
         setting.chonthoigian_index = cbbchonthoigian.SelectedIndex
         setting.Update_dk(31, cbbchonthoigian.SelectedIndex)

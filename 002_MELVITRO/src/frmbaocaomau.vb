@@ -51,7 +51,24 @@ Public Class frmbaocaomau
     Private Sub cbbchonthoigian_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbbchonthoigian.SelectedIndexChanged
         cbbnhanvien.Visible = False
         cbbbatdauca.Visible = False
-        Select Case cbbchonthoigian.SelectedIndex
+        If cbbchonthoigian.SelectedIndex = 16 Then
+            cbbnhanvien.Visible = True
+            cbbnhanvien.Text = Nothing
+        Else
+            chonthoigian(cbbchonthoigian.SelectedIndex, dtp1, dtp2)
+        End If
+        btn_xem_Click(sender, e)
+        setting.chonthoigian_index = cbbchonthoigian.SelectedIndex
+        setting.Update_dk(31, cbbchonthoigian.SelectedIndex)
+    End Sub
+
+    ''' <summary>
+    ''' Sets dtp1 and dtp2 to the range of period preset chon (0 the saved custom range, 1 and 2 the
+    ''' mail cutoff, 3 to 15 days, weeks and months counted from frmMAIN.ngaygio); other values
+    ''' leave them. frmbaocao_doanhthu uses it too.
+    ''' </summary>
+    Public Shared Sub chonthoigian(ByVal chon As Integer, ByVal dtp1 As DevComponents.Editors.DateTimeAdv.DateTimeInput, ByVal dtp2 As DevComponents.Editors.DateTimeAdv.DateTimeInput)
+        Select Case chon
             Case 0
                 dtp1.Value = setting.chondate1
                 dtp2.Value = setting.chondate2
@@ -73,7 +90,7 @@ Public Class frmbaocaomau
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(1, 0, 0, 0)
                 dtp2.Value = frmMAIN.ngaygio.Date
             Case 6, 7
-                Dim thu As DayOfWeek = If(cbbchonthoigian.SelectedIndex = 6, DayOfWeek.Sunday, DayOfWeek.Monday)
+                Dim thu As DayOfWeek = If(chon = 6, DayOfWeek.Sunday, DayOfWeek.Monday)
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(1, 0, 0, 0)
                 dtp2.Value = frmMAIN.ngaygio
                 While dtp1.Value.DayOfWeek <> thu
@@ -84,8 +101,8 @@ Public Class frmbaocaomau
                 dtp1.Value = dtp2.Value - New TimeSpan(7, 0, 0, 0)
             Case 9, 10, 11
                 ' Last week: Sunday to Sunday, Monday to Monday, or Monday to Saturday 00:00.
-                Dim thu1 As DayOfWeek = If(cbbchonthoigian.SelectedIndex = 9, DayOfWeek.Sunday, DayOfWeek.Monday)
-                Dim thu2 As DayOfWeek = If(cbbchonthoigian.SelectedIndex = 11, DayOfWeek.Saturday, thu1)
+                Dim thu1 As DayOfWeek = If(chon = 9, DayOfWeek.Sunday, DayOfWeek.Monday)
+                Dim thu2 As DayOfWeek = If(chon = 11, DayOfWeek.Saturday, thu1)
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
                 dtp2.Value = dtp1.Value
                 While dtp1.Value.DayOfWeek <> thu1
@@ -107,13 +124,7 @@ Public Class frmbaocaomau
                 dtp2.Value = New DateTime(frmMAIN.ngaygio.Year, frmMAIN.ngaygio.Month, 1)
                 dtp1.Value = dtp2.Value - New TimeSpan(1, 0, 0, 0)
                 dtp1.Value = New DateTime(dtp1.Value.Year, dtp1.Value.Month, 1)
-            Case 16
-                cbbnhanvien.Visible = True
-                cbbnhanvien.Text = Nothing
         End Select
-        btn_xem_Click(sender, e)
-        setting.chonthoigian_index = cbbchonthoigian.SelectedIndex
-        setting.Update_dk(31, cbbchonthoigian.SelectedIndex)
     End Sub
 
     Private Sub dtp1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp1.Leave
