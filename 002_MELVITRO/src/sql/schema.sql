@@ -761,7 +761,7 @@ CREATE TABLE IF NOT EXISTS `active` (
 INSERT IGNORE INTO `setting` (`id`, `name`, `value1`, `value2`, `dk`) VALUES
 (0, 'timerdonphong/intamtinh/solandonphongsachtoida', '15', '1', '0'),
 (1, 'thoigiantrongio/codekhachhang/gettimeonine', '15', '', '1'),
-(2, 'mail ngay', '', '', '0'),
+(2, 'mail ngay', '00:00', '', '0'),
 (3, 'mail tuan', '0', '', '0'),
 (4, 'mail thang', '01', '', '0'),
 (5, 'donphongsach', '1', '', ''),
