@@ -438,7 +438,7 @@ Module Cac_ham_dung_chung
     End Function
 
     Public Function ResizeImage(ByVal fromfile As String, ByVal size As Size) As Image
-        ' Read through a stream: file paths with "\" reach the image decoder only that way on every platform.
+        ' Read through File, whose paths MONO_IOMAP maps: GDI+ under Mono opens a path as given.
         Dim anh As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Application.StartupPath & "\img\" & fromfile)), True)
         Dim newImage As New Bitmap(size.Width, size.Height)
         Using g As Graphics = Graphics.FromImage(newImage)

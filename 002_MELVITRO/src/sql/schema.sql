@@ -761,7 +761,7 @@ CREATE TABLE IF NOT EXISTS `active` (
 INSERT IGNORE INTO `setting` (`id`, `name`, `value1`, `value2`, `dk`) VALUES
 (0, 'timerdonphong/intamtinh/solandonphongsachtoida', '15', '1', '0'),
 (1, 'thoigiantrongio/codekhachhang/gettimeonine', '15', '', '1'),
-(2, 'mail ngay', '', '', '0'),
+(2, 'mail ngay', '00:00', '', '0'),
 (3, 'mail tuan', '0', '', '0'),
 (4, 'mail thang', '01', '', '0'),
 (5, 'donphongsach', '1', '', ''),
@@ -933,8 +933,6 @@ INSERT IGNORE INTO `hinhthucnghi` (`hinhthuc`, `noidung`) VALUES
 (3, 'Theo ngày'),
 (4, 'Theo tuần'),
 (5, 'Theo tháng');
--- Home currency (setting row 64 value1).
-INSERT IGNORE INTO `hinhthucthanhtoan` (`tygia`, `mangoaite`, `loaitien`) VALUES (1, 'VNĐ', 0);
 INSERT IGNORE INTO `mauhoadon` (`kyhieu`, `ngonngu`, `macdinh`) VALUES ('vi', 'Tiếng Việt', 1);
 -- Administrator group: may log in (dangnhap 1) and holds every right (phanquyen digits 0..63 = 1).
 INSERT IGNORE INTO `nhomnguoidung` (`manhomnguoidung`, `tennhom`, `phanquyen`, `dangnhap`) VALUES (1, 'Quản trị', '1111111111111111111111111111111111111111111111111111111111111111', 1);
