@@ -16,11 +16,6 @@ Namespace DotNetBar.Controls
         Public Property HighlightSelectedColumnHeaders As Boolean = True
         Public Property Style As eDotNetBarStyle = eDotNetBarStyle.StyleManagerControlled
 
-        ''' <summary>The rows, whose Add(values) fills the new row before it joins the grid.</summary>
-        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
-            Return New DataGridViewXRowCollection(Me)
-        End Function
-
         ''' <summary>
         ''' The bound list. Mono takes the old columns away one at a time while the old rows are still there,
         ''' sizing the columns left from those rows after each (and so raising CellFormatting for rows whose
@@ -43,23 +38,6 @@ Namespace DotNetBar.Controls
             End Set
         End Property
 
-        Private _hoan As Boolean
-        Private _cho As Boolean
-
-        ''' <summary>Set while Rows.Add(values) runs: SelectionChanged is kept back and raised once when it ends.</summary>
-        Friend Property HoanSelectionChanged As Boolean
-            Get
-                Return _hoan
-            End Get
-            Set(value As Boolean)
-                _hoan = value
-                If Not value AndAlso _cho Then
-                    _cho = False
-                    OnSelectionChanged(EventArgs.Empty)
-                End If
-            End Set
-        End Property
-
         Private _huy As Boolean
 
         ''' <summary>Mono's grid clears its selection while it is disposed and raises SelectionChanged; the .NET
@@ -67,15 +45,6 @@ Namespace DotNetBar.Controls
         Protected Overrides Sub Dispose(disposing As Boolean)
             _huy = True
             MyBase.Dispose(disposing)
-        End Sub
-
-        Protected Overrides Sub OnSelectionChanged(e As EventArgs)
-            If _huy Then Return
-            If _hoan Then
-                _cho = True
-                Return
-            End If
-            MyBase.OnSelectionChanged(e)
         End Sub
 
         ''' <summary>Cells whose CellValueChanged is being handled, with the value it was raised for.</summary>
@@ -109,6 +78,7 @@ Namespace DotNetBar.Controls
         Private _choSelectionChanged As Boolean
 
         Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
+            If _huy Then Return
             If _dangThemDong Then
                 _choSelectionChanged = True
                 Return
@@ -141,31 +111,6 @@ Namespace DotNetBar.Controls
                 End Try
             End Function
         End Class
-    End Class
-
-    ''' <summary>
-    ''' Rows of DataGridViewX. While Add(values) runs, SelectionChanged waits until the new row holds its
-    ''' values, as in the .NET grid, which fills the row before adding it (Mono's adds the empty row, makes
-    ''' it current, raises SelectionChanged and fills it afterwards).
-    ''' </summary>
-    Public Class DataGridViewXRowCollection
-        Inherits DataGridViewRowCollection
-
-        Private ReadOnly _grid As DataGridViewX
-
-        Public Sub New(grid As DataGridViewX)
-            MyBase.New(grid)
-            _grid = grid
-        End Sub
-
-        Public Overrides Function Add(ParamArray values() As Object) As Integer
-            _grid.HoanSelectionChanged = True
-            Try
-                Return MyBase.Add(values)
-            Finally
-                _grid.HoanSelectionChanged = False
-            End Try
-        End Function
     End Class
 
     ''' <summary>Cell of DataGridViewLabelXColumn: shows its value as text and is not edited.</summary>
@@ -669,33 +614,6 @@ Namespace DotNetBar.Controls
     End Class
 
     ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
-    ''' <summary>Cell of DataGridViewComboBoxExColumn: a value found in the column's DataSource shows as its
-    ''' DisplayMember text, as on .NET (Mono shows the value itself).</summary>
-    Public Class DataGridViewComboBoxExCell
-        Inherits DataGridViewComboBoxCell
-
-        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle,
-                                                       valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter,
-                                                       context As DataGridViewDataErrorContexts) As Object
-            Dim col = TryCast(OwningColumn, DataGridViewComboBoxColumn)
-            If col IsNot Nothing AndAlso col.DataSource IsNot Nothing AndAlso value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso
-               Not String.IsNullOrEmpty(col.ValueMember) AndAlso Not String.IsNullOrEmpty(col.DisplayMember) Then
-                Dim list = TryCast(ListBindingHelper.GetList(col.DataSource), IList)
-                If list IsNot Nothing Then
-                    For Each item In list
-                        Dim props = TypeDescriptor.GetProperties(item)
-                        Dim pv = props.Find(col.ValueMember, True)
-                        Dim pd = props.Find(col.DisplayMember, True)
-                        If pv IsNot Nothing AndAlso pd IsNot Nothing AndAlso Convert.ToString(pv.GetValue(item), CultureInfo.InvariantCulture) = Convert.ToString(value, CultureInfo.InvariantCulture) Then
-                            Return Convert.ToString(pd.GetValue(item))
-                        End If
-                    Next
-                End If
-            End If
-            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
-        End Function
-    End Class
-
     Public Class DataGridViewComboBoxExColumn
         Inherits DataGridViewComboBoxColumn
 

@@ -1,0 +1,56 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+''' <summary>
+''' Faults met while the program ran: the booking form opened on a window with no booking in it, and
+''' the check-in of a booked room, whose room tile refresh went through a late-bound call on the form
+''' type (frmMAIN.update_item with an Object) and threw after the stay was written.
+''' </summary>
+<Collection("program")>
+Public Class PolishTests
+    Implements IClassFixture(Of ProgramFixture)
+
+    Private Shared Sub dangnhap()
+        MELVITRO.asset.taikhoan = New MELVITRO.nguoidung("admin")
+        MELVITRO.asset.nhomtaikhoan = New MELVITRO.nhomnguoidung(MELVITRO.asset.taikhoan.manhomnguoidung)
+    End Sub
+
+    <Fact>
+    Public Sub Booking_form_on_a_window_without_bookings_opens_with_saving_off()
+        dangnhap()
+        Dim loi As Exception = Nothing
+        Dim batloi As ThreadExceptionEventHandler = Sub(o, ev) loi = ev.Exception
+        AddHandler Application.ThreadException, batloi
+        Try
+            Using f As New MELVITRO.frmxepphong
+                f.data = True
+                f.dtp1.Value = Now.AddYears(3)
+                f.dtp2.Value = Now.AddYears(3).AddHours(4)
+                f.Show()
+                Application.DoEvents()
+                Assert.Null(loi)
+                Assert.Equal(0, f.dgvdatphong.Rows.Count)
+                Assert.False(f.btndatvaxepphong.Enabled)
+            End Using
+        Finally
+            RemoveHandler Application.ThreadException, batloi
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Booked_room_checked_in_from_the_booking_form_is_occupied_by_its_stay()
+        dangnhap()
+        MELVITRO.db.runquery("insert into loai_phong values (61, 'Phòng đôi', '100000;10000;0;0;0', 0, 0)")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (61, '601', 61, 0, now(), 0, 0, '', 0, 0, 0, '', '')")
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, timekiemtoan) values ('TPDAT61', 61, @datetime1, @datetime2, @datetime1)", Now.AddHours(1), Now.AddDays(1))
+        Using f As New MELVITRO.frmdatphong
+            f.dgvphong.Rows.Add(Nothing, 61, "601", Now.AddHours(1), Now.AddDays(1), "TPDAT61", "", "", 0)
+            f.GetType().GetMethod("nhanphong", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {0})
+        End Using
+        Dim p As New MELVITRO.phong(61)
+        Assert.Equal(1, p.trangthai)
+        Assert.Equal("TPDAT61", p.mathuephong)
+        Assert.Equal("Nhận đặt phòng", New MELVITRO.thuephong("TPDAT61").ghichu)
+    End Sub
+End Class
