@@ -86,6 +86,81 @@ Namespace DotNetBar.Controls
             MyBase.OnSelectionChanged(e)
         End Sub
 
+        Private _dangchia As Boolean
+        Private _cothienthi As String
+
+        Private Function Cotthienthi() As String
+            Dim s As New System.Text.StringBuilder()
+            For Each c As DataGridViewColumn In Columns
+                If c.Visible Then s.Append(c.Index).Append(","c)
+            Next
+            Return s.ToString()
+        End Function
+
+        ''' <summary>Shares the width out among the fill columns by their FillWeight (Mono's grid does it on layout).</summary>
+        Private Sub Chiacot(Optional e As LayoutEventArgs = Nothing)
+            Dim cu = _dangchia
+            _dangchia = True
+            Try
+                MyBase.OnLayout(If(e, New LayoutEventArgs(Me, "Columns")))
+            Finally
+                _dangchia = cu
+            End Try
+            _cothienthi = Cotthienthi()
+        End Sub
+
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            Chiacot(e)
+        End Sub
+
+        Protected Overrides Sub OnResize(e As EventArgs)
+            _dangchia = True
+            Try
+                MyBase.OnResize(e)
+            Finally
+                _dangchia = False
+            End Try
+        End Sub
+
+        ''' <summary>A column shown or hidden shares the fill width out again, as in the .NET grid (Mono's waits
+        ''' for the next resize).</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill AndAlso _cothienthi <> Cotthienthi() Then Chiacot()
+            MyBase.OnPaint(e)
+        End Sub
+
+        ''' <summary>
+        ''' A width set on a fill column keeps it, as in the .NET grid: the fill columns to its right share what
+        ''' is left (or, when none is, those to its left), and the fill weights follow the new widths. Mono's grid
+        ''' keeps the weights, so the next layout undoes the width (and the widths set stay beside stale ones).
+        ''' </summary>
+        Protected Overrides Sub OnColumnWidthChanged(e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnWidthChanged(e)
+            Dim cot = e.Column
+            If _dangchia OrElse Not cot.Visible OrElse cot.InheritedAutoSizeMode <> DataGridViewAutoSizeColumnMode.Fill Then Return
+            Dim rong = cot.Width
+            Chiacot()
+            If cot.Width = rong Then Return
+            Dim cots = Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible AndAlso c.InheritedAutoSizeMode = DataGridViewAutoSizeColumnMode.Fill).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim tong = cots.Sum(Function(c) c.Width)
+            Dim phai = cots.Where(Function(c) c.DisplayIndex > cot.DisplayIndex).ToList()
+            Dim chia = If(phai.Count > 0, phai, cots.Where(Function(c) c.DisplayIndex < cot.DisplayIndex).ToList())
+            If chia.Count = 0 Then Return
+            Dim conlai = tong - rong - cots.Where(Function(c) c IsNot cot AndAlso Not chia.Contains(c)).Sum(Function(c) c.Width)
+            conlai = Math.Max(conlai, chia.Sum(Function(c) c.MinimumWidth))
+            Dim trongso = chia.Sum(Function(c) c.FillWeight)
+            For Each c In cots
+                If chia.Contains(c) Then
+                    c.FillWeight = Math.Max(1.0F, CSng(conlai * c.FillWeight / trongso))
+                ElseIf c Is cot Then
+                    c.FillWeight = Math.Max(1, rong)
+                Else
+                    c.FillWeight = Math.Max(1, c.Width)
+                End If
+            Next
+            Chiacot()
+        End Sub
+
         ''' <summary>Rows.Add(values): SelectionChanged raised while the row is added is held until its
         ''' values are in, so that handlers see them as on .NET (Mono adds the row first and fills it
         ''' afterwards).</summary>
@@ -611,6 +686,17 @@ Namespace DotNetBar.Controls
             End If
             Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
         End Function
+
+        ''' <summary>The editor takes the column's DropDownStyle (Mono's is always a list), so with DropDown the
+        ''' text typed becomes the cell's value; it opens on the text the cell shows.</summary>
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+            Dim cbb = TryCast(DataGridView.EditingControl, ComboBox)
+            Dim cot = TryCast(OwningColumn, DataGridViewComboBoxExColumn)
+            If cbb Is Nothing OrElse cot Is Nothing Then Return
+            cbb.DropDownStyle = cot.DropDownStyle
+            cbb.Text = Convert.ToString(initialFormattedValue)
+        End Sub
     End Class
 
     ''' <summary>A column of combo boxes with DataSource/DisplayMember/ValueMember or Items.</summary>
@@ -626,7 +712,7 @@ Namespace DotNetBar.Controls
         Public Property AutoCompleteMode As AutoCompleteMode = AutoCompleteMode.None
         Public Property AutoCompleteSource As AutoCompleteSource = AutoCompleteSource.None
         Public Property DropDownHeight As Integer = 106
-        Public Property DropDownStyle As ComboBoxStyle = ComboBoxStyle.DropDownList
+        Public Property DropDownStyle As ComboBoxStyle = ComboBoxStyle.DropDown
         Public Property IntegralHeight As Boolean = True
         Public Property ItemHeight As Integer = 15
         Public Property ImeMode As ImeMode = ImeMode.NoControl
