@@ -98,11 +98,11 @@ Namespace DotNetBar.Controls
         End Function
 
         ''' <summary>Shares the width out among the fill columns by their FillWeight (Mono's grid does it on layout).</summary>
-        Private Sub Chiacot(Optional e As LayoutEventArgs = Nothing)
+        Private Sub Chiacot()
             Dim cu = _dangchia
             _dangchia = True
             Try
-                MyBase.OnLayout(If(e, New LayoutEventArgs(Me, "Columns")))
+                MyBase.OnLayout(New LayoutEventArgs(Me, "Columns"))
             Finally
                 _dangchia = cu
             End Try
@@ -110,16 +110,8 @@ Namespace DotNetBar.Controls
         End Sub
 
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
-            Chiacot(e)
-        End Sub
-
-        Protected Overrides Sub OnResize(e As EventArgs)
-            _dangchia = True
-            Try
-                MyBase.OnResize(e)
-            Finally
-                _dangchia = False
-            End Try
+            MyBase.OnLayout(e)
+            _cothienthi = Cotthienthi()
         End Sub
 
         ''' <summary>A column shown or hidden shares the fill width out again, as in the .NET grid (Mono's waits
@@ -648,7 +640,7 @@ Namespace DotNetBar.Controls
 
     ''' <summary>Cell of DataGridViewComboBoxExColumn. Shows the DisplayMember of the item whose ValueMember is
     ''' the cell's value, and stores the ValueMember of the item picked, as the .NET cell does (Mono's shows and
-    ''' stores the text itself).</summary>
+    ''' stores the text itself); with DropDownStyle DropDown a text that names no item is kept as typed.</summary>
     Public Class DataGridViewComboBoxExCell
         Inherits DataGridViewComboBoxCell
 
@@ -684,7 +676,24 @@ Namespace DotNetBar.Controls
                     If String.Equals(Convert.ToString(Truong(item, DisplayMember)), Convert.ToString(formattedValue)) Then Return Truong(item, ValueMember)
                 Next
             End If
+            Dim cot = TryCast(OwningColumn, DataGridViewComboBoxExColumn)
+            If cot IsNot Nothing AndAlso cot.DropDownStyle = ComboBoxStyle.DropDown Then Return Convert.ToString(formattedValue)
             Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+
+        Private _giatrimoi As Object
+
+        ''' <summary>A value typed into the grid's new row reads back from it at CellEndEdit, as on .NET, where the
+        ''' row the user types in is already an added row (Mono's adds it after CellEndEdit and reads the new
+        ''' row's cells as empty until then).</summary>
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            If DataGridView IsNot Nothing AndAlso rowIndex = DataGridView.NewRowIndex Then _giatrimoi = value
+            Return MyBase.SetValue(rowIndex, value)
+        End Function
+
+        Protected Overrides Function GetValue(rowIndex As Integer) As Object
+            If _giatrimoi IsNot Nothing AndAlso DataGridView IsNot Nothing AndAlso rowIndex = DataGridView.NewRowIndex Then Return _giatrimoi
+            Return MyBase.GetValue(rowIndex)
         End Function
 
         ''' <summary>The editor takes the column's DropDownStyle (Mono's is always a list), so with DropDown the
