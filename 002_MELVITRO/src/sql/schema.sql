@@ -800,7 +800,7 @@ INSERT IGNORE INTO `setting` (`id`, `name`, `value1`, `value2`, `dk`) VALUES
 (38, 'mau trang thai', 'E67E22', 'FFFFFF', ''),
 (39, 'mau trang thai', '7F8C8D', 'FFFFFF', ''),
 (40, 'mau trang thai', '8E44AD', 'FFFFFF', ''),
-(41, 'kst', '000000', '000000', ''),
+(41, 'kst', 'D35400', 'FFFFFF', ''),
 (42, 'mau hinh thuc', 'C0392B', 'FFFFFF', ''),
 (43, 'mau hinh thuc', '2980B9', 'FFFFFF', ''),
 (44, 'mau hinh thuc', '16A085', 'FFFFFF', ''),
