@@ -253,12 +253,11 @@ Partial Public Class frmMAIN
         Me.btnkhachdoan.Enabled = phanquyen2(47)
         Me.btnSOS.Enabled = phanquyen2(49)
         Me.rbbkhoathetu.Visible = tichhopkhoatu()
-        ' The visibility of the card-lock ribbon ends up decided by setting.loaikhoatu, since this
-        ' runs after the assignment above.
+        ' The card-lock ribbon shows only when the licence has card locks and a lock type is set.
         If setting.loaikhoatu = 0 Then
             rbbkhoathetu.Visible = False
         Else
-            rbbkhoathetu.Visible = True
+            rbbkhoathetu.Visible = tichhopkhoatu()
         End If
         If phanquyen2(51) = True Then
             btnphongao.Visible = True

@@ -258,7 +258,7 @@ Partial Public Class frmkhach
     End Function
 
     Private Sub btnxuatexcel_Click(sender As Object, e As EventArgs) Handles btnxuatexcel.Click
-        exportxls.export("danhsachkhach.xls", bangdulieu(True), {"Danh sách khách hàng", "", setting.tennhanghi, setting.diachinn, setting.sdt}, New Integer() {}, True, True, "")
+        exportxls.export("danhsachkhach.xls", bangdulieu(True), {"Danh sách khách hàng", "", setting.tennhanghi, setting.diachinn, setting.sdt}, New Integer() {}, False, True, "")
     End Sub
 
     ''' <summary>The import template: the grid's column headers on row 7, data typed from row 8.</summary>

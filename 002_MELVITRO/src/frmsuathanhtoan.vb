@@ -19,7 +19,12 @@ Public Class frmsuathanhtoan
     Private Sub frmsuathanhtoan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txtsohoadon.Text = hdtp.sohoadon
         txttongtien.Value = hdtp.tongtien
-        cbbngoaite.DataSource = db.filltb("select * from hinhthucthanhtoan")
+        ' The home currency goes first with rate 1, as in frmdatphong and frmBanHang.
+        Dim tb As DataTable = db.filltb("select * from hinhthucthanhtoan")
+        Dim dr As DataRow = tb.NewRow
+        dr(0) = setting.loaitien : dr(1) = 1
+        tb.Rows.InsertAt(dr, 0)
+        cbbngoaite.DataSource = tb
         cbbngoaite.ValueMember = "tygia"
         cbbngoaite.DisplayMember = "mangoaite"
         cbbngoaite.Text = hdtp.mangoaite

@@ -259,6 +259,7 @@ Public Class FormsTests
         Using f As New MELVITRO.frmsuathanhtoan
             f.hdtp = New MELVITRO.hoadontraphong(sohd)
             f.Show()
+            Assert.Equal("VNĐ", f.cbbngoaite.Text)
             Assert.Equal(100000, f.txtthanhtoan.Value)
             f.txtquydoi.Value = 8
             f.cbbngoaite.SelectedIndex = f.cbbngoaite.FindStringExact("USD")
@@ -336,5 +337,36 @@ Public Class FormsTests
             Assert.Equal(2, dt.Select("[Rate plan] = 'RPX'").Length)
             Assert.True(f.cbbrateplan.Items.Count >= 1)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Own_details_open_on_the_user_and_the_group_form_adds_a_customer_group()
+        dangnhap()
+        Using f As New MELVITRO.frmthongtin_canhan
+            f.Show()
+            Assert.Equal("admin", f.txttk.Text)
+        End Using
+        Using f As New MELVITRO.frmnhomkhach
+            f.Show()
+            f.txtmanhomkhach.Value = 7
+            f.txttenhomkhach.Text = "Doan du lich"
+            f.btnluu.PerformClick()
+        End Using
+        Assert.Equal(1.0, so("select count(*) from nhomkhach where manhomkhach = 7 and tennhomkhach = 'Doan du lich'"))
+    End Sub
+
+    <Fact>
+    Public Sub The_customer_export_puts_each_field_in_the_column_the_import_reads()
+        dangnhap()
+        Call New MELVITRO.khach("Tran Thi Xuat", "079456", "0911", "Hue", "Giao vien").Insert()
+        Using f As New MELVITRO.frmkhach
+            f.Show()
+            f.btnxuatexcel.PerformClick()
+        End Using
+        Dim ws As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(Path.Combine(Application.StartupPath, "BC", "danhsachkhach.xls")).Worksheets(1)
+        ' The import's columns: 2 id card, 3 name, 4 phone, 6 job; data rows from row 8 on.
+        Dim h = 8
+        Do Until ws.Cells(h, 3).Text = "Tran Thi Xuat" OrElse h > 20 : h += 1 : Loop
+        Assert.Equal("079456 0911 Giao vien", ws.Cells(h, 2).Text & " " & ws.Cells(h, 4).Text & " " & ws.Cells(h, 6).Text)
     End Sub
 End Class

@@ -166,4 +166,25 @@ Public Class StartPathTests
         Assert.Null(Goi(frm, "laydatphong", 904))
         frm.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub A_lock_type_setting_does_not_show_the_card_lock_ribbon_without_the_licence()
+        Dim truoc As Integer = setting.loaikhoatu
+        DangNhap()
+        Dim frm As New frmMAIN
+        frm.checklicense()
+        ' A shown parent, so that Visible reads the ribbon bar's own state.
+        Dim host As New Form
+        host.Controls.Add(frm.rbbkhoathetu)
+        host.Show()
+        Try
+            setting.loaikhoatu = 3
+            frm.phan_cap_quyen()
+            Assert.False(frm.rbbkhoathetu.Visible)
+        Finally
+            setting.loaikhoatu = truoc
+            host.Dispose()
+            frm.Dispose()
+        End Try
+    End Sub
 End Class
