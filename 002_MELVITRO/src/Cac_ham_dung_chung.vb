@@ -1704,7 +1704,7 @@ Module Cac_ham_dung_chung
                 If dgvkhach.Rows(i).Visible = False Then
                     nhom_khach.Delete(mathuephong, CInt(dgvkhach.Rows(i).Cells(6).Value))
                 Else
-                    ten = dgvkhach.Rows(i).Cells(1).Value.ToString
+                    ten = Convert.ToString(dgvkhach.Rows(i).Cells(1).Value)
                     If dgvkhach.Rows(i).Cells(6).Value > 0 Then
                         If dgvkhach.Rows(i).Cells(7).Value = 1 Then
                             If ten = strtoint(ten).ToString Then
@@ -1742,7 +1742,7 @@ Module Cac_ham_dung_chung
 
                         Else
 
-                            khach1 = New khach(ten, dgvkhach.Rows(i).Cells(2).Value.ToString, dgvkhach.Rows(i).Cells(3).Value.ToString, dgvkhach.Rows(i).Cells(4).Value.ToString, "")
+                            khach1 = New khach(ten, Convert.ToString(dgvkhach.Rows(i).Cells(2).Value), Convert.ToString(dgvkhach.Rows(i).Cells(3).Value), Convert.ToString(dgvkhach.Rows(i).Cells(4).Value), "")
                             khach1.Insert()
                             nhom_khach.Insert(mathuephong, khach1.makhach)
                             dgvkhach.Rows(i).Cells(6).Value = khach1.makhach

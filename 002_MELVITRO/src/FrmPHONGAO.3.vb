@@ -174,7 +174,7 @@ Partial Public Class frmphongao
                         ' own line instead of merging.
                         Dim tim = dgv_find_str(dgvkho.CurrentRow.Cells(0).Value.ToString, k.txttenmathang.Text, k.txtgia.Value, cbloaikho.SelectedValue)
                         If tim = -1 Then
-                            dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, k.txttenmathang.Text, k.txtsoluong.Value, dgvkho.CurrentRow.Cells(3).Value, k.txtgia.Value, k.txtgia.Value * k.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
+                            dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, k.txttenmathang.Text, k.txtsoluong.Value, dgvkho.CurrentRow.Cells(3).Value, k.txtgia.Value, k.txtgia.Value * k.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value)
                             dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Selected = True
                             dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(3)
                         Else
@@ -196,7 +196,7 @@ Partial Public Class frmphongao
                 Else
                     Dim tim = dgv_find_str(dgvkho.CurrentRow.Cells(0).Value.ToString, dgvkho.CurrentRow.Cells(1).Value.ToString, dgvkho.CurrentRow.Cells(7).Value.ToString, cbloaikho.SelectedValue)
                     If tim = -1 Then
-                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, 1, dgvkho.CurrentRow.Cells(3).Value, dgvkho.CurrentRow.Cells(7).Value, dgvkho.CurrentRow.Cells(7).Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
+                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, 1, dgvkho.CurrentRow.Cells(3).Value, dgvkho.CurrentRow.Cells(7).Value, dgvkho.CurrentRow.Cells(7).Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value)
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(3)
                     Else

@@ -18,7 +18,7 @@ Public Class frmPhong
         Dim dt = loaiphong.filltb()
         If dt.Rows.Count = 0 Then
             thongbao("Yêu cầu thêm loại phòng trước")
-            Me.Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         Else
             cbbmaloaiphong.DataSource = dt
@@ -32,7 +32,9 @@ Public Class frmPhong
         Dim dt2 = khuvuc.filltb()
         If dt2.Rows.Count = 0 Then
             thongbao("Yêu cầu thêm khu vực trước")
-            Me.Close()
+            ' Mono disposes a form closed inside Load while Show is still at work, so the close
+            ' waits until the form is shown.
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         Else
             cbkhuvuc.DataSource = dt2

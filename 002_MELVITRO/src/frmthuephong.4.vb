@@ -140,10 +140,10 @@ Partial Public Class frmthuephong
         If dgvkhach.Rows.Count > 1 Then
             For i As Integer = 0 To dgvkhach.Rows.Count - 2
                 If dgvkhach.Rows(i).Visible And dgvkhach.Rows(i).Cells(5).Value Then
-                    If khach.kiemtra(strtoint(dgvkhach.Rows(i).Cells(1).Value.ToString)) Then
+                    If khach.kiemtra(strtoint(Convert.ToString(dgvkhach.Rows(i).Cells(1).Value))) Then
                         khch = New khach(strtoint(dgvkhach.Rows(i).Cells(1).Value.ToString))
                     Else
-                        khch = New khach(dgvkhach.Rows(i).Cells(1).Value.ToString, dgvkhach.Rows(i).Cells(2).Value.ToString, dgvkhach.Rows(i).Cells(3).Value.ToString, dgvkhach.Rows(i).Cells(4).Value.ToString, "")
+                        khch = New khach(Convert.ToString(dgvkhach.Rows(i).Cells(1).Value), Convert.ToString(dgvkhach.Rows(i).Cells(2).Value), Convert.ToString(dgvkhach.Rows(i).Cells(3).Value), Convert.ToString(dgvkhach.Rows(i).Cells(4).Value), "")
                     End If
                 End If
             Next

@@ -128,6 +128,7 @@ Partial Public Class frmtraphong
 
         If hw_off(phong.bomach, phong.cong) Then
             tatthietbiphu(phong)
+            Dim congno As Boolean = grpcongno.Visible
             Me.Close()
             btntraphong.Enabled = False
             sohoadon = hoadontraphong.sinhmahoadon
@@ -151,7 +152,7 @@ Partial Public Class frmtraphong
 
             Dim hdtp As hoadontraphong
 
-            If grpcongno.Visible And ckbcongno.Checked Then
+            If congno And ckbcongno.Checked Then
                 ' Integer division drops the remainder. For example, (1,000,000 - 200,000) \
                 ' 23,000 = 34. A rate of 0 throws DivideByZeroException. Unlike the amount
                 ' argument, this value does not subtract txtkhachno.

@@ -303,12 +303,12 @@ Module taohoadon
 
 #Region "Hóa đơn đoàn"
     ''' <summary>
-    ''' Group bill for the booking madatphong from its rooms' stored bills. lantra 0 takes every
-    ''' bill of the group.
+    ''' Group bill for the booking madatphong from its rooms' check-out bills (tlhd 1): deposit
+    ''' receipts moved onto the stays are not rooms.
     ''' </summary>
     Public Sub InHoaDon_tradoan(ByVal filetemplate As String, ByVal madatphong As Integer, ByVal lantra As Integer, ByVal xemtruocin As Boolean, ByVal sobanin As Integer, ByVal ParamArray chisophu() As Object)
         Dim dtdat As DataTable = bangdoan()
-        Dim dt As DataTable = db.filltb("select thue_phong.ma_phong, phong.ten_phong, thue_phong.nhan_phong, thue_phong.du_kien_tra, thue_phong.phu_thu, thue_phong.giam_tru, hoa_don_tra_phong.so_hoa_don, hoa_don_tra_phong.tien_thanh_toan, hoa_don_tra_phong.date, hoa_don_tra_phong.tien_phong, hoa_don_tra_phong.tiendichvu, hoa_don_tra_phong.dattruoc, hoa_don_tra_phong.tongtien, hoa_don_tra_phong.no, hoa_don_tra_phong.vat, thue_phong.cong_no, loai_phong.ten_loai_phong, thue_phong.chuyen_phong from ((thue_phong inner join hoa_don_tra_phong on hoa_don_tra_phong.ma_hd = thue_phong.hd_thue) inner join phong on thue_phong.ma_phong = phong.ma_phong) inner join loai_phong on phong.ma_loai_phong = loai_phong.ma_loai_phong where thue_phong.madatphong = @str order by phong.ten_phong", madatphong.ToString)
+        Dim dt As DataTable = db.filltb("select thue_phong.ma_phong, phong.ten_phong, thue_phong.nhan_phong, thue_phong.du_kien_tra, thue_phong.phu_thu, thue_phong.giam_tru, hoa_don_tra_phong.so_hoa_don, hoa_don_tra_phong.tien_thanh_toan, hoa_don_tra_phong.date, hoa_don_tra_phong.tien_phong, hoa_don_tra_phong.tiendichvu, hoa_don_tra_phong.dattruoc, hoa_don_tra_phong.tongtien, hoa_don_tra_phong.no, hoa_don_tra_phong.vat, thue_phong.cong_no, loai_phong.ten_loai_phong, thue_phong.chuyen_phong from ((thue_phong inner join hoa_don_tra_phong on hoa_don_tra_phong.ma_hd = thue_phong.hd_thue) inner join phong on thue_phong.ma_phong = phong.ma_phong) inner join loai_phong on phong.ma_loai_phong = loai_phong.ma_loai_phong where thue_phong.madatphong = @str and hoa_don_tra_phong.tlhd = 1 order by phong.ten_phong", madatphong.ToString)
         For Each r As DataRow In dt.Rows
             Dim dong As DataRow = dtdat.NewRow
             For j As Integer = 0 To dtdat.Columns.Count - 1

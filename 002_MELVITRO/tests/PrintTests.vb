@@ -160,10 +160,13 @@ Public Class PrintTests
         Hotel()
         Dim madatphong As Integer = datphong.taoma()
         Call New datphong(madatphong, 0, Now, "", "Đoàn Hướng Dương", Now.AddDays(-1), Now, "", "", "", "", "", 4, 0, 0, 0).Insert()
+        ' The group's deposit receipt, moved onto the first stay at the group check-out.
+        Call New hoadontraphong(hoadontraphong.sinhmahoadon, "", "Đặt phòng", "admin", "VNĐ", "", 50000, 0, 0, 0, 0, 0, 0, 0, 50000, 0, madatphong, Now, False, 6).Insert()
         For Each ten In {"201", "202"}
             Dim p = Room(0, ten)
             Dim tp = Stay(p, 0)
             db.runquery("update thue_phong set madatphong = " & madatphong & " where hd_thue = @str", tp.mathuephong)
+            hoadontraphong.Update(tp.mathuephong, madatphong)
             Call New hoadontraphong(hoadontraphong.sinhmahoadon, tp.mathuephong, "", "admin", "VNĐ", "", 575000, 500000, 75000, 0, 575000, 0, 0, 0, 575000, 0, madatphong, Now, False, 1).Insert()
         Next
         Clear("hoadondoan.html")
@@ -174,6 +177,8 @@ Public Class PrintTests
         Assert.Matches("201</td>.*500[.,]000</td><td[^>]*>75[.,]000</td><td[^>]*>575[.,]000", html)
         Assert.Contains("202</td>", html)
         Assert.Matches("Tổng tiền:.*1[.,]150[.,]000", html)
+        Assert.Contains("Số phòng:</td><td>2<", html)
+        Assert.Matches("Thanh toán:.*1[.,]150[.,]000", html)
     End Sub
 
     <Fact>

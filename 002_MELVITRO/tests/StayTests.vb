@@ -11,14 +11,14 @@ Public Class StayTests
     Private Shared ReadOnly khoa As New Object
     Private Shared dagieo As Boolean = False
 
-    ''' <summary>A room type with the default hotel price string, rooms 21-25 in one area (25 is the room move's target), a store with two stocked items.</summary>
+    ''' <summary>A room type with the default hotel price string, rooms 21-28 in one area (25 is the room move's target), a store with two stocked items.</summary>
     Public Sub New()
         SyncLock khoa
             If dagieo Then Return
             MELVITRO.db.runquery("insert into loai_phong values (21, 'Phòng đơn', '0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@', 0, 0)")
             MELVITRO.db.runquery("insert into khuvuc (makhuvuc, tenkhuvuc) values (21, 'Tầng 2')")
             MELVITRO.db.runquery("insert into danhsachkho values (21, 'Kho chính', 0, 0, 0)")
-            For Each ma In {21, 22, 23, 24, 25}
+            For Each ma In {21, 22, 23, 24, 25, 26, 27, 28}
                 MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (" & ma & ", '" & (ma + 180) & "', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
             Next
             MELVITRO.db.runquery("insert into dich_vu (ma_dich_vu, ten_dich_vu, don_vi, don_gia, chung_loai, the_loai, nhaphang, banhang, thaydoigia, inhoadon, chothue, donvi2, giavon, mavach) values (21, 'Nước suối', 'Chai', 10000, 'Đồ uống', 1, 1, 1, 0, 0, '', '', 5000, 'NS21')")
@@ -169,5 +169,59 @@ Public Class StayTests
         Assert.Equal(1, pm.trangthai)
         Assert.Equal(ma, pm.mathuephong)
         Assert.Equal(moi, New MELVITRO.thuephong(ma).maphong)
+    End Sub
+
+    <Fact>
+    Public Sub Check_in_saves_a_typed_guest_with_no_phone_or_address()
+        Dim f As New MELVITRO.frmthuephong
+        f.ttp = New MELVITRO.ttphong(26)
+        f.loadsa()
+        ' A guest typed into the new row: only the name and the passport cells filled.
+        f.dgvkhach.Rows.Add("", "Khach Go Tay", "C109", Nothing, Nothing, True, 0, 0)
+        goi(f, "btnluu_Click", f.btnluu, EventArgs.Empty)
+        f.Dispose()
+        Dim ma = New MELVITRO.phong(26).mathuephong
+        Assert.Equal("Khach Go Tay", New MELVITRO.khach(New MELVITRO.thuephong(ma).makhach).hoten)
+    End Sub
+
+    <Fact>
+    Public Sub Virtual_room_invoice_takes_a_service_line_from_the_stock_grid()
+        Dim f As New MELVITRO.frmphongao
+        f.Show()
+        f.dgvkho.CurrentCell = f.dgvkho.Rows(0).Cells(1)
+        goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, 0))
+        Assert.Equal("Nước suối", CStr(f.dgv_ban_hang.Rows(0).Cells(1).Value))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Booking_grid_shows_the_guest_of_a_booking_and_of_a_stay()
+        Dim k = khachmoi("Khach Dat Truoc", "C112")
+        Dim madp As Integer = MELVITRO.datphong.taoma()
+        Call New MELVITRO.datphong(madp, k.makhach, Now, "", "", Now, Now.AddDays(2), "", "", "", "", "", 1, 0, 0, 0).Insert()
+        Call New MELVITRO.thuephong(MELVITRO.thuephong.taoma(), "", "", 0, 0, 27, 3, 0, 0, 0, 0, 0, Now, Now.AddDays(2), 0, 0, "", 0, 0, "", 1, 0, 0, madp, Now, 0, 0, "").Insert()
+        ' The booked guest checked in, staying two days.
+        MELVITRO.db.runquery("update thue_phong set madatphong = " & madp & ", du_kien_tra = date_add(now(), interval 2 day) where hd_thue = @str", nhanphong(28, khachmoi("Khach Dang O", "C113"), khachmoi("Khach Di Cung", "C114"), 0))
+        Dim f As New MELVITRO.frmdatphong_grid
+        f.Show()
+        Dim o = Function(ma As Integer) String.Join("|", f.dgv.Rows(CInt(goi(f, "returnrow", ma))).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))
+        Assert.Contains("Khach Dat Truoc", o(27))
+        Assert.Contains("Khach Dang O", o(28))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Room_list_opened_before_any_area_ends_with_its_message()
+        MELVITRO.db.runquery("delete from khuvuc")
+        Try
+            Dim f As New MELVITRO.frmqlphong
+            f.Show()
+            f.SuperTabControl1.SelectedTab = f.dsphong
+            Application.DoEvents()
+            Assert.Empty(f.SuperTabControlPanel12.Controls)
+            f.Dispose()
+        Finally
+            MELVITRO.db.runquery("insert into khuvuc (makhuvuc, tenkhuvuc) values (21, 'Tầng 2')")
+        End Try
     End Sub
 End Class
