@@ -18,6 +18,8 @@ Public Class frmPhong
         Dim dt = loaiphong.filltb()
         If dt.Rows.Count = 0 Then
             thongbao("Yêu cầu thêm loại phòng trước")
+            ' Mono disposes a form closed inside Load while Show is still at work, so the close
+            ' waits until the form is shown.
             BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         Else
@@ -32,8 +34,6 @@ Public Class frmPhong
         Dim dt2 = khuvuc.filltb()
         If dt2.Rows.Count = 0 Then
             thongbao("Yêu cầu thêm khu vực trước")
-            ' Mono disposes a form closed inside Load while Show is still at work, so the close
-            ' waits until the form is shown.
             BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         Else

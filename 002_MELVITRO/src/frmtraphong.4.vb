@@ -128,6 +128,7 @@ Partial Public Class frmtraphong
 
         If hw_off(phong.bomach, phong.cong) Then
             tatthietbiphu(phong)
+            ' Read before the close: Mono hides a closed modal form (and its panels) at once.
             Dim congno As Boolean = grpcongno.Visible
             Me.Close()
             btntraphong.Enabled = False
