@@ -80,13 +80,15 @@ Partial Public Class frmBanHang
     End Sub
 
     ''' <summary>
-    ''' The cart total is the sum of column 5. A walk-in sale is paid in full by default (converted
-    ''' at the chosen rate); a sale onto a room's bill is left for checkout.
+    ''' The cart total is what this sale adds: the quantity above the saved one (column 6) times the
+    ''' price in column 4, so the lines a stay already holds are not counted again in its batch. A
+    ''' walk-in sale is paid in full by default (converted at the chosen rate); a sale onto a room's
+    ''' bill is left for checkout.
     ''' </summary>
     Private Sub tong_tien()
         Dim tong As Integer = 0
         For i As Integer = 0 To dgv_ban_hang.Rows.Count - 1
-            tong += strtodouble(dgv_ban_hang.Rows(i).Cells(5).Value.ToString)
+            tong += (strtodouble(dgv_ban_hang.Rows(i).Cells(2).Value.ToString) - strtodouble(dgv_ban_hang.Rows(i).Cells(6).Value.ToString)) * strtodouble(dgv_ban_hang.Rows(i).Cells(4).Value.ToString)
         Next
         txt_tong_tien.Value = tong
         If cbbmathuephong.SelectedIndex = 0 Then

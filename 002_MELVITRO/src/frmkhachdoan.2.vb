@@ -237,14 +237,16 @@ Partial Public Class frmkhachdoan
             dtp1.Enabled = True
             dtp2.Enabled = True
         Else
-            ' Checking in starts now, so only the return date can be edited.
+            ' Checking in starts now, so only the return date can be edited. The box is ticked when
+            ' this action is picked; a refresh from the box itself (or the dates, the group or its
+            ' rooms) keeps what the user chose.
             dtp1.Value = frmMAIN.ngaygio
             dtp1.Enabled = False
             dtp2.Enabled = True
 
             cbboquadatphong.Visible = True
             cbboquadatphong.Enabled = True
-            cbboquadatphong.Checked = True
+            If sender Is cbchon Then cbboquadatphong.Checked = True
         End If
         'thuc hien tim kiem
         'fill data tu phong ma hoan thanh thahh tim kiem

@@ -13,7 +13,7 @@ Public Class SalesTests
     Implements IClassFixture(Of ProgramFixture)
     ' Codes of this file's rows (warehouse, kind, items, table type, tables).
     Const KHO As Integer = 71, THELOAI As Integer = 71, CAPHE As Integer = 7101, SINHTO As Integer = 7102
-    Const LOAIBAN As Integer = 71, BAN1 As Integer = 71, BAN2 As Integer = 72, BAN3 As Integer = 73
+    Const LOAIBAN As Integer = 71, BAN1 As Integer = 71, BAN2 As Integer = 72, BAN3 As Integer = 73, BAN4 As Integer = 74
 
     Private Shared dachuanbi As Boolean = False
 
@@ -27,7 +27,7 @@ Public Class SalesTests
         ' A product made from a recipe (sanpham).
         Call New dichvu(SINHTO, 30000, THELOAI, "Sinh tố bơ", "Ly", "Đồ uống", False, True, False, False, True, False, "", 1, "Ly", 12000, "").Insert()
         Call New loaiphong(LOAIBAN, 4, "Bàn cafe", "").Insert()
-        For Each b In {BAN1, BAN2, BAN3}
+        For Each b In {BAN1, BAN2, BAN3, BAN4}
             Call New phong(b, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & b, Now, "", "").Insert()
         Next
         dachuanbi = True
@@ -83,8 +83,8 @@ Public Class SalesTests
         Return New phong(maban)
     End Function
 
-    ''' <summary>Puts qty of an item onto a stay's bill through frmBanHang (cart filled from its stock grid) as btnluu writes it.</summary>
-    Private Shared Sub BanLenBill(mathuephong As String, madv As Integer, soluong As Integer)
+    ''' <summary>Puts qty of an item onto a stay's bill through frmBanHang (cart filled from its stock grid) as btnluu writes it; returns the batch.</summary>
+    Private Shared Function BanLenBill(mathuephong As String, madv As Integer, soluong As Integer) As lohang
         Dim f As New frmBanHang With {.mathuephong = mathuephong}
         f.Show()
         Try
@@ -101,10 +101,11 @@ Public Class SalesTests
             For Each r As DataGridViewRow In f.dgv_ban_hang.Rows
                 Call New chitietlohang(r.Cells(0).Value, r.Cells(2).Value - r.Cells(6).Value, r.Cells(4).Value, lh.malohang, 0, r.Cells(7).Value, 0, r.Cells(1).Value, r.Cells(3).Value, r.Cells(7).Value, -1, r.Cells(11).Value).Insert()
             Next
+            Return lh
         Finally
             f.Close()
         End Try
-    End Sub
+    End Function
 
     <Fact>
     Public Sub Goods_receipt_raises_the_stock_the_stock_report_shows()
@@ -273,5 +274,32 @@ Public Class SalesTests
         Assert.Equal(0, f.txtgdaily.Value)
         Assert.Equal(DialogResult.None, f.btnxuatexcel.DialogResult)
         f.Close()
+    End Sub
+    ' ----- Issue 18
+
+    <Fact>
+    Public Sub Cart_line_keeps_its_quantity_when_selling_past_the_stock_is_off()
+        NhapHang(CAPHE, 5)
+        Dim cu = setting.chophepbanam
+        setting.chophepbanam = False
+        Try
+            Dim f As New frmBanHang
+            f.Show()
+            f.cbloaikho.SelectedValue = KHO
+            Dim i = f.dgvkho.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = CAPHE).Index
+            Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+            Assert.Equal(1, CInt(f.dgv_ban_hang.Rows(0).Cells(2).Value))
+            f.Close()
+        Finally
+            setting.chophepbanam = cu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Sale_onto_a_table_with_an_earlier_order_stores_only_what_it_adds()
+        NhapHang(CAPHE, 2)
+        Dim p = MoBan(BAN4)
+        Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
+        Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
     End Sub
 End Class

@@ -198,4 +198,29 @@ Public Class SlipsTests
         Assert.Equal(350500, CInt(f.dgvphong.Rows(r).Cells(6).Value))
         f.Hide()
     End Sub
+
+    ' ----- Issues 18 and 19
+
+    <Fact>
+    Public Sub Group_check_in_lets_the_unbooked_rooms_box_be_unticked()
+        Dim f As New frmkhachdoan
+        f.Show()
+        Assert.Equal(0, f.cbchon.SelectedValue)
+        f.cbboquadatphong.Checked = False
+        Assert.False(f.cbboquadatphong.Checked)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Lost_property_keeps_the_status_of_each_item_saved()
+        Dim f As New frmdokhachquen
+        f.Show()
+        For Each ten In {"Vi da", "O den"}
+            f.txttendo.Text = ten
+            f.btnluu.PerformClick()
+            Assert.Equal(0, f.cbbtinhtrang.SelectedIndex)
+        Next
+        Assert.Equal(0L, CLng(Gt("select count(*) from docuakhach where tinhtrang <> 0")))
+        f.Close()
+    End Sub
 End Class

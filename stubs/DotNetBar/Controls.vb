@@ -245,8 +245,10 @@ Namespace DotNetBar.Controls
             Return String.Equals(Convert.ToString(a), Convert.ToString(b))
         End Function
 
-        ''' <summary>With a DataSource: the ValueMember of the selected row. Without: the Value of the
-        ''' selected ComboItem (its Text when it has no Value), or the selected item.</summary>
+        ''' <summary>With a DataSource: the ValueMember of the selected row; a value set finds the row whose
+        ''' ValueMember holds it in the column's own type (Integer 0 finds "0"), as the .NET combo does
+        ''' (Mono's matches with Equals only and is left blank). Without: the Value of the selected
+        ''' ComboItem (its Text when it has no Value), or the selected item.</summary>
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public Shadows Property SelectedValue As Object
             Get
@@ -258,6 +260,12 @@ Namespace DotNetBar.Controls
             End Get
             Set(value As Object)
                 If DataSource IsNot Nothing Then
+                    For i = 0 To If(value Is Nothing, -1, Items.Count - 1)
+                        If SameValue(FilterItemOnProperty(Items(i), ValueMember), value) Then
+                            SelectedIndex = i
+                            Return
+                        End If
+                    Next
                     MyBase.SelectedValue = value
                     Return
                 End If

@@ -56,6 +56,7 @@ Namespace DotNetBar.Controls
         ''' (Mono's raises it on every write, so such a handler would call itself without end).
         ''' </summary>
         Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex = _dongdangthem Then Return
             Dim giatri As Object = Nothing
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso e.RowIndex < Rows.Count AndAlso e.ColumnIndex < Columns.Count Then giatri = Rows(e.RowIndex).Cells(e.ColumnIndex).Value
             For Each t In _dangxuly
@@ -76,6 +77,7 @@ Namespace DotNetBar.Controls
 
         Private _dangThemDong As Boolean
         Private _choSelectionChanged As Boolean
+        Private _dongdangthem As Integer = -1
 
         Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
             If _huy Then Return
@@ -155,7 +157,8 @@ Namespace DotNetBar.Controls
 
         ''' <summary>Rows.Add(values): SelectionChanged raised while the row is added is held until its
         ''' values are in, so that handlers see them as on .NET (Mono adds the row first and fills it
-        ''' afterwards).</summary>
+        ''' afterwards); the values put into the new row raise no CellValueChanged, as on .NET, where
+        ''' the row is filled before it is added (Mono raises it for each cell of the half-filled row).</summary>
         Private Class RowCollection
             Inherits DataGridViewRowCollection
 
@@ -168,8 +171,12 @@ Namespace DotNetBar.Controls
                 If grid Is Nothing OrElse grid._dangThemDong Then Return MyBase.Add(values)
                 grid._dangThemDong = True
                 Try
-                    Return MyBase.Add(values)
+                    Dim i = MyBase.Add()
+                    grid._dongdangthem = i
+                    Me(i).SetValues(values)
+                    Return i
                 Finally
+                    grid._dongdangthem = -1
                     grid._dangThemDong = False
                     If grid._choSelectionChanged Then
                         grid._choSelectionChanged = False
