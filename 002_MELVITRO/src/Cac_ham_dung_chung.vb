@@ -479,8 +479,9 @@ Module Cac_ham_dung_chung
     End Function
 
     Public Function strtodatetime(ByVal str As String, ByVal traveloi As DateTime) As DateTime
-        If DateTime.TryParseExact(str, "HH:mm dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, traveloi) Then
-            Return traveloi
+        Dim kq As DateTime
+        If DateTime.TryParseExact(str, "HH:mm dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, kq) Then
+            Return kq
         End If
         Return traveloi
     End Function
@@ -1903,6 +1904,12 @@ Module Cac_ham_dung_chung
     End Sub
 
     Public Sub timkiem(ByVal cbbcot As DevComponents.DotNetBar.Controls.ComboBoxEx, ByVal dgv As DevComponents.DotNetBar.Controls.DataGridViewX, ByVal txttimkiem As DevComponents.DotNetBar.Controls.TextBoxX)
+        ' Mono refuses to hide the row at a bound grid's list position, whatever the current cell:
+        ' the position goes to the first row that stays, and when none stays the list is filtered
+        ' empty (the filter is lifted again at the next search).
+        Dim ds As CurrencyManager = Nothing
+        If dgv.DataSource IsNot Nothing Then ds = CType(dgv.BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager)
+        If ds IsNot Nothing AndAlso CType(ds.List, DataView).RowFilter <> "" Then CType(ds.List, DataView).RowFilter = ""
         If txttimkiem.Text.Trim = "" Then
 
             If dgv.Rows.Count > 0 Then
@@ -1913,23 +1920,33 @@ Module Cac_ham_dung_chung
 
         Else
             If dgv.Rows.Count > 0 Then
+                Dim hien(dgv.Rows.Count - 1) As Boolean
                 For i As Integer = 0 To dgv.Rows.Count - 1
-                    dgv.CurrentCell = Nothing
-                    dgv.Rows(i).Visible = False
                     If cbbcot.SelectedValue = -1 Then
                         For j As Integer = 0 To dgv.Columns.Count - 1
 
                             If chuyensangkhongdau(dgv.Rows(i).Cells(j).Value.ToString).ToUpper.Contains(chuyensangkhongdau(txttimkiem.Text).ToUpper) Then
-                                dgv.Rows(i).Visible = True
+                                hien(i) = True
                                 Exit For
                             End If
                         Next
                     Else
                         If (chuyensangkhongdau(dgv.Rows(i).Cells.Item(cbbcot.SelectedValue).Value.ToString).ToUpper.Contains(chuyensangkhongdau(txttimkiem.Text).ToUpper)) Then
-                            dgv.Rows(i).Visible = True
+                            hien(i) = True
                         End If
                     End If
 
+                Next
+                If ds IsNot Nothing Then
+                    If Array.IndexOf(hien, True) < 0 Then
+                        CType(ds.List, DataView).RowFilter = "1 = 0"
+                        Exit Sub
+                    End If
+                    ds.Position = Array.IndexOf(hien, True)
+                End If
+                For i As Integer = 0 To dgv.Rows.Count - 1
+                    dgv.CurrentCell = Nothing
+                    dgv.Rows(i).Visible = hien(i)
                 Next
 
             End If

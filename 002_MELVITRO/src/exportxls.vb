@@ -351,8 +351,8 @@ Module exportxls
     End Function
 
     ''' <summary>
-    ''' Writes dt to a sheet and adds a chart of the data. There is no Try here, so any exception
-    ''' goes straight to the caller.
+    ''' Writes dt to a sheet and adds a chart of the data. Only opening the file is guarded (as in
+    ''' export); any other exception goes straight to the caller.
     ''' </summary>
     Public Function export_bckiemtoan(ByVal filetemplate As String, ByVal xltype As Integer, ByVal dt As DataTable, ByVal tieude() As String, ByVal tongcong() As Integer, ByVal openfile As Boolean, ByVal tenphu As String) As String
         Dim filename As String = ""
@@ -452,7 +452,11 @@ Module exportxls
         reOject(xlWorkbook)
 
         If openfile = True Then
-            Process.Start(filename)
+            Try
+                Process.Start(filename)
+            Catch ex As Exception
+                thongbaoloi("Lỗi xuất file " + filename)
+            End Try
         End If
 
         Return filename

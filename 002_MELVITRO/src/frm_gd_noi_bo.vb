@@ -370,7 +370,7 @@ Public Class frm_gd_noi_bo
             dgvquy.Columns(columindex).DefaultCellStyle.Format = "HH:mm dd/MM/yy"
         End If
         ' Row headers show 1-based row numbers.
-        dgvquy.Rows(e.RowIndex).HeaderCell.Value = e.RowIndex + 1
+        dgvquy.Rows(e.RowIndex).HeaderCell.Value = CStr(e.RowIndex + 1)
     End Sub
     Private Sub btnxuatexcel_Click(sender As Object, e As EventArgs) Handles btnxuatexcel.Click
         Dim dt As DataTable = New DataTable

@@ -199,7 +199,7 @@ Public Class frmbaocaokhotonghop
           ' If conversion fails on a row, the message box appears once for each failing row, and
           ' that row adds nothing to the total.
           Try
-            txt_tong_tien.Value += strtoint(dgv.Rows(i).Cells("Tồn kho cuối kỳ").Value.ToString) * strtoint(dgv.Rows(i).Cells("Giá vốn").Value.ToString)
+            txt_tong_tien.Value += strtodouble(dgv.Rows(i).Cells("Tồn kho cuối kỳ").Value.ToString) * strtodouble(dgv.Rows(i).Cells("Giá vốn").Value.ToString)
           Catch ex As Exception
             MsgBox("lỗi tổng tiền")
           End Try

@@ -193,7 +193,7 @@ Public Class frmgiaoca
         If dgvquy.Columns(sIndex).ValueType = Type.GetType("System.DateTime") Then
             dgvquy.Columns(sIndex).DefaultCellStyle.Format = "HH:mm dd/MM/yy"
         End If
-        dgvquy.Rows(e.RowIndex).HeaderCell.Value = e.RowIndex + 1
+        dgvquy.Rows(e.RowIndex).HeaderCell.Value = CStr(e.RowIndex + 1)
     End Sub
 
 

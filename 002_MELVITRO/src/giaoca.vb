@@ -60,7 +60,7 @@ Public Class giaoca
     Shared Function thoigianhetca(nhanvien As String, thoigiannhan As DateTime) As DateTime
         Dim dt As DataTable
         Dim thoigian As DateTime = frmMAIN.ngaygio
-        dt = db.filltb("select date as [" & _thoigian & "] from giao_ca where nv_giao = '" & chuoisql(nhanvien) & "' and date > @datetime1 order by date asc", thoigiannhan)
+        dt = db.filltb("select date as [" & _thoigian & "] from giao_ca where nv_giao = '" & chuoisql(nhanvien) & "' and date > @datetime order by date asc", thoigiannhan)
         If dt.Rows.Count > 0 Then
             thoigian = dt.Rows(0)(0)
         End If

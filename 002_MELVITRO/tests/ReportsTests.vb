@@ -162,4 +162,98 @@ Public Class ReportsTests
             asset.nhomtaikhoan = New nhomnguoidung(admin.manhomnguoidung)
         End Try
     End Sub
+
+    ' ----- Issue 19
+
+    <Fact>
+    Public Sub Report_period_of_a_fresh_install_falls_back_to_now()
+        db.runquery("update setting set value1 = '', value2 = '' where id = 31")
+        setting.laythongtinnhanghi()
+        Assert.Equal(frmMAIN.ngaygio, setting.chondate1)
+    End Sub
+
+    <Fact>
+    Public Sub Search_box_of_the_revenue_report_filters_its_bound_grid()
+        Dim f As New frmbaocao_doanhthu
+        f.Show()
+        Try
+            f.dtp1.Value = NGAY
+            f.dtp2.Value = NGAY.AddDays(1)
+            Bam(f, "btn_xem_Click")
+            Dim hien As Func(Of String) = Function() String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString).OrderBy(Function(x) x))
+            f.txttimkiem.Text = "bchd2"
+            Assert.Equal("BCHD2", hien())
+            Assert.Equal(200000.0, CDbl(f.txt_tong_tien.Value))
+            f.txttimkiem.Text = "bchd9"
+            Assert.Equal("", hien())
+            Assert.Equal(0.0, CDbl(f.txt_tong_tien.Value))
+            f.txttimkiem.Text = ""
+            Assert.Equal("BCHD1,BCHD2", hien())
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Shift_ends_at_the_next_handover_of_its_staff_member()
+        Call New giaoca(NGAY.AddDays(1).AddHours(14), "admin", "bcnv", 0, 0, 0).Insert()
+        Assert.Equal(NGAY.AddDays(1).AddHours(14), giaoca.thoigianhetca("admin", NGAY))
+    End Sub
+
+    <Fact>
+    Public Sub Cash_ledger_numbers_its_rows_in_the_row_headers()
+        Dim f As New frmgiaoca
+        f.Show()
+        Try
+            Assert.NotNull(f.dgvquy.Rows(0).Cells(2).FormattedValue)
+            Assert.Equal("1", f.dgvquy.Rows(0).HeaderCell.Value)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Revenue_analysis_export_returns_its_file_where_no_program_opens_it()
+        Dim dt As New DataTable
+        dt.Columns.Add("Ngày") : dt.Columns.Add("Thu", GetType(Double))
+        dt.Rows.Add("10/03/2031", 100000.0)
+        Assert.True(File.Exists(exportxls.export_bckiemtoan("baocaophantichquy.xlsx", 4, dt, {"Báo cáo"}, {0}, True, "")))
+    End Sub
+
+    <Fact>
+    Public Sub Room_repair_report_leaves_out_room_edits()
+        nhatky.Insert("admin", "Sửa phòng R8101", NGAY.AddHours(7), P1, "", 5)
+        nhatky.Insert("admin", "Kết thúc sửa phòng R8101", NGAY.AddHours(8), P1, "", 0)
+        nhatky.Insert("admin", "Sửa phòng mã " & P2, NGAY.AddHours(9), 0, "", -1)
+        Dim f As New frmbaocaochuyenphong With {.loaibaocao = 2}
+        f.Show()
+        Try
+            f.dtp1.Value = NGAY
+            f.dtp2.Value = NGAY.AddDays(1)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal({"Kết thúc sửa phòng R8101", "Sửa phòng R8101"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Tác động").Value.ToString).ToArray)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Stock_summary_totals_fractional_stock_at_cost()
+        Call New danhsachkho(81, 0, "Kho báo cáo", 0).Insert()
+        theloaihanghoa.Insert("Thực phẩm", 81)
+        Call New dichvu(8101, 0, 81, "Thịt bò", "kg", "Thực phẩm", True, False, False, True, False, False, "", 1, "kg", 200000, "").Insert()
+        Dim lh As New lohang(0, "", 0, 960000, "Nhập hàng", NGAY.AddHours(12), "admin", 0, 0, 1, 0)
+        lh.Insert()
+        Call New chitietlohang(8101, 4.8, 200000, lh.malohang, lh.malohang, 0, 81, "Thịt bò", "kg", 81, 1, "200000").Insert()
+        Dim f As New frmbaocaokhotonghop With {.loaibaocao = 0}
+        f.Show()
+        Try
+            f.dtp1.Value = NGAY
+            f.dtp2.Value = NGAY.AddDays(3)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal(960000.0, CDbl(f.txt_tong_tien.Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
