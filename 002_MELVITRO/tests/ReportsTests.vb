@@ -49,21 +49,31 @@ Public Class ReportsTests
         Return Goi(f, ten, Nothing, EventArgs.Empty)
     End Function
 
-    <Fact>
-    Public Sub Revenue_report_lists_the_invoices_of_a_period_with_their_total()
-        Dim f As New frmbaocao_doanhthu
+    ''' <summary>Shows a report form and loads NGAY to NGAY + songay through its Xem button.</summary>
+    Private Shared Sub Xem(f As Form, tu As Object, den As Object, songay As Integer)
         f.Show()
+        tu.Value = NGAY
+        den.Value = NGAY.AddDays(songay)
+        Bam(f, "btn_xem_Click")
+    End Sub
+
+    <Fact>
+    Public Sub Revenue_report_lists_the_invoices_of_a_period_with_their_total_and_its_search_box_filters_them()
+        Dim f As New frmbaocao_doanhthu
         Try
-            f.dtp1.Value = NGAY
-            f.dtp2.Value = NGAY.AddDays(1)
-            Bam(f, "btn_xem_Click")
-            Dim so As New List(Of String)
-            For Each r As DataGridViewRow In f.dgv.Rows
-                so.Add(r.Cells("Số hóa đơn").Value.ToString)
-            Next
-            so.Sort()
-            Assert.Equal({"BCHD1", "BCHD2"}, so.ToArray)
+            Xem(f, f.dtp1, f.dtp2, 1)
+            Dim hien As Func(Of String) = Function() String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString).OrderBy(Function(x) x))
+            Assert.Equal("BCHD1,BCHD2", hien())
             Assert.Equal(700000.0, CDbl(f.txt_tong_tien.Value))
+            ' Issue 19: the search box of the bound grid under Mono, a match, none, and cleared again.
+            f.txttimkiem.Text = "bchd2"
+            Assert.Equal("BCHD2", hien())
+            Assert.Equal(200000.0, CDbl(f.txt_tong_tien.Value))
+            f.txttimkiem.Text = "bchd9"
+            Assert.Equal("", hien())
+            Assert.Equal(0.0, CDbl(f.txt_tong_tien.Value))
+            f.txttimkiem.Text = ""
+            Assert.Equal("BCHD1,BCHD2", hien())
         Finally
             f.Close()
         End Try
@@ -173,28 +183,6 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub Search_box_of_the_revenue_report_filters_its_bound_grid()
-        Dim f As New frmbaocao_doanhthu
-        f.Show()
-        Try
-            f.dtp1.Value = NGAY
-            f.dtp2.Value = NGAY.AddDays(1)
-            Bam(f, "btn_xem_Click")
-            Dim hien As Func(Of String) = Function() String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString).OrderBy(Function(x) x))
-            f.txttimkiem.Text = "bchd2"
-            Assert.Equal("BCHD2", hien())
-            Assert.Equal(200000.0, CDbl(f.txt_tong_tien.Value))
-            f.txttimkiem.Text = "bchd9"
-            Assert.Equal("", hien())
-            Assert.Equal(0.0, CDbl(f.txt_tong_tien.Value))
-            f.txttimkiem.Text = ""
-            Assert.Equal("BCHD1,BCHD2", hien())
-        Finally
-            f.Close()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Shift_ends_at_the_next_handover_of_its_staff_member()
         Call New giaoca(NGAY.AddDays(1).AddHours(14), "admin", "bcnv", 0, 0, 0).Insert()
         Assert.Equal(NGAY.AddDays(1).AddHours(14), giaoca.thoigianhetca("admin", NGAY))
@@ -226,11 +214,8 @@ Public Class ReportsTests
         nhatky.Insert("admin", "Kết thúc sửa phòng R8101", NGAY.AddHours(8), P1, "", 0)
         nhatky.Insert("admin", "Sửa phòng mã " & P2, NGAY.AddHours(9), 0, "", -1)
         Dim f As New frmbaocaochuyenphong With {.loaibaocao = 2}
-        f.Show()
         Try
-            f.dtp1.Value = NGAY
-            f.dtp2.Value = NGAY.AddDays(1)
-            Bam(f, "btn_xem_Click")
+            Xem(f, f.dtp1, f.dtp2, 1)
             Assert.Equal({"Kết thúc sửa phòng R8101", "Sửa phòng R8101"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Tác động").Value.ToString).ToArray)
         Finally
             f.Close()
@@ -246,11 +231,8 @@ Public Class ReportsTests
         lh.Insert()
         Call New chitietlohang(8101, 4.8, 200000, lh.malohang, lh.malohang, 0, 81, "Thịt bò", "kg", 81, 1, "200000").Insert()
         Dim f As New frmbaocaokhotonghop With {.loaibaocao = 0}
-        f.Show()
         Try
-            f.dtp1.Value = NGAY
-            f.dtp2.Value = NGAY.AddDays(3)
-            Bam(f, "btn_xem_Click")
+            Xem(f, f.dtp1, f.dtp2, 3)
             Assert.Equal(960000.0, CDbl(f.txt_tong_tien.Value))
         Finally
             f.Close()
