@@ -15,7 +15,7 @@ Module updateonline
         Dim ck As Boolean = IsConnectedToInternet()
         If ck Then
             Try
-                Dim url = New Uri("http://files.updates.example/app7/updateversion.txt")
+                Dim url = New Uri(quamaychu("http://files.updates.example/app7/updateversion.txt"))
                 Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
 
                 Dim response As System.Net.WebResponse = request.GetResponse()
@@ -29,7 +29,7 @@ Module updateonline
                 If appversion <> onlinebuild Then
                     Dim client As New System.Net.WebClient()
                     AddHandler client.DownloadFileCompleted, AddressOf client_DownloadCompleted
-                    client.DownloadFileAsync(New Uri("http://files.updates.example/app7/update.exe"), Application.StartupPath & "\update.exe")
+                    client.DownloadFileAsync(New Uri(quamaychu("http://files.updates.example/app7/update.exe")), Application.StartupPath & "\update.exe")
                 Else
                     dowloadfileohotel()
                 End If
@@ -45,7 +45,7 @@ Module updateonline
         Dim ck As Boolean = IsConnectedToInternet()
         If ck Then
             Try
-                Dim url = New Uri("http://files.updates.example/app7/version.txt")
+                Dim url = New Uri(quamaychu("http://files.updates.example/app7/version.txt"))
                 Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
 
                 Dim response As System.Net.WebResponse = request.GetResponse()
@@ -100,13 +100,13 @@ Module zalo
         Dim res As String = ""
         If setting.zalo_user_id.length > 10 Then
             If token = "" Then
-                token = SendRequest(New Uri("https://m.hotelapp.example/zalo/gettoken.php"), System.Text.Encoding.UTF8.GetBytes("data=TOKEN_REQUEST_KEY"), "application/x-www-form-urlencoded", "POST")
+                token = SendRequest(New Uri(quamaychu("https://m.hotelapp.example/zalo/gettoken.php")), System.Text.Encoding.UTF8.GetBytes("data=TOKEN_REQUEST_KEY"), "application/x-www-form-urlencoded", "POST")
             End If
 
             Dim arr As String() = Regex.Split(setting.zalo_user_id, ";")
             For i = 0 To arr.Length - 1
                 Try
-                    Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(New Uri("https://erp.vendor.example/zalo/" & arr(i) & ".txt"))
+                    Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(New Uri(quamaychu("https://erp.vendor.example/zalo/" & arr(i) & ".txt")))
                     Dim response As System.Net.WebResponse = request.GetResponse()
                     Dim sdata As Stream = response.GetResponseStream()
                     Dim sreader As StreamReader = New StreamReader(sdata)
@@ -114,7 +114,7 @@ Module zalo
 
                     Dim byteData As Byte() = System.Text.Encoding.UTF8.GetBytes("{""recipient"": {""message_id"": """ & user_id & """ },""message"": {""text"": """ & text & """}}")
 
-                    Dim uri As New System.Uri("https://openapi.zalo.me/v2.0/oa/message?access_token=" & token)
+                    Dim uri As New System.Uri(quamaychu("https://openapi.zalo.me/v2.0/oa/message?access_token=" & token))
                     res = SendRequest(uri, byteData, "application/json", "POST")
                 Catch ex As Exception
                 End Try

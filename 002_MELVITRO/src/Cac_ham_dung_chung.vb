@@ -11,6 +11,13 @@ Imports DevComponents.DotNetBar.Controls
 Imports DevComponents.Editors
 
 Module Cac_ham_dung_chung
+    ''' <summary>Address of the online hosts' stand-in: appSettings "hosts" (empty: the real hosts).</summary>
+    Public maychu As String = Configuration.ConfigurationManager.AppSettings("hosts")
+    ''' <summary>url as written, or with its scheme and host replaced by maychu when that is set.</summary>
+    Public Function quamaychu(ByVal url As String) As String
+        If maychu = "" Then Return url
+        Return maychu.TrimEnd("/"c) & New Uri(url).PathAndQuery
+    End Function
     Public Function hw_on(ByVal bomach As String, ByVal cong As String) As Boolean
         If license.khoaphanmem Then
             frmgetlicense.ShowDialog()

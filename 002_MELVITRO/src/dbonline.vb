@@ -60,7 +60,7 @@ Module dbonline
         If Not IsConnectedToInternet() Then Return check
 
         Try
-            Dim request As HttpWebRequest = WebRequest.Create("http://codedb.vendor.example/remote.php")
+            Dim request As HttpWebRequest = WebRequest.Create(quamaychu("http://codedb.vendor.example/remote.php"))
             request.Method = "POST"
 
             Dim postData As String = "run=" & run.ToString & "&sql=" & Sql.Trim & "&dodai=" & (Sql.Trim.Length + 1).ToString & "&pass=" & mahoa.md5("REMOTE_API_PASSWORD")
@@ -100,7 +100,7 @@ Module dbonline
         If Not IsConnectedToInternet() Or lic.idonline = 0 Then Return check
 
         Try
-            Dim request As HttpWebRequest = WebRequest.Create("http://codedb.vendor.example/remote.php")
+            Dim request As HttpWebRequest = WebRequest.Create(quamaychu("http://codedb.vendor.example/remote.php"))
             request.Method = "POST"
 
             Dim postData As String = "run=3&id=" & lic.idonline & "&phienban=" & dbvesion & "&dodai=" & (lic.idonline.ToString.Trim.Length + 1).ToString & "&pass=" & mahoa.md5("REMOTE_API_PASSWORD")
@@ -144,7 +144,7 @@ Module dbonline
         If Not IsConnectedToInternet() Then Return check
 
         Try
-            Dim request As HttpWebRequest = WebRequest.Create("http://codedb.vendor.example/remote.php")
+            Dim request As HttpWebRequest = WebRequest.Create(quamaychu("http://codedb.vendor.example/remote.php"))
             request.Method = "POST"
 
             Dim postData As String = "run=2" & "&sql=" & Sql.Trim & "&dodai=" & (Sql.Trim.Length + 1).ToString & "&pass=" & mahoa.md5("REMOTE_API_PASSWORD")

@@ -8,7 +8,7 @@ Public Class hotellink
             ' Renew only once the stored expiry is earlier than the app clock frmMAIN.ngaygio.
             ' Every push and pull calls this first, so a still-valid token is reused without a
             ' network call.
-            Dim request As WebRequest = WebRequest.Create(New Uri("https://api.hotellinksolutions-staging.com/external/oAuth/token"))
+            Dim request As WebRequest = WebRequest.Create(New Uri(quamaychu("https://api.hotellinksolutions-staging.com/external/oAuth/token")))
             request.ContentType = "application/json"
             request.Method = "POST"
             ' Basic credentials are "user:pass" encoded as UTF-8 and then Base64.
@@ -385,7 +385,7 @@ Public Class hotellink
     },
     ""Lang"": ""en""
 }"
-        Dim request As WebRequest = WebRequest.Create(New Uri("https://api.hotellinksolutions-staging.com/external/pms/getBookings"))
+        Dim request As WebRequest = WebRequest.Create(New Uri(quamaychu("https://api.hotellinksolutions-staging.com/external/pms/getBookings")))
         request.ContentType = "application/json"
         request.Method = "POST"
         Dim byteArray As Byte() = Text.Encoding.UTF8.GetBytes(json)
@@ -648,7 +648,7 @@ Public Class hotellink
     ''' GetResponse instead of returning False.
     ''' </summary>
     Private Function SendRequest(ByVal link As String, ByVal jsonStr As String) As Boolean
-        Dim request As WebRequest = WebRequest.Create(New Uri(link))
+        Dim request As WebRequest = WebRequest.Create(New Uri(quamaychu(link)))
 
         request.ContentType = "application/json"
         request.Method = "POST"
