@@ -3,13 +3,15 @@
 #   ./start.sh            database + build + conn.txt + run (Xvfb when there is no DISPLAY)
 #   ./start.sh --db-only  database only (CI: MariaDB on 127.0.0.1, database, user, schema)
 # Settings (environment): MELVITRO_DB (melvitro), MELVITRO_DB_USER (melvitro),
-# MELVITRO_DB_PASS (melvitro), MELVITRO_DB_PORT (3306).
+# MELVITRO_DB_PASS (melvitro), MELVITRO_DB_PORT (3306), MELVITRO_HOSTS_PORT (8105: the online hosts'
+# stand-in, stubs/hosts, whose own database is <database>_online).
 set -e
 ROOT="$(cd "$(dirname "$0")" && pwd)"
 DB="${MELVITRO_DB:-melvitro}"
 DBUSER="${MELVITRO_DB_USER:-melvitro}"
 DBPASS="${MELVITRO_DB_PASS:-melvitro}"
 DBPORT="${MELVITRO_DB_PORT:-3306}"
+HOSTSPORT="${MELVITRO_HOSTS_PORT:-8105}"
 SCHEMA="$ROOT/002_MELVITRO/src/sql/schema.sql"
 BIN="$ROOT/002_MELVITRO/src/bin/Debug/net48"
 
@@ -32,8 +34,10 @@ if [ -z "$(mysql -N -e "SHOW DATABASES LIKE '$DB'")" ]; then
   mysql "$DB" < "$SCHEMA"
   echo "database $DB created from $SCHEMA"
 fi
+# The online hosts' stand-in keeps the online copy in a database of its own.
+mysql -e "CREATE DATABASE IF NOT EXISTS \`${DB}_online\` CHARACTER SET utf8mb4 COLLATE utf8mb4_unicode_ci"
 for h in localhost 127.0.0.1; do
-  mysql -e "CREATE USER IF NOT EXISTS '$DBUSER'@'$h' IDENTIFIED BY '$DBPASS'; ALTER USER '$DBUSER'@'$h' IDENTIFIED BY '$DBPASS'; GRANT ALL ON \`$DB\`.* TO '$DBUSER'@'$h'"
+  mysql -e "CREATE USER IF NOT EXISTS '$DBUSER'@'$h' IDENTIFIED BY '$DBPASS'; ALTER USER '$DBUSER'@'$h' IDENTIFIED BY '$DBPASS'; GRANT ALL ON \`$DB\`.* TO '$DBUSER'@'$h'; GRANT ALL ON \`${DB}_online\`.* TO '$DBUSER'@'$h'"
 done
 [ "$1" = "--db-only" ] && exit 0
 
@@ -53,7 +57,18 @@ PY
 # The backup runs mysqldump from the program's folder (mariadb-client provides it).
 for n in mysqldump mysqldump.exe; do [ -e "$BIN/$n" ] || ln -s "$(command -v mysqldump)" "$BIN/$n"; done
 
-# 5. A display, then the program.
+# 5. The stand-in for the online hosts (stubs/hosts) on 127.0.0.1:$HOSTSPORT, its files in hosts/ beside
+#    the program, and the program's "hosts" setting pointed at it.
+HOSTSBIN="$ROOT/stubs/hosts/bin/Debug/net48"
+[ -f "$HOSTSBIN/hosts.exe" ] || (cd "$ROOT/stubs/hosts" && dotnet build -nologo -v q)
+(cd "$HOSTSBIN" && nohup mono hosts.exe "$HOSTSPORT" "$BIN/hosts" "Server=127.0.0.1;Port=$DBPORT;Uid=$DBUSER;Pwd=$DBPASS;Database=${DB}_online;CharSet=utf8mb4" >"$BIN/hosts.log" 2>&1 &)
+python3 - "$BIN/MELVITRO.exe.config" "http://127.0.0.1:$HOSTSPORT" <<'PY'
+import sys, re
+s = open(sys.argv[1], encoding='utf-8').read()
+open(sys.argv[1], 'w', encoding='utf-8').write(re.sub(r'(<add key="hosts" value=")[^"]*', lambda m: m.group(1) + sys.argv[2], s))
+PY
+
+# 6. A display, then the program.
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &
   export DISPLAY=:99

@@ -1,10 +1,10 @@
 ' Stand-in for the online hosts the program calls, which can't be reached here. The program sends
 ' to it when the appSettings entry "hosts" (MELVITRO.exe.config) names its address; start.sh does.
 '  - Online database proxy (remote.php): runs the posted SQL on a MariaDB database of its own
-'    (connection: third argument or MELVITRO_ONLINE_CONN). run 0 a statement (answer true), run 2 a
-'    query (answer {"true":[rows]}), run 3 makes the <id>_<table> tables of hotel id from the
-'    program's schema (online.sql beside this exe). A licence lookup, or any statement on `active`,
-'    is refused as a failed query.
+'    (connection: third argument or MELVITRO_ONLINE_CONN), as the program posts it: run 0 a
+'    statement (answer true), run 2 a query (answer {"true":[rows]}), run 3 makes the <id>_<table>
+'    tables of hotel id from the program's schema (online.sql beside this exe). A licence lookup,
+'    or any statement on `active`, is refused as a failed query.
 '  - OTA channel (external/oAuth/token, pms/saveInventory, pms/getBookings, pms/readNotification):
 '    a token for a Basic user:pass, checked on each call; each saved inventory is kept in
 '    ota/saved.txt; the bookings are the files in ota/bookings (one booking's JSON each), returned
@@ -58,7 +58,7 @@ Module Hosts
                     Dim f As New Dictionary(Of String, String)
                     For Each kv In body.Split("&"c)
                         Dim i = kv.IndexOf("="c)
-                        If i > 0 Then f(kv.Substring(0, i)) = Web.HttpUtility.UrlDecode(kv.Substring(i + 1))
+                        If i > 0 Then f(kv.Substring(0, i)) = kv.Substring(i + 1)
                     Next
                     gui(c, 200, online(f))
                 Case "/external/oAuth/token"
@@ -112,7 +112,8 @@ Module Hosts
 
     ' remote.php: the answer for run (0, 2, 3); "false" when the statement fails or is refused.
     Function online(f As Dictionary(Of String, String)) As String
-        Dim sql = If(f.ContainsKey("sql"), f("sql"), "")
+        ' The program posts the SQL as it is, not form-encoded, with & and = in it written char(38), char(61).
+        Dim sql = If(f.ContainsKey("sql"), f("sql"), "").Replace("char(38)", "&").Replace("char(61)", "=")
         If Regex.IsMatch(sql, "\bactive\b", RegexOptions.IgnoreCase) Then Return "false"
         Try
             Select Case f("run")

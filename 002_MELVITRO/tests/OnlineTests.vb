@@ -1,0 +1,171 @@
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' The jobs that talk to online hosts (online copy of the data, OTA channel, Zalo notices, update
+''' check), each through the program's own code against the hosts' stand-in (stubs/hosts), started
+''' here on a free port of 127.0.0.1 with its folder beside the tests and its online database
+''' (the test database's name + "_online", made by start.sh --db-only); the "hosts" setting is
+''' pointed at it. The online copy sits behind the licence: the test sets, in the test itself, the
+''' licence state the code reads and puts the trial state back.
+''' </summary>
+<Collection("program")>
+Public Class OnlineTests
+    Implements IClassFixture(Of ProgramFixture), IDisposable
+    Private ReadOnly maychu As Process
+    Private ReadOnly thumuc As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "hosts")
+    Private ReadOnly onlineconn As String
+
+    Public Sub New()
+        Dim b As New MySqlConnectionStringBuilder(ProgramFixture.ConnStr)
+        Dim ten = b.Database & "_online"
+        b.Database = ten
+        onlineconn = b.ConnectionString
+        b.Database = ""
+        Using c As New MySqlConnection(b.ConnectionString)
+            c.Open()
+            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & ten & "`; CREATE DATABASE `" & ten & "`", c).ExecuteNonQuery()
+        End Using
+        If Directory.Exists(thumuc) Then Directory.Delete(thumuc, True)
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        maychu = Process.Start(New ProcessStartInfo("mono", "hosts.exe " & port & " """ & thumuc & """ """ & onlineconn & """") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
+        MELVITRO.Cac_ham_dung_chung.maychu = "http://127.0.0.1:" & port
+        For i = 1 To 100
+            Try
+                Net.WebRequest.Create(MELVITRO.Cac_ham_dung_chung.maychu).GetResponse()
+            Catch ex As Net.WebException When ex.Response IsNot Nothing
+                Exit For
+            Catch ex As Net.WebException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MELVITRO.Cac_ham_dung_chung.maychu = ""
+        maychu.Kill()
+    End Sub
+
+    Private Function dongonline(sql As String) As DataTable
+        Dim dt As New DataTable
+        Using c As New MySqlConnection(onlineconn)
+            Call New MySqlDataAdapter(sql, c).Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub A_check_in_reaches_the_online_database_of_the_hotels_licence()
+        Dim cu = MELVITRO.license.lic, dv = MELVITRO.license.service, ol = MELVITRO.setting.chedoonline, bancu = MELVITRO.setting.dbonlineversion
+        ' A licence with online id 7 and the online service, online mode on, online tables not made yet.
+        MELVITRO.license.lic = New MELVITRO.active("", cu.idmay, "7", cu.ngay.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), cu.sophong, cu.loaiquanly, 0, 0, 0, 0, 0, 0, 0, "", "", "")
+        MELVITRO.license.service = True
+        MELVITRO.setting.chedoonline = True
+        MELVITRO.setting.dbonlineversion = ""
+        Try
+            Assert.True(MELVITRO.kiemtra_upload())
+            Assert.True(MELVITRO.dbonline.kiemtraphienbanonline())
+            Dim nhan As Date = MELVITRO.frmMAIN.ngaygio
+            MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, timekiemtoan, ghi_chu) values ('ONL1', 3, @datetime1, @datetime2, @datetime1, 'Khách (VIP) & co')", nhan, nhan.AddDays(1))
+            MELVITRO.thuephong.runonline = 1
+            MELVITRO.thuephong.Update_online()
+            Dim r = dongonline("select ma_phong, nhan_phong, ghi_chu, online from 7_thue_phong where hd_thue = 'ONL1'")
+            Assert.Equal(1, r.Rows.Count)
+            Assert.Equal(nhan.ToString("yyyy-MM-dd HH:mm:ss"), CDate(r.Rows(0)("nhan_phong")).ToString("yyyy-MM-dd HH:mm:ss"))
+            Assert.Equal("Khách (VIP) & co", r.Rows(0)("ghi_chu"))
+            Assert.Equal(7, CInt(r.Rows(0)("online")))
+            Assert.Equal(2, CInt(MELVITRO.db.filltb("select online from thue_phong where hd_thue = 'ONL1'").Rows(0)(0)))
+        Finally
+            MELVITRO.license.lic = cu
+            MELVITRO.license.service = dv
+            MELVITRO.setting.chedoonline = ol
+            MELVITRO.setting.dbonlineversion = bancu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_online_host_refuses_a_licence_lookup()
+        Using c As New MySqlConnection(onlineconn)
+            c.Open()
+            Call New MySqlCommand("create table active like " & New MySqlConnectionStringBuilder(ProgramFixture.ConnStr).Database & ".active; insert into active (`key`, idonline) values ('K-ONE', 7)", c).ExecuteNonQuery()
+        End Using
+        Dim dt As New DataTable
+        Assert.True(MELVITRO.dbonline.filltbonline(dt, "select * from khach_san where online = 7"))
+        Assert.Null(New MELVITRO.active("K-ONE").key)
+        Assert.False(New MELVITRO.active("K-ONE", "M1", "7", "", 0, "", 0, 0, 0, 0, 0, 0, 0, "", "", "").Update_key_active())
+    End Sub
+
+    <Fact>
+    Public Sub An_OTA_booking_put_into_the_channel_arrives_as_a_booking_and_is_acknowledged()
+        MELVITRO.db.runquery("insert into loai_phong values (31, 'Phòng OTA', '0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@', 0, 0)")
+        MELVITRO.db.runquery("insert into ota_loaiphong (maloaiphong, maloaiphongota) values ('31', 'R31')")
+        MELVITRO.db.runquery("insert into ota_rateplan (maloaiphongota, rateplanid) values ('R31', 'RP31')")
+        ' The channel account as frmota_setting saves it; no token yet.
+        MELVITRO.setting.ota_user = "hotel"
+        MELVITRO.setting.ota_pass = "secret"
+        MELVITRO.setting.ota_hotelid = "H31"
+        MELVITRO.setting.ota_hotelauthkey = "K31"
+        MELVITRO.setting.ota_hansudung = Nothing
+        Dim d = MELVITRO.frmMAIN.ngaygio.Date
+        Dim sach = Path.Combine(thumuc, "ota", "bookings", "OTA-77.json")
+        File.WriteAllText(sach, "{""NotificationType"": ""New"", ""BookingId"": ""OTA-77"", ""BookingDate"": ""D0 09:00:00"", ""CheckIn"": ""D1"", ""CheckOut"": ""D3"",
+            ""BookingStatus"": ""Confirmed"", ""BookingSource"": {""Name"": ""Agoda""}, ""BookingExtras"": [{""Amount"": 0}], ""Amount"": 1000000, ""TaxFee"": 0,
+            ""TaxFeeOnArrival"": 0, ""Discount"": 0, ""AdditionalComments"": """", ""PayAtHotel"": true,
+            ""Guests"": {""Title"": ""Mr"", ""FirstName"": ""An"", ""LastName"": ""Tran"", ""Email"": ""an@mail.test"", ""Phone"": ""0900"", ""Address"": ""1 Le Loi"", ""City"": ""Hue"", ""State"": """", ""PostalCode"": """", ""Country"": ""VN""},
+            ""Rooms"": [{""RoomId"": ""R31"", ""RatePlanId"": ""RP31"", ""Quantity"": 1, ""Amount"": 1000000, ""Adults"": 2, ""ExtraAdults"": 0, ""Children"": 0, ""ExtraChildren"": 0,
+                ""RoomRate"": {""RatePerNights"": [{""Date"": ""D1"", ""Rate"": 500000}, {""Date"": ""D2"", ""Rate"": 500000}]}}]}".Replace("D0", d.ToString("yyyy-MM-dd")).Replace("D1", d.AddDays(1).ToString("yyyy-MM-dd")).Replace("D2", d.AddDays(2).ToString("yyyy-MM-dd")).Replace("D3", d.AddDays(3).ToString("yyyy-MM-dd")))
+
+        Call New MELVITRO.hotellink().getbooking()
+        Dim dp = MELVITRO.db.filltb("select ma_dat_phong, nguon, batdau from dat_phong where mabooking = 'OTA-77'")
+        Assert.Equal(1, dp.Rows.Count)
+        Assert.Equal("Agoda", dp.Rows(0)("nguon"))
+        Assert.Equal(d.AddDays(1).AddHours(14), CDate(dp.Rows(0)("batdau")))
+        Assert.Equal(2, MELVITRO.db.filltb("select ngay from ota_banggia where madatphong = " & dp.Rows(0)(0)).Rows.Count)
+        ' The free rooms of the stay were pushed back and accepted, then the booking acknowledged.
+        Assert.True(MELVITRO.db.filltb("select ngay from ota_booking where rateplanid = 'RP31'").Rows.Count > 0)
+        Assert.False(File.Exists(sach))
+    End Sub
+
+    <Fact>
+    Public Sub A_check_in_notice_reaches_the_zalo_recipient_of_the_user_id()
+        Dim cu = MELVITRO.setting.zalo_user_id
+        Directory.CreateDirectory(Path.Combine(thumuc, "www", "zalo"))
+        File.WriteAllText(Path.Combine(thumuc, "www", "zalo", "84900000001.txt"), "R-5551")
+        MELVITRO.setting.zalo_user_id = "84900000001"
+        Try
+            MELVITRO.zalo.tbnhanphong("P101", "Khach A", 50000, "TP9")
+            Dim s = File.ReadAllText(Path.Combine(thumuc, "zalo.txt"))
+            Assert.StartsWith("to R-5551" & vbLf, s)
+            Assert.Contains("Khach A nhận P101", s)
+            Assert.Contains("Mã TP: TP9", s)
+        Finally
+            MELVITRO.setting.zalo_user_id = cu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_update_check_fetches_the_update_program_when_the_served_version_is_another()
+        Dim app7 = Path.Combine(thumuc, "www", "app7")
+        Directory.CreateDirectory(app7)
+        File.WriteAllText(Path.Combine(app7, "updateversion.txt"), "2.0.0.0")
+        File.WriteAllText(Path.Combine(app7, "update.exe"), "update 2.0.0.0")
+        Dim capnhat = Path.Combine(Windows.Forms.Application.StartupPath, "update.exe")
+        File.Delete(capnhat)
+        Try
+            MELVITRO.updateonline.checkupdate()
+            ' The download runs in the background; the file is locked while it is written.
+            For i = 1 To 100
+                Try
+                    If File.ReadAllText(capnhat) = "update 2.0.0.0" Then Exit For
+                Catch ex As IOException
+                End Try
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal("update 2.0.0.0", File.ReadAllText(capnhat))
+        Finally
+            File.Delete(capnhat)
+        End Try
+    End Sub
+End Class
