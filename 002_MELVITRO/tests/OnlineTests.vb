@@ -58,7 +58,7 @@ Public Class OnlineTests
 
     <Fact>
     Public Sub A_check_in_reaches_the_online_database_of_the_hotels_licence()
-        Dim cu = MELVITRO.license.lic, dv = MELVITRO.license.service, ol = MELVITRO.setting.chedoonline, bancu = MELVITRO.setting.dbonlineversion
+        Dim cu = MELVITRO.license.lic, dv = MELVITRO.license.service, ol = MELVITRO.setting.chedoonline, bancu = MELVITRO.setting.dbonlineversion, up = MELVITRO.setting.kiemtraupload
         ' A licence with online id 7 and the online service, online mode on, online tables not made yet.
         MELVITRO.license.lic = New MELVITRO.active("", cu.idmay, "7", cu.ngay.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), cu.sophong, cu.loaiquanly, 0, 0, 0, 0, 0, 0, 0, "", "", "")
         MELVITRO.license.service = True
@@ -82,6 +82,7 @@ Public Class OnlineTests
             MELVITRO.license.service = dv
             MELVITRO.setting.chedoonline = ol
             MELVITRO.setting.dbonlineversion = bancu
+            MELVITRO.setting.kiemtraupload = up
         End Try
     End Sub
 
