@@ -24,6 +24,7 @@ Module updateonline
                 Dim sreader As StreamReader = New StreamReader(sdata)
 
                 Dim onlinebuild As String = sreader.ReadToEnd()
+                sreader.Close()
 
 
                 If appversion <> onlinebuild Then
@@ -54,6 +55,7 @@ Module updateonline
                 Dim sreader As StreamReader = New StreamReader(sdata)
 
                 Dim onlinebuild As String = sreader.ReadToEnd()
+                sreader.Close()
 
                 If localfile.FileVersion <> onlinebuild Then
                     If MsgBox(dich("Chương trình có phiên bản mới. Bạn có muốn cập nhật không ?"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, dich("Cập nhật")) = MsgBoxResult.Yes Then
@@ -111,6 +113,7 @@ Module zalo
                     Dim sdata As Stream = response.GetResponseStream()
                     Dim sreader As StreamReader = New StreamReader(sdata)
                     Dim user_id As String = sreader.ReadToEnd()
+                    sreader.Close()
 
                     Dim byteData As Byte() = System.Text.Encoding.UTF8.GetBytes("{""recipient"": {""message_id"": """ & user_id & """ },""message"": {""text"": """ & text & """}}")
 

@@ -136,22 +136,29 @@ Public Class OnlineTests
         File.WriteAllText(Path.Combine(thumuc, "www", "zalo", "84900000001.txt"), "R-5551")
         MELVITRO.setting.zalo_user_id = "84900000001"
         Try
-            MELVITRO.zalo.tbnhanphong("P101", "Khach A", 50000, "TP9")
+            ' Three notices in a row (a hang fails the test instead of blocking it).
+            Assert.True(Task.Run(Sub()
+                                     For i = 1 To 3
+                                         MELVITRO.zalo.tbnhanphong("P10" & i, "Khach A", 50000, "TP" & i)
+                                     Next
+                                 End Sub).Wait(15000))
             Dim s = File.ReadAllText(Path.Combine(thumuc, "zalo.txt"))
             Assert.StartsWith("to R-5551" & vbLf, s)
             Assert.Contains("Khach A nhận P101", s)
-            Assert.Contains("Mã TP: TP9", s)
+            Assert.Contains("Mã TP: TP3", s)
         Finally
             MELVITRO.setting.zalo_user_id = cu
         End Try
     End Sub
 
     <Fact>
-    Public Sub The_update_check_fetches_the_update_program_when_the_served_version_is_another()
+    Public Sub The_update_check_fetches_the_update_program_of_another_version_and_runs_again()
+        ' The served update program (any assembly with a version will do) and its version.
         Dim app7 = Path.Combine(thumuc, "www", "app7")
         Directory.CreateDirectory(app7)
-        File.WriteAllText(Path.Combine(app7, "updateversion.txt"), "2.0.0.0")
-        File.WriteAllText(Path.Combine(app7, "update.exe"), "update 2.0.0.0")
+        Dim banmoi = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Raltavik.dll")
+        File.Copy(banmoi, Path.Combine(app7, "update.exe"))
+        File.WriteAllText(Path.Combine(app7, "updateversion.txt"), FileVersionInfo.GetVersionInfo(banmoi).FileVersion)
         Dim capnhat = Path.Combine(Windows.Forms.Application.StartupPath, "update.exe")
         File.Delete(capnhat)
         Try
@@ -159,12 +166,17 @@ Public Class OnlineTests
             ' The download runs in the background; the file is locked while it is written.
             For i = 1 To 100
                 Try
-                    If File.ReadAllText(capnhat) = "update 2.0.0.0" Then Exit For
+                    If File.ReadAllBytes(capnhat).SequenceEqual(File.ReadAllBytes(banmoi)) Then Exit For
                 Catch ex As IOException
                 End Try
                 Threading.Thread.Sleep(100)
             Next
-            Assert.Equal("update 2.0.0.0", File.ReadAllText(capnhat))
+            Assert.Equal(File.ReadAllBytes(banmoi), File.ReadAllBytes(capnhat))
+            ' Checked again (the update button, the exit): the same version, no download; a hang fails.
+            Assert.True(Task.Run(Sub()
+                                     MELVITRO.updateonline.checkupdate()
+                                     MELVITRO.updateonline.checkupdate()
+                                 End Sub).Wait(15000))
         Finally
             File.Delete(capnhat)
         End Try

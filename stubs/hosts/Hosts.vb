@@ -52,6 +52,7 @@ Module Hosts
         Dim body = New StreamReader(rq.InputStream, Encoding.UTF8).ReadToEnd()
         Dim p = rq.Url.AbsolutePath
         Dim a = If(rq.Headers("Authorization"), "")
+        Console.WriteLine(Now.ToString("HH:mm:ss ") & rq.HttpMethod & " " & rq.Url.PathAndQuery)
         If rq.HttpMethod = "POST" Then
             Select Case p
                 Case "/remote.php"
