@@ -115,7 +115,7 @@ Module Hosts
     Function online(f As Dictionary(Of String, String)) As String
         ' The program posts the SQL as it is, not form-encoded, with & and = in it written char(38), char(61).
         Dim sql = If(f.ContainsKey("sql"), f("sql"), "").Replace("char(38)", "&").Replace("char(61)", "=")
-        If Regex.IsMatch(sql, "\bactive\b", RegexOptions.IgnoreCase) Then Return "false"
+        If Regex.IsMatch(sql, "(\b(from|into|update|join|table|exists|truncate)\s+|,\s*)`?active\b", RegexOptions.IgnoreCase) Then Return "false"
         Try
             Select Case f("run")
                 Case "0"
