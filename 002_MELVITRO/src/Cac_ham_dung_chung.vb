@@ -1914,9 +1914,12 @@ Module Cac_ham_dung_chung
         ' Mono refuses to hide the row at a bound grid's list position, whatever the current cell:
         ' the position goes to the first row that stays, and when none stays the list is filtered
         ' empty (the filter is lifted again at the next search).
-        Dim ds As CurrencyManager = Nothing
-        If dgv.DataSource IsNot Nothing Then ds = CType(dgv.BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager)
-        If ds IsNot Nothing AndAlso CType(ds.List, DataView).RowFilter <> "" Then CType(ds.List, DataView).RowFilter = ""
+        Dim ds As CurrencyManager = Nothing, dv As DataView = Nothing
+        If dgv.DataSource IsNot Nothing Then
+            ds = CType(dgv.BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager)
+            dv = CType(ds.List, DataView)
+            If dv.RowFilter <> "" Then dv.RowFilter = ""
+        End If
         If txttimkiem.Text.Trim = "" Then
 
             If dgv.Rows.Count > 0 Then
@@ -1944,12 +1947,13 @@ Module Cac_ham_dung_chung
                     End If
 
                 Next
+                Dim dau As Integer = Array.IndexOf(hien, True)
                 If ds IsNot Nothing Then
-                    If Array.IndexOf(hien, True) < 0 Then
-                        CType(ds.List, DataView).RowFilter = "1 = 0"
+                    If dau < 0 Then
+                        dv.RowFilter = "1 = 0"
                         Exit Sub
                     End If
-                    ds.Position = Array.IndexOf(hien, True)
+                    ds.Position = dau
                 End If
                 For i As Integer = 0 To dgv.Rows.Count - 1
                     dgv.CurrentCell = Nothing

@@ -19,12 +19,13 @@ Imports MySql.Data.MySqlClient
 Imports Newtonsoft.Json.Linq
 
 Module Hosts
-    Dim dir, conn, tokens As String
+    Dim dir, conn, tokens, schema As String
 
     Sub Main(args As String())
         dir = Path.GetFullPath(args(1))
         conn = If(args.Length > 2, args(2), Environment.GetEnvironmentVariable("MELVITRO_ONLINE_CONN"))
         tokens = Path.Combine(dir, "tokens.txt")
+        schema = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "online.sql"))
         Directory.CreateDirectory(Path.Combine(dir, "www"))
         Directory.CreateDirectory(Path.Combine(dir, "ota", "bookings"))
         Try
@@ -135,7 +136,7 @@ Module Hosts
                     Return New JObject(New JProperty("true", rows)).ToString(Newtonsoft.Json.Formatting.None)
                 Case "3"
                     Dim id = CInt(f("id")).ToString()
-                    For Each m As Match In Regex.Matches(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "online.sql")), "CREATE TABLE IF NOT EXISTS `(\w+)`")
+                    For Each m As Match In Regex.Matches(schema, "CREATE TABLE IF NOT EXISTS `(\w+)`")
                         If m.Groups(1).Value <> "active" And m.Groups(1).Value <> "khach_san" Then bang(m.Groups(1).Value, id & "_" & m.Groups(1).Value)
                     Next
                     chay("update khach_san set phienban = '" & CInt(f("phienban")) & "' where online = " & id)
@@ -149,7 +150,7 @@ Module Hosts
 
     ' Makes table ten from the program's definition of table goc, when it is absent.
     Sub bang(goc As String, ten As String)
-        Dim m = Regex.Match(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "online.sql")), "CREATE TABLE IF NOT EXISTS `" & goc & "`(.*?);", RegexOptions.Singleline)
+        Dim m = Regex.Match(schema, "CREATE TABLE IF NOT EXISTS `" & goc & "`(.*?);", RegexOptions.Singleline)
         Try
             chay("CREATE TABLE IF NOT EXISTS `" & ten & "`" & m.Groups(1).Value)
         Catch ex As MySqlException
