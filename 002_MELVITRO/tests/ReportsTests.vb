@@ -209,6 +209,26 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Income_and_expense_export_totals_the_amounts_of_the_grid()
+        loaichiphi.Insert(81, "Điện nước")
+        Call New chiphi(NGAY.AddDays(20), "admin", "Thu", 0, 0, 0, 81, 0, 0, False, "", 1200000).Insert()
+        Call New chiphi(NGAY.AddDays(20), "admin", "Chi", 500000, 0, 0, 81, 0, 0, False, "", 0).Insert()
+        Dim f As New frmbaocaothuchi With {.loaibaocao = 0}
+        Try
+            Xem(f, f.dtp1, f.dtp2, 21)
+            Bam(f, "btnxuatexcel_Click")
+        Finally
+            f.Close()
+        End Try
+        Using fs As New FileStream(Path.Combine(Application.StartupPath, "BC", "baocaochiphi.xls"), FileMode.Open, FileAccess.Read)
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            ' The TỔNG CỘNG row comes last; Thu and Chi sit in columns E and F, after the numbering column.
+            Dim tong = sh.GetRow(sh.LastRowNum)
+            Assert.Equal({1200000.0, 500000.0}, {tong.GetCell(4).NumericCellValue, tong.GetCell(5).NumericCellValue})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Room_repair_report_leaves_out_room_edits()
         nhatky.Insert("admin", "Sửa phòng R8101", NGAY.AddHours(7), P1, "", 5)
         nhatky.Insert("admin", "Kết thúc sửa phòng R8101", NGAY.AddHours(8), P1, "", 0)

@@ -374,7 +374,11 @@ Public Class Range
         End Get
     End Property
 
-    ''' <summary>The first cell's value; setting it sets every cell. A text starting with "=" is a formula.</summary>
+    ''' <summary>
+    ''' The first cell's value; setting it sets every cell. A text is taken as typed input: one starting
+    ''' with "=" is a formula, one that reads as a number (current culture) is that number unless the
+    ''' cell is formatted as text ("@").
+    ''' </summary>
     Public Property Value As Object
         Get
             Dim o = Sd.LayO(R1, C1, False)
@@ -382,6 +386,7 @@ Public Class Range
             Return o.Value
         End Get
         Set(v As Object)
+            Dim so As Double
             For Each o In CacO(True)
                 If TypeOf v Is Range Then v = DirectCast(v, Range).Value
                 If TypeOf v Is String AndAlso CStr(v).StartsWith("=") AndAlso CStr(v).Length > 1 Then
@@ -389,6 +394,7 @@ Public Class Range
                 Else
                     o.Formula = Nothing
                     o.Value = If(IsDBNull(v), Nothing, v)
+                    If TypeOf v Is String AndAlso o.NumberFormat <> "@" AndAlso Double.TryParse(CStr(v), Globalization.NumberStyles.Float, Nothing, so) AndAlso Not Double.IsNaN(so) AndAlso Not Double.IsInfinity(so) Then o.Value = so
                 End If
             Next
         End Set
