@@ -43,7 +43,7 @@ Public Class frmNhapHang
         Dim dta As DataTable = db.filltb("select ma_dich_vu, ten_dich_vu, don_vi, giavon, chung_loai from dich_vu where nhaphang = true order by ten_dich_vu")
         dgvnhaphang.Rows.Clear()
         For i = 0 To dta.Rows.Count - 1
-            dgvnhaphang.Rows.Add(dta.Rows(i)(0), dta.Rows(i)(1), 0, dta.Rows(i)(2), strtoint(dta.Rows(i)(3).ToString), 0, dta.Rows(i)(4))
+            dgvnhaphang.Rows.Add(dta.Rows(i)(0), dta.Rows(i)(1), 0.0, dta.Rows(i)(2), strtoint(dta.Rows(i)(3).ToString), 0, dta.Rows(i)(4))
         Next
         tinhtong()
     End Sub

@@ -213,7 +213,7 @@ Partial Public Class frmkhach
             If MsgBox(dich("Bạn có chắc chắn muốn xóa khách hàng") & " " & dgvdskhach.Rows(e.RowIndex).Cells(4).Value.ToString & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 khach.Delete(mk)
                 nhatky.Insert(asset.taikhoan.taikhoan, "Xóa khách hàng " & dgvdskhach.Rows(e.RowIndex).Cells(4).Value.ToString, frmMAIN.ngaygio, 0, "", -1)
-                dgvdskhach.Rows.RemoveAt(e.RowIndex)
+                txttimkiem_TextChanged(sender, e)
             End If
         ElseIf e.ColumnIndex = 1 Then
             dgvdskhach.Rows(e.RowIndex).Cells(1).Value = Not CBool(If(dgvdskhach.Rows(e.RowIndex).Cells(1).Value, False))

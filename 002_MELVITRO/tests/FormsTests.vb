@@ -356,6 +356,23 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub Deleting_a_customer_lists_exactly_the_remaining_ones()
+        dangnhap()
+        For Each ten In {"Xoa Mot", "Xoa Hai", "Xoa Ba"}
+            Call New MELVITRO.khach(ten, "", "", "", "").Insert()
+        Next
+        Using f As New MELVITRO.frmkhach, t As New Timer With {.Interval = 300}
+            f.Show()
+            f.txttimkiem.Text = "Xoa "
+            ' Yes to the delete's confirmation (modal) once it shows.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            goi(f, "dgvdskhach_CellContentClick", f.dgvdskhach, New DataGridViewCellEventArgs(0, 1))
+            Assert.Equal("Xoa Ba|Xoa Mot", String.Join("|", f.dgvdskhach.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(4).Value))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_customer_export_puts_each_field_in_the_column_the_import_reads()
         dangnhap()
         Call New MELVITRO.khach("Tran Thi Xuat", "079456", "0911", "Hue", "Giao vien").Insert()

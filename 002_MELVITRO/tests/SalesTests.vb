@@ -115,6 +115,21 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Goods_receipt_keeps_a_fractional_quantity_typed_into_the_grid()
+        Dim f As New frmNhapHang
+        f.Show()
+        Dim r = f.dgvnhaphang.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = CAPHE)
+        ' Typed as the grid's editing does (2.5 or 2,5, as the culture writes it): the editor's text, parsed at the end of the edit.
+        f.dgvnhaphang.CurrentCell = r.Cells(2)
+        f.dgvnhaphang.BeginEdit(True)
+        f.dgvnhaphang.EditingControl.Text = (2.5).ToString
+        f.dgvnhaphang.EndEdit()
+        ' As btnluu reads it for the saved line.
+        Assert.Equal(2.5, strtodouble(r.Cells(2).Value.ToString))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Counter_sale_is_saved_with_its_invoice_and_lowers_the_stock()
         NhapHang(CAPHE, 5)
         Dim truoc = TonKho(CAPHE)

@@ -195,6 +195,20 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Virtual_room_prints_a_guest_typed_with_only_a_name()
+        Dim f As New MELVITRO.frmphongao
+        f.Show()
+        f.cbbtenphong.SelectedValue = 27
+        f.ckxemtruoc.Checked = False
+        f.dgvkhach.Rows.Add("", "Khach Chi Ten")
+        Dim tep = Path.Combine(Application.StartupPath, "print", "hoadon1.html")
+        If File.Exists(tep) Then File.Delete(tep)
+        f.btntraphong.PerformClick()
+        f.Dispose()
+        Assert.Contains("Khach Chi Ten", File.ReadAllText(tep))
+    End Sub
+
+    <Fact>
     Public Sub Booking_grid_shows_the_guest_of_a_booking_and_of_a_stay()
         Dim k = khachmoi("Khach Dat Truoc", "C112")
         Dim madp As Integer = MELVITRO.datphong.taoma()
