@@ -202,11 +202,11 @@ Namespace Editors
             RaiseEvent ValueChanged(Me, e)
         End Sub
 
-        ''' <summary>The text shown: formatted with DisplayFormat when not being typed in.</summary>
+        ''' <summary>The text shown: formatted with DisplayFormat when not being typed in, and for 0 (a box showing no digit for 0 is typed into as shown, so the typed digits are the number).</summary>
         Protected Sub UpdateText()
             Dim s As String
             Dim v As Object = BoxValue(_value)
-            If _entered AndAlso Not _leaving AndAlso Not MyBase.ReadOnly Then
+            If _entered AndAlso Not _leaving AndAlso Not MyBase.ReadOnly AndAlso (_value <> 0 OrElse _displayFormat = "") Then
                 s = Convert.ToString(v, CultureInfo.CurrentCulture)
             ElseIf _displayFormat <> "" Then
                 s = DirectCast(v, IFormattable).ToString(_displayFormat, CultureInfo.CurrentCulture)
