@@ -287,7 +287,7 @@ Partial Public Class frmCaiDat
         End If
         luu_boolean(cbtudongchebien, setting.tudongchebien, 34, 2)
         luu_boolean(ckbchitiethoadon, setting.chitiethoadon, 48, 2)
-        luu_boolean(ckbquydoi, setting.quydoidonvi, 54, 2)
+        luu_boolean(ckbquydoi, setting.quydoidonvi, 54, 4)
         mauhoadon.Update_defaul(cbngonngu.SelectedValue)
         Dim str As String = ""
         ' The last grid row is never saved. With a single row the saved string stays empty, and

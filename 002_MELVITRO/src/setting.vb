@@ -279,7 +279,7 @@ Module setting
 
         datphongsom = strtoint(dtsetting.Rows(53).Item(2).ToString, 12)
         datphongmuon = strtoint(dtsetting.Rows(53).Item(3).ToString, 12)
-        quydoidonvi = get_boolean(dtsetting, 54, 2, True)
+        quydoidonvi = get_boolean(dtsetting, 54, 4, True)
 
         txtdatphong = kytuxuongdong(dtsetting.Rows(54).Item(2).ToString)
         txtdatphongtooltip = kytuxuongdong(dtsetting.Rows(54).Item(3).ToString)

@@ -136,6 +136,24 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Unit_conversion_flag_saved_in_frmCaiDat_keeps_the_booked_cell_text()
+        Dim truoc As String = setting.txtdatphong
+        Try
+            Dim f As New frmCaiDat
+            f.Show()
+            f.ckbquydoi.Checked = True
+            Bam(f, "btnluu_Click")
+            f.Close()
+            setting.laythongtinnhanghi()
+            Assert.True(setting.quydoidonvi)
+            Assert.Equal(truoc, setting.txtdatphong)
+        Finally
+            db.runquery("update setting set dk = '' where id = 54")
+            setting.laythongtinnhanghi()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Right_taken_away_in_frmphan_quyen_is_off_after_the_next_login()
         Dim nhom As Integer = asset.taikhoan.manhomnguoidung
         Call New nguoidung("bcnv", Raltavik.mahoa.md5("1"), "Nhân viên báo cáo", "", NGAY, 0, nhom).Insert()
@@ -180,6 +198,21 @@ Public Class ReportsTests
         db.runquery("update setting set value1 = '', value2 = '' where id = 31")
         setting.laythongtinnhanghi()
         Assert.Equal(frmMAIN.ngaygio, setting.chondate1)
+    End Sub
+
+    ' ----- Settings row 31 of a fresh install
+
+    <Fact>
+    Public Sub Log_of_a_fresh_install_opens_on_today()
+        nhatky.Insert("admin", "Nhật ký hôm nay", frmMAIN.ngaygio.Date, 0, "", 0)
+        Dim f As New frmnhatky
+        f.Show()
+        Try
+            Dim nk = f.SuperTabControlPanel2.Controls.OfType(Of frmnhatkyhethong).First
+            Assert.Contains("Nhật ký hôm nay", nk.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Tác Động").Value.ToString))
+        Finally
+            f.Close()
+        End Try
     End Sub
 
     <Fact>

@@ -790,7 +790,7 @@ INSERT IGNORE INTO `setting` (`id`, `name`, `value1`, `value2`, `dk`) VALUES
 (28, 'ckbviewphongdatra', '0', '', ''),
 (29, 'timespace', '24', '', ''),
 (30, 'giodatphong/songaydatphong', '12', '3', ''),
-(31, 'chondate', '', '', '0'),
+(31, 'chondate', '', '', '3'),
 (32, 'celldp', '100', '50', ''),
 (33, 'LED', '0', '', ''),
 (34, 'tudongchebien/sapxep', '0', '0', ''),
