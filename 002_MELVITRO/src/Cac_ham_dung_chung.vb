@@ -179,13 +179,14 @@ Module Cac_ham_dung_chung
         End If
         Try
             If IsConnectedToInternet() Then
-                Dim url As New Uri("http://time.example/ohotel7/gettime.php")
+                Dim url As New Uri(quamaychu("http://time.example/ohotel7/gettime.php"))
                 Dim request As System.Net.WebRequest = Net.WebRequest.Create(url)
                 Dim response As System.Net.WebResponse = request.GetResponse()
                 Dim stream As System.IO.Stream = response.GetResponseStream()
                 Dim reader As New System.IO.StreamReader(stream)
 
                 Dim str As String = reader.ReadToEnd()
+                reader.Close()
                 Dim json As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(str)
                 Dim tontai As Boolean? = json("result")
                 If tontai Then

@@ -243,7 +243,7 @@ Module dbonline
             Dim str As String
 
 
-            Dim uriString As New Uri("http://files.vendor.example/ohotel7/ipclient.php")
+            Dim uriString As New Uri(quamaychu("http://files.vendor.example/ohotel7/ipclient.php"))
 
 
             request = WebRequest.Create(uriString)

@@ -181,4 +181,21 @@ Public Class OnlineTests
             File.Delete(capnhat)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub The_time_comes_from_the_clock_of_the_time_host()
+        Dim truoc = Now.AddSeconds(-1), t As Date
+        ' Three times in a row, as the 5-minute timer asks (a hang fails the test instead of blocking it).
+        Assert.True(Task.Run(Sub()
+                                 For i = 1 To 3
+                                     Assert.True(MELVITRO.Cac_ham_dung_chung.GetNISTDate(t))
+                                 Next
+                             End Sub).Wait(15000))
+        Assert.InRange(t, truoc, Now)
+    End Sub
+
+    <Fact>
+    Public Sub The_remote_ip_lookup_answers_the_callers_address()
+        Assert.Equal("127.0.0.1", MELVITRO.dbonline.getIPremote())
+    End Sub
 End Class

@@ -11,6 +11,8 @@
 '    until readNotification acknowledges them.
 '  - Zalo notices (zalo/gettoken.php, v2.0/oa/message): a token, checked on each message; each message
 '    is appended with its recipient to zalo.txt. The recipient id of a user id is www/zalo/<user id>.txt.
+'  - Time server (ohotel7/gettime.php): this machine's time; remote-IP lookup (ohotel7/ipclient.php):
+'    the caller's address.
 '  - Updates (app7/...) and the other files: GET serves the files under www/, 404 for the rest.
 ' Usage: mono hosts.exe <port> <folder> [<connection string>]   (listens on 127.0.0.1:<port>)
 Imports System.Data
@@ -102,6 +104,10 @@ Module Hosts
                 Case Else
                     gui(c, 404, "")
             End Select
+        ElseIf p = "/ohotel7/gettime.php" Then
+            gui(c, 200, New JObject(New JProperty("result", True), New JProperty("thoigian", Now.ToString("dd/MM/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))).ToString())
+        ElseIf p = "/ohotel7/ipclient.php" Then
+            gui(c, 200, rq.RemoteEndPoint.Address.ToString())
         Else
             Dim f = Path.GetFullPath(Path.Combine(dir, "www", Uri.UnescapeDataString(p).TrimStart("/"c)))
             If f.StartsWith(Path.Combine(dir, "www") & Path.DirectorySeparatorChar) AndAlso File.Exists(f) Then
