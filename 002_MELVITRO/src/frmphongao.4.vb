@@ -120,7 +120,7 @@ Partial Public Class frmphongao
             Dim j As Integer = 0
             ' A known customer id in cell 1 loads the stored customer. Otherwise the name and
             ' details are taken from cells 1 to 4 as typed.
-            If khach.kiemtra(Cac_ham_dung_chung.strtoint(dgvkhach.Rows(j).Cells(1).Value.ToString)) Then kh = New khach(Cac_ham_dung_chung.strtoint(dgvkhach.Rows(j).Cells(1).Value.ToString)) Else kh = New khach(dgvkhach.Rows(j).Cells(1).Value.ToString, Convert.ToString(dgvkhach.Rows(j).Cells(2).Value), Convert.ToString(dgvkhach.Rows(j).Cells(3).Value), Convert.ToString(dgvkhach.Rows(j).Cells(4).Value), "")
+            If khach.kiemtra(Cac_ham_dung_chung.strtoint(Convert.ToString(dgvkhach.Rows(j).Cells(1).Value))) Then kh = New khach(Cac_ham_dung_chung.strtoint(Convert.ToString(dgvkhach.Rows(j).Cells(1).Value))) Else kh = New khach(Convert.ToString(dgvkhach.Rows(j).Cells(1).Value), Convert.ToString(dgvkhach.Rows(j).Cells(2).Value), Convert.ToString(dgvkhach.Rows(j).Cells(3).Value), Convert.ToString(dgvkhach.Rows(j).Cells(4).Value), "")
         End If
         nhatky.Insert(asset.taikhoan.taikhoan, "In phòng ảo " & phong.tenphong, frmMAIN.ngaygio, phong.maphong, thuephog.mathuephong, -1)
         ' The invoice reads surcharge, discount and note from thuephog, so these must be copied

@@ -195,7 +195,7 @@ Public Class StayTests
     End Sub
 
     <Fact>
-    Public Sub Virtual_room_prints_a_guest_typed_with_only_a_name()
+    Public Sub Virtual_room_prints_a_guest_typed_with_only_a_name_or_only_an_ID()
         Dim f As New MELVITRO.frmphongao
         f.Show()
         f.cbbtenphong.SelectedValue = 27
@@ -204,8 +204,13 @@ Public Class StayTests
         Dim tep = Path.Combine(Application.StartupPath, "print", "hoadon1.html")
         If File.Exists(tep) Then File.Delete(tep)
         f.btntraphong.PerformClick()
-        f.Dispose()
         Assert.Contains("Khach Chi Ten", File.ReadAllText(tep))
+        ' Now the first row has an ID, phone and address but no name.
+        f.dgvkhach.Rows.Insert(0, "", Nothing, "C115", "0900", "Hà Nội")
+        File.Delete(tep)
+        f.btntraphong.PerformClick()
+        f.Dispose()
+        Assert.True(File.Exists(tep))
     End Sub
 
     <Fact>
