@@ -87,7 +87,7 @@ Public Class frmchuyenhangnoibo
     ''' Adds soluong to the current column 2 value. A code not yet in the grid gets a new row whose
     ''' base in column 4 is 0.
     ''' </summary>
-    Private Sub changeluonghang(ByVal dgv As DataGridViewX, ByVal madichvu As Integer, ByVal soluong As Integer, ByVal tendichvu As String, ByVal donvi As String, ByVal giavon As Integer)
+    Private Sub changeluonghang(ByVal dgv As DataGridViewX, ByVal madichvu As Integer, ByVal soluong As Double, ByVal tendichvu As String, ByVal donvi As String, ByVal giavon As Integer)
         Dim i As Integer, row As Integer = -1
         If dgv.Rows.Count > 0 Then
             For i = 0 To dgv.Rows.Count - 1
@@ -113,7 +113,7 @@ Public Class frmchuyenhangnoibo
     ''' figure rather than adding to it. With stock 10 and 3 moved, the source shows 7 and a
     ''' destination holding 5 shows 8.
     ''' </summary>
-    Private Sub hangton(ByVal dgv As DataGridViewX, ByVal madichvu As Integer, ByVal soluong As Integer, ByVal tendichvu As String, ByVal donvi As String, ByVal giavon As Integer)
+    Private Sub hangton(ByVal dgv As DataGridViewX, ByVal madichvu As Integer, ByVal soluong As Double, ByVal tendichvu As String, ByVal donvi As String, ByVal giavon As Integer)
         Dim i As Integer, row As Integer = -1
         If dgv.Rows.Count > 0 Then
             For i = 0 To dgv.Rows.Count - 1

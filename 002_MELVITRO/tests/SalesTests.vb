@@ -317,4 +317,47 @@ Public Class SalesTests
         Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
         Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
     End Sub
+
+    ' ----- Issue 26
+
+    ''' <summary>Types a number into a grid cell as its editing does; the end of the edit runs the form's CellEndEdit.</summary>
+    Private Shared Sub Go(dgv As DataGridView, r As DataGridViewRow, so As Double)
+        dgv.CurrentCell = r.Cells(2)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = so.ToString
+        dgv.EndEdit()
+    End Sub
+
+    <Fact>
+    Public Sub Stock_transfer_moves_a_fractional_quantity_typed_in_the_move_list_or_the_destination()
+        Const KHO2 As Integer = 72, THIT As Integer = 7103
+        Call New danhsachkho(KHO2, 0, "Kho bếp", 0).Insert()
+        Call New dichvu(THIT, 200000, THELOAI, "Thịt bò", "Kg", "Thực phẩm", True, True, False, False, False, False, "", 1, "Kg", 150000, "").Insert()
+        NhapHang(THIT, 2.5)
+        Using f As New frmchuyenhangnoibo, t As New Timer With {.Interval = 300}
+            f.Show()
+            f.cbloaikho1.SelectedValue = KHO
+            f.cbloaikho2.SelectedValue = KHO2
+            Dim hang = Function(dgv As DataGridView) dgv.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = THIT)
+            ' Yes to Lưu's confirmation (modal) once it shows.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            ' 0,5 typed in the move list over the 1 the move button put there.
+            f.dgvkhoxuat.CurrentCell = hang(f.dgvkhoxuat).Cells(6)
+            Goi(f, "dgvkhoxuat_CellContentClick", f.dgvkhoxuat, New DataGridViewCellEventArgs(6, f.dgvkhoxuat.CurrentRow.Index))
+            Go(f.dgvsohang, hang(f.dgvsohang), 0.5)
+            Assert.Equal(2.0, CDbl(hang(f.dgvkhoxuat).Cells(2).Value))
+            Assert.Equal(0.5, CDbl(hang(f.dgvkhonhap).Cells(2).Value))
+            f.btnluu.PerformClick()
+            Assert.Equal(0.5, CDbl(hang(f.dgvkhonhap).Cells(2).Value))
+            ' 1 typed in the destination over its 0,5 moves 0,5.
+            Go(f.dgvkhonhap, hang(f.dgvkhonhap), 1)
+            Assert.Equal(0.5, CDbl(hang(f.dgvsohang).Cells(2).Value))
+            Assert.Equal(1.5, CDbl(hang(f.dgvkhoxuat).Cells(2).Value))
+            f.btnluu.PerformClick()
+            ' Both grids reloaded from the saved lines.
+            Assert.Equal(1.5, CDbl(hang(f.dgvkhoxuat).Cells(2).Value))
+            Assert.Equal(1.0, CDbl(hang(f.dgvkhonhap).Cells(2).Value))
+        End Using
+    End Sub
 End Class
