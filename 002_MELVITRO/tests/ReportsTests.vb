@@ -291,4 +291,50 @@ Public Class ReportsTests
             f.Close()
         End Try
     End Sub
+
+    ' ----- Issue 26: the goods category and income/expense type of a fresh install
+
+    <Fact>
+    Public Sub Goods_and_an_expense_saved_with_their_boxes_as_they_start_show_in_the_stock_summary_and_the_income_report()
+        Dim hn As New frmTaoHangNhanh
+        hn.Show()
+        Dim ma1 As Integer = hn.txtmadichvu.Value
+        hn.txttendichvu.Text = "Chổi quét"
+        Bam(hn, "btnedt_Click")
+        Dim hh As New frmhanghoa
+        hh.Show()
+        Dim ma2 As Integer = hh.txtmadichvu.Value
+        hh.txttendichvu.Text = "Khăn lau"
+        hh.btnedt.PerformClick()
+        hh.Close()
+        Dim cp As New frmchi_phi
+        cp.Show()
+        cp.ckinhoadon.Checked = False
+        cp.dtp1.Value = NGAY.AddDays(21).AddHours(9)
+        cp.txtsotien.Value = 90000
+        cp.txtnoidung.Text = "Mua chổi"
+        Bam(cp, "btnedt_Click")
+        cp.Close()
+        ' The stock summary lists the warehouses' stock: it needs one.
+        Call New danhsachkho(82, 0, "Kho tổng", 0).Insert()
+        Dim f As New frmbaocaokhotonghop With {.loaibaocao = 0}
+        Try
+            Xem(f, f.dtp1, f.dtp2, 1)
+            Dim theloai = f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) {ma1, ma2}.Contains(CInt(r.Cells("Mã hàng hóa").Value))).Select(Function(r) r.Cells("Thể loại").Value.ToString)
+            Assert.Equal({"Hàng hóa chung", "Hàng hóa chung"}, theloai.ToArray)
+        Finally
+            f.Close()
+        End Try
+        Dim tc As New frmbaocaothuchi With {.loaibaocao = 0}
+        Try
+            tc.Show()
+            tc.dtp1.Value = NGAY.AddDays(21)
+            tc.dtp2.Value = NGAY.AddDays(22)
+            Bam(tc, "btn_xem_Click")
+            Assert.Equal({"Mua chổi"}, tc.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(5).Value.ToString).ToArray)
+            Assert.Equal(90000.0, CDbl(tc.txtchiphi.Value))
+        Finally
+            tc.Close()
+        End Try
+    End Sub
 End Class

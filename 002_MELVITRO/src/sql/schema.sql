@@ -933,6 +933,10 @@ INSERT IGNORE INTO `hinhthucnghi` (`hinhthuc`, `noidung`) VALUES
 (3, 'Theo ngày'),
 (4, 'Theo tuần'),
 (5, 'Theo tháng');
+-- A goods category and an income/expense type, so the boxes of frmhanghoa, frmTaoHangNhanh and
+-- frmchi_phi start on a row (the stock summary and the income/expense report join them inner).
+INSERT IGNORE INTO `theloaihanghoa` (`matheloaihanghoa`, `tentheloaihanghoa`, `online`) VALUES (1, 'Hàng hóa chung', 0);
+INSERT IGNORE INTO `loaichiphi` (`maloaichiphi`, `loaichiphi`) VALUES (1, 'Thu chi chung');
 INSERT IGNORE INTO `mauhoadon` (`kyhieu`, `ngonngu`, `macdinh`) VALUES ('vi', 'Tiếng Việt', 1);
 -- Administrator group: may log in (dangnhap 1) and holds every right (phanquyen digits 0..63 = 1).
 INSERT IGNORE INTO `nhomnguoidung` (`manhomnguoidung`, `tennhom`, `phanquyen`, `dangnhap`) VALUES (1, 'Quản trị', '1111111111111111111111111111111111111111111111111111111111111111', 1);
