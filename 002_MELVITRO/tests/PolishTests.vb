@@ -68,4 +68,53 @@ Public Class PolishTests
         End Using
         Assert.Equal(1.0, CDbl(MELVITRO.db.filltb("select tygia from hinhthucthanhtoan where mangoaite = 'USD'").Rows(0)(0)))
     End Sub
+
+    ''' <summary>A click at x (pixels from the box's left, 5 down), then the keys of phim (WM_CHAR), as the box receives them.</summary>
+    Private Shared Sub bamvago(o As TextBox, x As Integer, phim As String)
+        Dim wp = GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim h = o.Handle
+        For Each m In {Message.Create(h, &H201, New IntPtr(1), New IntPtr(&H50000 Or x)), Message.Create(h, &H202, IntPtr.Zero, New IntPtr(&H50000 Or x))}
+            wp.Invoke(o, {m})
+        Next
+        For Each c In phim
+            wp.Invoke(o, {Message.Create(h, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Limit_typed_left_of_the_zero_in_frmCaiDat_is_saved_as_typed()
+        dangnhap()
+        Dim truoc = MELVITRO.setting.gioihaninhoadon
+        Try
+            Using f As New MELVITRO.frmCaiDat
+                f.Show()
+                bamvago(f.txtgioihaninhoadon, 5, "24")
+                f.btnluu.PerformClick()
+            End Using
+            MELVITRO.setting.laythongtinnhanghi()
+            Assert.Equal(24, MELVITRO.setting.gioihaninhoadon)
+        Finally
+            MELVITRO.setting.Update_value2(78, truoc.ToString())
+            MELVITRO.setting.laythongtinnhanghi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Digit_typed_after_a_click_at_the_right_end_of_a_one_digit_box_is_added()
+        dangnhap()
+        Dim truoc = MELVITRO.setting.timeupdatepanel
+        Try
+            Using f As New MELVITRO.frmCaiDat
+                f.Show()
+                ' a click on the right end of the text "1" (the box's client width less 2): there Mono's TextBox puts the caret at 2
+                bamvago(f.txttimeupdatepanel, f.txttimeupdatepanel.ClientSize.Width - 2, "2")
+                f.btnluu.PerformClick()
+            End Using
+            MELVITRO.setting.laythongtinnhanghi()
+            Assert.Equal(12.0, MELVITRO.setting.timeupdatepanel)
+        Finally
+            MELVITRO.setting.Update_value2(81, truoc.ToString())
+            MELVITRO.setting.laythongtinnhanghi()
+        End Try
+    End Sub
 End Class

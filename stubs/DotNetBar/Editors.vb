@@ -202,12 +202,12 @@ Namespace Editors
             RaiseEvent ValueChanged(Me, e)
         End Sub
 
-        ''' <summary>The text shown: formatted with DisplayFormat when not being typed in, and for 0 (a box showing no digit for 0 is typed into as shown, so the typed digits are the number).</summary>
+        ''' <summary>The text shown: formatted with DisplayFormat when not being typed in; while typed in, the plain number, and no text for 0 (so the typed digits are the number wherever the caret stands).</summary>
         Protected Sub UpdateText()
             Dim s As String
             Dim v As Object = BoxValue(_value)
-            If _entered AndAlso Not _leaving AndAlso Not MyBase.ReadOnly AndAlso (_value <> 0 OrElse _displayFormat = "") Then
-                s = Convert.ToString(v, CultureInfo.CurrentCulture)
+            If _entered AndAlso Not _leaving AndAlso Not MyBase.ReadOnly Then
+                s = If(_value <> 0, Convert.ToString(v, CultureInfo.CurrentCulture), "")
             ElseIf _displayFormat <> "" Then
                 s = DirectCast(v, IFormattable).ToString(_displayFormat, CultureInfo.CurrentCulture)
             Else
@@ -279,6 +279,12 @@ Namespace Editors
             If MouseWheelValueChangeEnabled AndAlso InputMouseWheelEnabled AndAlso Not MyBase.ReadOnly AndAlso Focused Then
                 NumericValue = _value + If(e.Delta > 0, _increment, -_increment)
             End If
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            ' Mono's right-aligned TextBox puts the caret past a one-character text for a click on its right end
+            If SelectionStart > TextLength Then SelectionStart = TextLength
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
