@@ -59,11 +59,7 @@ Public Class PolishTests
         Using f As New MELVITRO.frmquydoingoaite
             f.Show()
             f.cbmangoaite.Text = "USD"
-            ' a click at the box's left end (WM_LBUTTONDOWN/UP at 5,5), then the key "1" (WM_CHAR), as the box receives them
-            Dim h = f.txttygia.Handle
-            For Each m In {Message.Create(h, &H201, New IntPtr(1), New IntPtr(&H50005)), Message.Create(h, &H202, IntPtr.Zero, New IntPtr(&H50005)), Message.Create(h, &H102, New IntPtr(AscW("1"c)), IntPtr.Zero)}
-                GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.txttygia, {m})
-            Next
+            bamvago(f.txttygia, 5, "1")
             f.btnluu.PerformClick()
         End Using
         Assert.Equal(1.0, CDbl(MELVITRO.db.filltb("select tygia from hinhthucthanhtoan where mangoaite = 'USD'").Rows(0)(0)))
