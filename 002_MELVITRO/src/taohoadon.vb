@@ -641,11 +641,8 @@ Module taohoadon
     End Sub
     Private Function sothuc(ByVal o As Object) As Double
         If o Is Nothing OrElse IsDBNull(o) Then Return 0
-        Dim kq As Double = 0
-        If TypeOf o Is String Then
-            Double.TryParse(CStr(o), System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.InvariantCulture, kq)
-            Return kq
-        End If
+        ' The forms' bill tables hold numbers as text in the program's culture (vi-VN: "0,5").
+        If TypeOf o Is String Then Return strtodouble(CStr(o))
         Try
             Return CDbl(o)
         Catch ex As Exception
