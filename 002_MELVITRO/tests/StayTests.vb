@@ -189,19 +189,22 @@ Public Class StayTests
         ' In the culture frmMAIN_Load sets, the bill line holds half a unit as the text "0,5".
         Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
-        Dim f As New MELVITRO.frmphongao
-        f.Show()
-        f.cbbtenphong.SelectedValue = 27
-        f.ckxemtruoc.Checked = False
-        f.dgvkho.CurrentCell = f.dgvkho.Rows(0).Cells(1)
-        goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, 0))
-        Assert.Equal("Nước suối", CStr(f.dgv_ban_hang.Rows(0).Cells(1).Value))
-        f.dgv_ban_hang.Rows(0).Cells(2).Value = 0.5
         Dim tep = Path.Combine(Application.StartupPath, "print", "hoadon1.html")
-        If File.Exists(tep) Then File.Delete(tep)
-        f.btntraphong.PerformClick()
-        f.Dispose()
-        Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+        Try
+            Using f As New MELVITRO.frmphongao
+                f.Show()
+                f.cbbtenphong.SelectedValue = 27
+                f.ckxemtruoc.Checked = False
+                f.dgvkho.CurrentCell = f.dgvkho.Rows(0).Cells(1)
+                goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, 0))
+                Assert.Equal("Nước suối", CStr(f.dgv_ban_hang.Rows(0).Cells(1).Value))
+                f.dgv_ban_hang.Rows(0).Cells(2).Value = 0.5
+                If File.Exists(tep) Then File.Delete(tep)
+                f.btntraphong.PerformClick()
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+        End Try
         Assert.Matches("Nước suối</td><td[^>]*>[^<]*</td><td[^>]*>0,5 ", File.ReadAllText(tep))
     End Sub
 
