@@ -1085,6 +1085,7 @@ namespace Raltavik
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[3] = ngay.ToString();
+                datetinhtien = datein + new TimeSpan(ngay * 7, 0, 0, 0);
                 if (tuan != 0)
                 {
 

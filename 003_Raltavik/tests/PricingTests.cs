@@ -40,6 +40,16 @@ public class TienPhongTests
         Assert.True(tp.theloai[2]);
         Assert.Equal(300000 + 100000, tp.nghidem());
     }
+
+    [Fact]
+    public void Week_stay_of_whole_weeks_is_billed_up_to_its_last_week()
+    {
+        var vao = new DateTime(2026, 3, 1, 14, 0, 0);
+        var tp = Stay(vao, vao.AddDays(14));
+        tp.nghituan();
+        Assert.Equal("2", tp.tien[3]);
+        Assert.Equal(vao.AddDays(14), tp.datetinhtien);
+    }
 }
 
 public class TienBanTests
