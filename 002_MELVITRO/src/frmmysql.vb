@@ -39,16 +39,17 @@ Public Class frmmysql
     Private Sub btnketnoi_Click(sender As Object, e As EventArgs) Handles btnketnoi.Click
         Dim connstr As String = "Server=" & txtserver.Text.Trim & ";Port=" & strtoint(txtport.Text, 3306) & ";Uid=" & txtuser.Text.Trim & ";Pwd=" & txtpass.Text & ";Database=" & txtdatabase.Text.Trim & ";CharSet=utf8mb4"
         Dim cnn As New MySql.Data.MySqlClient.MySqlConnection
+        Dim dong As String
         Try
             cnn.ConnectionString = connstr
             cnn.Open()
+            ' MaHoa refuses a character its modulus can't carry, so such a connection is not saved.
+            dong = New Raltavik.mahoa().MaHoa(connstr, 935, 5989)
         Catch ex As Exception
             lbthongbao.Text = "Kết nối thất bại: " & ex.Message
             cnn.Dispose()
             Return
         End Try
-        Dim mh As New Raltavik.mahoa
-        Dim dong As String = mh.MaHoa(connstr, 935, 5989)
         IO.File.WriteAllText(Application.StartupPath & "\conn.txt", dong & vbCrLf)
         ' The open connection replaces the one that failed, so this run goes on with it.
         db.connstr_mysql = dong

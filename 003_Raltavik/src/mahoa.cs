@@ -20,8 +20,8 @@ namespace Raltavik
             int result = 1;
             for (int i = count - 1; i >= 0; i--)
             {
-                result = result * result % n;
-                if (bits[i] == 1) result = result * m % n;
+                result = (int)((long)result * result % n);
+                if (bits[i] == 1) result = (int)((long)result * m % n);
             }
             return result;
         }
@@ -43,6 +43,7 @@ namespace Raltavik
             for (int i = 0; i < s.Length; i++)
             {
                 codes[i] = s[i];
+                if (codes[i] >= n) throw new ArgumentOutOfRangeException(nameof(s));
             }
 
             int[] encrypted = new int[codes.Length];
