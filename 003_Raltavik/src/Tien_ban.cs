@@ -25,8 +25,7 @@ namespace Raltavik
             this.datein = datein;
             this.dateout = dateout;
 
-            string[] value = new string[7];//Dai dien cho chuoi ket qua sau khi tach
-            value = Regex.Split(chuoi, ";");
+            string[] value = Regex.Split(chuoi, ";");//Dai dien cho chuoi ket qua sau khi tach
 
             gia1h = Int32.Parse(value[0]);
             donvilamtron = Int32.Parse(value[1]);

@@ -123,13 +123,12 @@ namespace Raltavik
             chuoi = str;
             datein = dt1;
             dateout = dt2;
-            string[] c = new string[11];
             // The price string is expected to hold 11 sections split by '@'. Section 0 is the flag
             // and price list held in giacung; sections 1 to 10 pair hour thresholds with prices
             // for hourly, early night, late night, early day and late day surcharges. With fewer
             // sections, indexing c throws.
-            c = Regex.Split(chuoi, "@");
-            string[] chuoi1 = Regex.Split(c[0].ToString(), ",");
+            string[] c = Regex.Split(chuoi, "@");
+            string[] chuoi1 = Regex.Split(c[0], ",");
             covert_arr(chuoi1, giacung);
             // Price strings with only 19 fields get a checkout hour (giacung[19]) equal to the
             // check-in hour giacung[8].
@@ -143,25 +142,25 @@ namespace Raltavik
             {
                 giacung[20] = 0;
             }
-            chuoi1 = Regex.Split(c[1].ToString(), ",");
+            chuoi1 = Regex.Split(c[1], ",");
             covert_arr(chuoi1, hgio);
-            chuoi1 = Regex.Split(c[2].ToString(), ",");
+            chuoi1 = Regex.Split(c[2], ",");
             covert_arr(chuoi1, tiengio);
-            chuoi1 = Regex.Split(c[3].ToString(), ",");
+            chuoi1 = Regex.Split(c[3], ",");
             covert_arr(chuoi1, hdemsom);
-            chuoi1 = Regex.Split(c[4].ToString(), ",");
+            chuoi1 = Regex.Split(c[4], ",");
             covert_arr(chuoi1, tiendemsom);
-            chuoi1 = Regex.Split(c[5].ToString(), ",");
+            chuoi1 = Regex.Split(c[5], ",");
             covert_arr(chuoi1, hdemmuon);
-            chuoi1 = Regex.Split(c[6].ToString(), ",");
+            chuoi1 = Regex.Split(c[6], ",");
             covert_arr(chuoi1, tiendemmuon);
-            chuoi1 = Regex.Split(c[7].ToString(), ",");
+            chuoi1 = Regex.Split(c[7], ",");
             covert_arr(chuoi1, hngaysom);
-            chuoi1 = Regex.Split(c[8].ToString(), ",");
+            chuoi1 = Regex.Split(c[8], ",");
             covert_arr(chuoi1, tienngaysom);
-            chuoi1 = Regex.Split(c[9].ToString(), ",");
+            chuoi1 = Regex.Split(c[9], ",");
             covert_arr(chuoi1, hngaymuon);
-            chuoi1 = Regex.Split(c[10].ToString(), ",");
+            chuoi1 = Regex.Split(c[10], ",");
             covert_arr(chuoi1, tienngaymuon);
 
             thoigianlamtron = thoigianlamtrongio;
