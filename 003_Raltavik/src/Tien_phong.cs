@@ -276,36 +276,34 @@ namespace Raltavik
         {
             // The daily price is the baseline. Each later type replaces it only when strictly
             // cheaper, so on a tie the type checked earlier wins.
-            int a = 3;
+            int loai = 3;
             long tien = nghingay();
 
             // Each nghi* call rewrites som, tien, muon and datetinhtien, so after auto those
             // fields describe the last type computed, not necessarily the one chosen.
             if (theloai[1] && tien > nghigio())
             {
-                a = 1;
+                loai = 1;
                 tien = nghigio();
             }
             if (theloai[2] && tien > nghidem())
             {
-                a = 2;
+                loai = 2;
                 tien = nghidem();
             }
             if (tien > nghituan() && theloai[4])
             {
-                a = 4;
+                loai = 4;
                 tien = nghituan();
             }
             if (tien > nghithang() && theloai[5])
             {
-                a = 5;
+                loai = 5;
                 tien = nghithang();
             }
 
-            long thanhtien;
             // The method returns the chosen type code (1 to 5, as in tinhtien), not the amount.
-            thanhtien = a;
-            return thanhtien;
+            return loai;
         }
 
       
