@@ -1059,41 +1059,41 @@ namespace Raltavik
             // Convert.ToInt32 rounds fractional days to the nearest whole day, halves to even.
             // Example: 2.5 days gives 2. Leftover days cost the daily price each, unless that is
             // more than a week's price, in which case a whole week is billed instead.
-            int tuan = Convert.ToInt32((dateout - datein).TotalDays);
-            int ngay = tuan / 7;
-            tuan = tuan % 7;
-            if (tuan * giacung[9] > giacung[10])
+            int ngay = Convert.ToInt32((dateout - datein).TotalDays);
+            int tuan = ngay / 7;
+            ngay = ngay % 7;
+            if (ngay * giacung[9] > giacung[10])
             {
-                ngay++;
-                tuan = 0;
+                tuan++;
+                ngay = 0;
             }
-            if (ngay == 0)
+            if (tuan == 0)
             {
                 tien[0] = giacung[10].ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[3] = "1";
-                datetinhtien = datein + new TimeSpan(Convert.ToInt32(tien[3]) * 7, 0, 0, 0);
+                datetinhtien = datein + new TimeSpan(7, 0, 0, 0);
 
             }
             else
             {
-                tien[0] = (giacung[10] * ngay).ToString();
+                tien[0] = (giacung[10] * tuan).ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                tien[3] = ngay.ToString();
-                datetinhtien = datein + new TimeSpan(ngay * 7, 0, 0, 0);
-                if (tuan != 0)
+                tien[3] = tuan.ToString();
+                datetinhtien = datein + new TimeSpan(tuan * 7, 0, 0, 0);
+                if (ngay != 0)
                 {
 
-                    DateTime dateouttemp = datein + new TimeSpan(ngay * 7, 0, 0, 0);
+                    DateTime dateouttemp = datein + new TimeSpan(tuan * 7, 0, 0, 0);
                     tien[2] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[0] = (tuan * giacung[9]).ToString();
+                    muon[0] = (ngay * giacung[9]).ToString();
                     muon[1] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
                     muon[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[3] = tuan.ToString();
+                    muon[3] = ngay.ToString();
                     // The leftover days are added to the billing end as days, not hours.
-                    datetinhtien = dateouttemp + new TimeSpan(Convert.ToInt32(muon[3]), 0, 0, 0);
+                    datetinhtien = dateouttemp + new TimeSpan(ngay, 0, 0, 0);
                 }
             }
             int kq = Convert.ToInt32(som[0]) + Convert.ToInt32(tien[0]) + Convert.ToInt32(muon[0]);
@@ -1111,15 +1111,15 @@ namespace Raltavik
         {
             this.reset_tien();
             // Same scheme with 30-day months and giacung[11] as the month price.
-            int tuan = Convert.ToInt32((dateout - datein).TotalDays);
-            int ngay = tuan / 30;
-            tuan = tuan % 30;
-            if (tuan * giacung[9] > giacung[11])
+            int ngay = Convert.ToInt32((dateout - datein).TotalDays);
+            int thang = ngay / 30;
+            ngay = ngay % 30;
+            if (ngay * giacung[9] > giacung[11])
             {
-                ngay++;
-                tuan = 0;
+                thang++;
+                ngay = 0;
             }
-            if (ngay == 0)
+            if (thang == 0)
             {
                 tien[0] = giacung[11].ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
@@ -1130,21 +1130,21 @@ namespace Raltavik
             }
             else
             {
-                tien[0] = (giacung[11] * ngay).ToString();
+                tien[0] = (giacung[11] * thang).ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                tien[3] = ngay.ToString();
-                datetinhtien = datein + new TimeSpan(ngay * 30, 0, 0, 0);
-                if (tuan != 0)
+                tien[3] = thang.ToString();
+                datetinhtien = datein + new TimeSpan(thang * 30, 0, 0, 0);
+                if (ngay != 0)
                 {
 
-                    DateTime dateouttemp = datein + new TimeSpan(ngay * 30, 0, 0, 0);
+                    DateTime dateouttemp = datein + new TimeSpan(thang * 30, 0, 0, 0);
                     tien[2] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[0] = (tuan * giacung[9]).ToString();
+                    muon[0] = (ngay * giacung[9]).ToString();
                     muon[1] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
                     muon[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[3] = tuan.ToString();
-                    datetinhtien = dateouttemp + new TimeSpan(tuan, 0, 0, 0);
+                    muon[3] = ngay.ToString();
+                    datetinhtien = dateouttemp + new TimeSpan(ngay, 0, 0, 0);
                 }
             }
             int kq = Convert.ToInt32(Convert.ToDouble(som[0]) + Convert.ToDouble(tien[0]) + Convert.ToDouble(muon[0]));
