@@ -356,9 +356,8 @@ namespace Raltavik
                     // section with more than 24 fields overflows the array.
                     n[i] = Convert.ToInt32(s);
                 }
-                catch (Exception e)
+                catch (Exception)
                 {
-                    e.ToString();
                     n[i] = 0;
                 }
                 finally
@@ -1232,7 +1231,7 @@ namespace Raltavik
             if (sogio > 0 && h.Length > 0)
             {
 
-                int ii = 0;
+                int nguong = 0;
                 for (int i = 0; i < h.Length; i++)
                 {
                     // Picks the smallest threshold in h that is at least sogio, in any array
@@ -1242,15 +1241,15 @@ namespace Raltavik
                     if (sogio <= h[i] && kiemtra == false)
                     {
                         kiemtra = true;
-                        ii = h[i];
+                        nguong = h[i];
                         sotien = tien[i];
                     }
                     // The first match is taken; later matches replace it only when their threshold
                     // is strictly smaller, so on equal thresholds the earlier price wins.
-                    if ((sogio <= h[i] && kiemtra != false) && ii > h[i])
+                    if ((sogio <= h[i] && kiemtra != false) && nguong > h[i])
                     {
 
-                        ii = h[i];
+                        nguong = h[i];
                         sotien = tien[i];
                     }
                 }
