@@ -83,7 +83,6 @@ namespace Raltavik
                     sophut = (int)(new DateTime(dateout.Year, dateout.Month, dateout.Day, dateout.Hour, dateout.Minute, 0) - new DateTime(datein.Year, datein.Month, datein.Day, datein.Hour, datein.Minute, 0)).TotalMinutes;
 
                     int sogoi = sophut / thoigian1goi; //so phut lam tron duoi
-                    int phi = tienmoban;
 
                     if (sogoi == 0)
                     {
@@ -94,7 +93,7 @@ namespace Raltavik
                     }
                     else
                     {
-                        if (sophut % thoigian1goi >= phi)
+                        if (sophut % thoigian1goi >= tienmoban)
                         {
                             sogoi += 1;
                         }
