@@ -123,13 +123,12 @@ namespace Raltavik
             chuoi = str;
             datein = dt1;
             dateout = dt2;
-            string[] c = new string[11];
             // The price string is expected to hold 11 sections split by '@'. Section 0 is the flag
             // and price list held in giacung; sections 1 to 10 pair hour thresholds with prices
             // for hourly, early night, late night, early day and late day surcharges. With fewer
             // sections, indexing c throws.
-            c = Regex.Split(chuoi, "@");
-            string[] chuoi1 = Regex.Split(c[0].ToString(), ",");
+            string[] c = Regex.Split(chuoi, "@");
+            string[] chuoi1 = Regex.Split(c[0], ",");
             covert_arr(chuoi1, giacung);
             // Price strings with only 19 fields get a checkout hour (giacung[19]) equal to the
             // check-in hour giacung[8].
@@ -143,25 +142,25 @@ namespace Raltavik
             {
                 giacung[20] = 0;
             }
-            chuoi1 = Regex.Split(c[1].ToString(), ",");
+            chuoi1 = Regex.Split(c[1], ",");
             covert_arr(chuoi1, hgio);
-            chuoi1 = Regex.Split(c[2].ToString(), ",");
+            chuoi1 = Regex.Split(c[2], ",");
             covert_arr(chuoi1, tiengio);
-            chuoi1 = Regex.Split(c[3].ToString(), ",");
+            chuoi1 = Regex.Split(c[3], ",");
             covert_arr(chuoi1, hdemsom);
-            chuoi1 = Regex.Split(c[4].ToString(), ",");
+            chuoi1 = Regex.Split(c[4], ",");
             covert_arr(chuoi1, tiendemsom);
-            chuoi1 = Regex.Split(c[5].ToString(), ",");
+            chuoi1 = Regex.Split(c[5], ",");
             covert_arr(chuoi1, hdemmuon);
-            chuoi1 = Regex.Split(c[6].ToString(), ",");
+            chuoi1 = Regex.Split(c[6], ",");
             covert_arr(chuoi1, tiendemmuon);
-            chuoi1 = Regex.Split(c[7].ToString(), ",");
+            chuoi1 = Regex.Split(c[7], ",");
             covert_arr(chuoi1, hngaysom);
-            chuoi1 = Regex.Split(c[8].ToString(), ",");
+            chuoi1 = Regex.Split(c[8], ",");
             covert_arr(chuoi1, tienngaysom);
-            chuoi1 = Regex.Split(c[9].ToString(), ",");
+            chuoi1 = Regex.Split(c[9], ",");
             covert_arr(chuoi1, hngaymuon);
-            chuoi1 = Regex.Split(c[10].ToString(), ",");
+            chuoi1 = Regex.Split(c[10], ",");
             covert_arr(chuoi1, tienngaymuon);
 
             thoigianlamtron = thoigianlamtrongio;
@@ -277,36 +276,34 @@ namespace Raltavik
         {
             // The daily price is the baseline. Each later type replaces it only when strictly
             // cheaper, so on a tie the type checked earlier wins.
-            int a = 3;
+            int loai = 3;
             long tien = nghingay();
 
             // Each nghi* call rewrites som, tien, muon and datetinhtien, so after auto those
             // fields describe the last type computed, not necessarily the one chosen.
             if (theloai[1] && tien > nghigio())
             {
-                a = 1;
+                loai = 1;
                 tien = nghigio();
             }
             if (theloai[2] && tien > nghidem())
             {
-                a = 2;
+                loai = 2;
                 tien = nghidem();
             }
             if (tien > nghituan() && theloai[4])
             {
-                a = 4;
+                loai = 4;
                 tien = nghituan();
             }
             if (tien > nghithang() && theloai[5])
             {
-                a = 5;
+                loai = 5;
                 tien = nghithang();
             }
 
-            long thanhtien;
             // The method returns the chosen type code (1 to 5, as in tinhtien), not the amount.
-            thanhtien = a;
-            return thanhtien;
+            return loai;
         }
 
       
@@ -359,9 +356,8 @@ namespace Raltavik
                     // section with more than 24 fields overflows the array.
                     n[i] = Convert.ToInt32(s);
                 }
-                catch (Exception e)
+                catch (Exception)
                 {
-                    e.ToString();
                     n[i] = 0;
                 }
                 finally
@@ -1062,41 +1058,41 @@ namespace Raltavik
             // Convert.ToInt32 rounds fractional days to the nearest whole day, halves to even.
             // Example: 2.5 days gives 2. Leftover days cost the daily price each, unless that is
             // more than a week's price, in which case a whole week is billed instead.
-            int tuan = Convert.ToInt32((dateout - datein).TotalDays);
-            int ngay = tuan / 7;
-            tuan = tuan % 7;
-            if (tuan * giacung[9] > giacung[10])
+            int ngay = Convert.ToInt32((dateout - datein).TotalDays);
+            int tuan = ngay / 7;
+            ngay = ngay % 7;
+            if (ngay * giacung[9] > giacung[10])
             {
-                ngay++;
-                tuan = 0;
+                tuan++;
+                ngay = 0;
             }
-            if (ngay == 0)
+            if (tuan == 0)
             {
                 tien[0] = giacung[10].ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[3] = "1";
-                datetinhtien = datein + new TimeSpan(Convert.ToInt32(tien[3]) * 7, 0, 0, 0);
+                datetinhtien = datein + new TimeSpan(7, 0, 0, 0);
 
             }
             else
             {
-                tien[0] = (giacung[10] * ngay).ToString();
+                tien[0] = (giacung[10] * tuan).ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                tien[3] = ngay.ToString();
-                datetinhtien = datein + new TimeSpan(ngay * 7, 0, 0, 0);
-                if (tuan != 0)
+                tien[3] = tuan.ToString();
+                datetinhtien = datein + new TimeSpan(tuan * 7, 0, 0, 0);
+                if (ngay != 0)
                 {
 
-                    DateTime dateouttemp = datein + new TimeSpan(ngay * 7, 0, 0, 0);
+                    DateTime dateouttemp = datein + new TimeSpan(tuan * 7, 0, 0, 0);
                     tien[2] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[0] = (tuan * giacung[9]).ToString();
+                    muon[0] = (ngay * giacung[9]).ToString();
                     muon[1] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
                     muon[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[3] = tuan.ToString();
+                    muon[3] = ngay.ToString();
                     // The leftover days are added to the billing end as days, not hours.
-                    datetinhtien = dateouttemp + new TimeSpan(Convert.ToInt32(muon[3]), 0, 0, 0);
+                    datetinhtien = dateouttemp + new TimeSpan(ngay, 0, 0, 0);
                 }
             }
             int kq = Convert.ToInt32(som[0]) + Convert.ToInt32(tien[0]) + Convert.ToInt32(muon[0]);
@@ -1114,15 +1110,15 @@ namespace Raltavik
         {
             this.reset_tien();
             // Same scheme with 30-day months and giacung[11] as the month price.
-            int tuan = Convert.ToInt32((dateout - datein).TotalDays);
-            int ngay = tuan / 30;
-            tuan = tuan % 30;
-            if (tuan * giacung[9] > giacung[11])
+            int ngay = Convert.ToInt32((dateout - datein).TotalDays);
+            int thang = ngay / 30;
+            ngay = ngay % 30;
+            if (ngay * giacung[9] > giacung[11])
             {
-                ngay++;
-                tuan = 0;
+                thang++;
+                ngay = 0;
             }
-            if (ngay == 0)
+            if (thang == 0)
             {
                 tien[0] = giacung[11].ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
@@ -1133,21 +1129,21 @@ namespace Raltavik
             }
             else
             {
-                tien[0] = (giacung[11] * ngay).ToString();
+                tien[0] = (giacung[11] * thang).ToString();
                 tien[1] = datein.ToString("HH:mm:ss dd/MM/yyyy");
                 tien[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                tien[3] = ngay.ToString();
-                datetinhtien = datein + new TimeSpan(ngay * 30, 0, 0, 0);
-                if (tuan != 0)
+                tien[3] = thang.ToString();
+                datetinhtien = datein + new TimeSpan(thang * 30, 0, 0, 0);
+                if (ngay != 0)
                 {
 
-                    DateTime dateouttemp = datein + new TimeSpan(ngay * 30, 0, 0, 0);
+                    DateTime dateouttemp = datein + new TimeSpan(thang * 30, 0, 0, 0);
                     tien[2] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[0] = (tuan * giacung[9]).ToString();
+                    muon[0] = (ngay * giacung[9]).ToString();
                     muon[1] = dateouttemp.ToString("HH:mm:ss dd/MM/yyyy");
                     muon[2] = dateout.ToString("HH:mm:ss dd/MM/yyyy");
-                    muon[3] = tuan.ToString();
-                    datetinhtien = dateouttemp + new TimeSpan(tuan, 0, 0, 0);
+                    muon[3] = ngay.ToString();
+                    datetinhtien = dateouttemp + new TimeSpan(ngay, 0, 0, 0);
                 }
             }
             int kq = Convert.ToInt32(Convert.ToDouble(som[0]) + Convert.ToDouble(tien[0]) + Convert.ToDouble(muon[0]));
@@ -1235,7 +1231,7 @@ namespace Raltavik
             if (sogio > 0 && h.Length > 0)
             {
 
-                int ii = 0;
+                int nguong = 0;
                 for (int i = 0; i < h.Length; i++)
                 {
                     // Picks the smallest threshold in h that is at least sogio, in any array
@@ -1245,15 +1241,15 @@ namespace Raltavik
                     if (sogio <= h[i] && kiemtra == false)
                     {
                         kiemtra = true;
-                        ii = h[i];
+                        nguong = h[i];
                         sotien = tien[i];
                     }
                     // The first match is taken; later matches replace it only when their threshold
                     // is strictly smaller, so on equal thresholds the earlier price wins.
-                    if ((sogio <= h[i] && kiemtra != false) && ii > h[i])
+                    if ((sogio <= h[i] && kiemtra != false) && nguong > h[i])
                     {
 
-                        ii = h[i];
+                        nguong = h[i];
                         sotien = tien[i];
                     }
                 }
