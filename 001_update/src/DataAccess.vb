@@ -715,9 +715,9 @@ Module DataAccess
         Dim result As String = ""
         If IO.File.Exists(Application.StartupPath & "\conn.txt") Then 'Mysql
             DBtype = 1
-            Dim ii As New IO.StreamReader(Application.StartupPath & "\conn.txt")
-            Dim s As String = ii.ReadLine
-            ii.Dispose()
+            Dim iread As New IO.StreamReader(Application.StartupPath & "\conn.txt")
+            Dim s As String = iread.ReadLine
+            iread.Dispose()
             Dim mh As New Raltavik.mahoa
             result = mh.GiaiMa(s, 4055, 5989)
         End If
