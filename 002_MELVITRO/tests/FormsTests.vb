@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The forms of issue 10 that their callers open: quick room creation, time-based and time-billed
+''' The forms that their callers open: quick room creation, time-based and time-billed
 ''' prices, the sample store pick, the store lock, manual processing, other sales, the payment edit,
 ''' the purge before a date and the OTA channel. Each form is shown modeless, given its input in its
 ''' controls, and saved through its own save path (the message after the save is the click's only).

@@ -65,7 +65,7 @@ Public Class ReportsTests
             Dim hien As Func(Of String) = Function() String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString).OrderBy(Function(x) x))
             Assert.Equal("BCHD1,BCHD2", hien())
             Assert.Equal(700000.0, CDbl(f.txt_tong_tien.Value))
-            ' Issue 19: the search box of the bound grid under Mono, a match, none, and cleared again.
+            ' The search box of the bound grid under Mono, a match, none, and cleared again.
             f.txttimkiem.Text = "bchd2"
             Assert.Equal("BCHD2", hien())
             Assert.Equal(200000.0, CDbl(f.txt_tong_tien.Value))
@@ -191,8 +191,6 @@ Public Class ReportsTests
         End Try
     End Sub
 
-    ' ----- Issue 19
-
     <Fact>
     Public Sub Report_period_of_a_fresh_install_falls_back_to_now()
         db.runquery("update setting set value1 = '', value2 = '' where id = 31")
@@ -292,7 +290,7 @@ Public Class ReportsTests
         End Try
     End Sub
 
-    ' ----- Issue 26: the goods category and income/expense type of a fresh install
+    ' ----- The goods category and income/expense type of a fresh install
 
     <Fact>
     Public Sub Goods_and_an_expense_saved_with_their_boxes_as_they_start_show_in_the_stock_summary_and_the_income_report()

@@ -246,7 +246,7 @@ Public Class SalesTests
         k.Close()
     End Sub
 
-    ' ----- Slips (issue 15)
+    ' ----- Slips
 
     <Fact>
     Public Sub Cafe_checkout_applies_a_stored_percentage_discount_to_the_services()
@@ -290,7 +290,6 @@ Public Class SalesTests
         Assert.Equal(DialogResult.None, f.btnxuatexcel.DialogResult)
         f.Close()
     End Sub
-    ' ----- Issue 18
 
     <Fact>
     Public Sub Cart_line_keeps_its_quantity_when_selling_past_the_stock_is_off()
@@ -317,8 +316,6 @@ Public Class SalesTests
         Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
         Assert.Equal(20000, BanLenBill(p.mathuephong, CAPHE, 1).sotien)
     End Sub
-
-    ' ----- Issue 26
 
     ''' <summary>Types a number into a grid cell as its editing does; the end of the edit runs the form's CellEndEdit.</summary>
     Private Shared Sub Go(dgv As DataGridView, r As DataGridViewRow, so As Double)

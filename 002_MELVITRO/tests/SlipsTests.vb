@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports MELVITRO
 
 ''' <summary>
-''' The plain slips of issues 14 and 15 that a test reaches through the program's own code: each
+''' The plain slips that a test reaches through the program's own code: each
 ''' test fails on the code before its mend. Slips behind a modal dialog or a device are checked by
 ''' running the screen instead.
 ''' </summary>
@@ -198,8 +198,6 @@ Public Class SlipsTests
         Assert.Equal(350500, CInt(f.dgvphong.Rows(r).Cells(6).Value))
         f.Hide()
     End Sub
-
-    ' ----- Issues 18 and 19
 
     <Fact>
     Public Sub Group_check_in_lets_the_unbooked_rooms_box_be_unticked()
