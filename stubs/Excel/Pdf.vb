@@ -14,8 +14,7 @@ Friend Module Pdf
         Using thu As New Bitmap(10, 10), g0 As Graphics = Graphics.FromImage(thu)
             For Each kv In sd.Cells
                 Dim c As Integer = CInt(kv.Key Mod 100000L), r As Integer = CInt(kv.Key \ 100000L)
-                Dim rr As Integer = r, cc As Integer = c
-                If sd.Merges.Any(Function(k) k.R1 = rr And k.C1 = cc And k.C2 > k.C1) Then Continue For
+                If sd.Merges.Any(Function(k) k.R1 = r And k.C1 = c And k.C2 > k.C1) Then Continue For
                 rongCot(c) = Math.Max(rongCot(c), CInt(Math.Min(400, g0.MeasureString(ChuO(kv.Value), font).Width + 8)))
             Next
         End Using
