@@ -80,7 +80,7 @@ Public Class Chart
     Friend Sub Ve(ByVal sh As ISheet)
         If _nguon Is Nothing Then Exit Sub
         Dim drawing As IDrawing = sh.CreateDrawingPatriarch()
-        ' 64 points to a default column, 15 points to a default row
+        ' 48 points (64 pixels) to a default column, 15 points to a default row
         Dim c1 As Integer = CInt(_trai / 48), r1 As Integer = CInt(_tren / 15)
         Dim anchor As IClientAnchor = drawing.CreateAnchor(0, 0, 0, 0, c1, r1, c1 + Math.Max(1, CInt(_rong / 48)), r1 + Math.Max(1, CInt(_cao / 15)))
         Dim chart As IChart = drawing.CreateChart(anchor)
