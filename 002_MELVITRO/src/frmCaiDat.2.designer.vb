@@ -1,4 +1,0 @@
-Partial Class frmCaiDat
-    Inherits DevComponents.DotNetBar.OfficeForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmkhachdoan
-    Inherits DevComponents.DotNetBar.OfficeForm
-
-End Class
