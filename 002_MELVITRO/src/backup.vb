@@ -28,8 +28,8 @@ Module backup
             Else
                 If IO.File.Exists(Application.StartupPath & "\mysqldump.exe") Then
                     Try
-                        Dim pppack As New Raltavik.mahoa
-                        Dim conns = pppack.GiaiMa(connstr_mysql, 4055, 5989)
+                        Dim mh As New Raltavik.mahoa
+                        Dim conns = mh.GiaiMa(connstr_mysql, 4055, 5989)
                         Dim mys() As String = conns.Split(";")
                         If mys.Length > 0 Then
                             Dim u As String = ""
