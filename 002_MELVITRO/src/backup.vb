@@ -9,7 +9,7 @@ Module backup
     ''' Returns the archive path, or "" when any step throws, because every exception is caught
     ''' here.
     ''' </summary>
-    Public Function backup̣() As String
+    Public Function backup() As String
         Dim st As String = ""
         Try
             ' The temp folder is emptied first so that the archive holds only this run's copy or
@@ -80,7 +80,7 @@ Module backup
         Dim zz As String = ""
         ' Without a trial or service license, nothing is backed up and "" is returned.
         If license.dangdungthu = True Or license.service = True Then
-            s = backup̣()
+            s = backup()
             zz = s
             ' Trial users and those with idonline 0 return here, so local pruning below never runs
             ' for them.
