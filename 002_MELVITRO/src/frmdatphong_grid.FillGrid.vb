@@ -354,14 +354,14 @@ Partial Public Class frmdatphong_grid
                 dgv.Rows(dgv.Rows.Count - 1).HeaderCell.Value = dgv.Rows(dgv.Rows.Count - 1).Cells(0).Value
                 dgv.Rows(dgv.Rows.Count - 1).Cells(0).Style.BackColor = Color.White
                 For j = 1 To dgv.Columns.Count - 1
-                    Dim hhh As String = "0;0;0;0;0"
+                    Dim tong As String = "0;0;0;0;0"
 
                     ' Totals start from five zero fields and sum every room type row, including
                     ' rows hidden when only totals are shown.
                     For i = sophong To sophong + soloaiphong - 1
-                        hhh = congchuoi(hhh, dgv.Rows(i).Cells(j).Tag.ToString)
+                        tong = congchuoi(tong, dgv.Rows(i).Cells(j).Tag.ToString)
                     Next
-                    Dim av As String() = hhh.Split(";")
+                    Dim av As String() = tong.Split(";")
                     Dim soconlai As Integer = strtoint(av(1)) + strtoint(av(2))
                     Dim soconlaithucte As Integer = av(0) - soconlai - av(3) - av(4)
                     Dim hieusuat As Integer

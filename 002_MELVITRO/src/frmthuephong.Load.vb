@@ -340,8 +340,8 @@ Partial Public Class frmthuephong
             ' the price string. For example, 90 there gives start + 90 minutes. With fewer than
             ' six fields t stays 0 and the end equals the start.
             If ttp.lp.theloai Mod 10 = 5 Then
-                Dim ssss = chuoigia(ttp.lp, dtp1.Value, dtp2.Value, cbsonguoi.SelectedValue)
-                Dim arrgia() = System.Text.RegularExpressions.Regex.Split(ssss, ";")
+                Dim chuoi = chuoigia(ttp.lp, dtp1.Value, dtp2.Value, cbsonguoi.SelectedValue)
+                Dim arrgia() = System.Text.RegularExpressions.Regex.Split(chuoi, ";")
                 Dim t As Integer = 0
                 If arrgia.Length >= 6 Then
                     t = strtoint(arrgia(5))
