@@ -14,7 +14,7 @@ Partial Public Class frmnhanbancafe
             SuperTabStrip1.TabLayoutType = eSuperTabLayoutType.SingleLine
         End If
         'phân quyền 
-        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_dich_vu_cho_cac_phong_dang_o)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
         ' The permission can only hide this panel. It never makes a panel visible that was already
         ' hidden.
         If GroupPanel6.Visible Then
@@ -27,7 +27,7 @@ Partial Public Class frmnhanbancafe
         If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru) Then
             txtgiamtru.Enabled = False
         End If
-        If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_gia_ban) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
             ' The column is chosen by index. Reordering the grid's columns changes which column
             ' this hides.
             dgv_ban_hang.Columns(8).Visible = False
@@ -105,7 +105,7 @@ Partial Public Class frmnhanbancafe
         cbbnhomphong.DisplayMember = "tendoan"
         ' Index -1 means no group. return_madatphong gives 0 when the text is also empty.
         cbbnhomphong.SelectedIndex = -1
-        If Not phanquyen2(Chuc_nang.Cho_phep_thay_doan) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_dat_phong) Then
             ' DropDownList stops typing a new group name, so return_madatphong cannot create a
             ' group for staff without this permission.
             cbbnhomphong.DropDownStyle = ComboBoxStyle.DropDownList
