@@ -71,7 +71,7 @@ Partial Public Class frmBanHang
         cbngonngu.ValueMember = mauhoadon._kyhieu
         cbngonngu.DisplayMember = mauhoadon._ngonngu
 
-        btnthemhangmoi.Visible = phanquyen2(15)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
 
         run = True
         cbloaikho_SelectedIndexChanged(sender, e)
@@ -213,7 +213,7 @@ Partial Public Class frmBanHang
                     End If
                 End If
                 ' Without permission 28 a saved quantity cannot be lowered.
-                If Not phanquyen2(28) Then
+                If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
                     If row.Cells(2).Value < row.Cells(6).Value Then row.Cells(2).Value = row.Cells(6).Value
                 End If
                 row.Cells(5).Value = CDbl(row.Cells(2).Value.ToString) * CDbl(row.Cells(4).Value.ToString)

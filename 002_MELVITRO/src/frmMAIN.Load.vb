@@ -245,9 +245,9 @@ Partial Public Class frmMAIN
         ' Nothing here enables it again.
         If phanquyen2(13) = False And phanquyen2(14) = False Then Me.btnTon_kho.Enabled = False
         Me.btngd_noi_bo.Enabled = phanquyen2(16)
-        Me.btn_ban_hang.Enabled = phanquyen2(32)
+        Me.btn_ban_hang.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
 
-        Me.lbdatphong.Enabled = phanquyen2(40)
+        Me.lbdatphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_dat_phong)
         Me.btntradoan.Enabled = phanquyen2(45)
         Me.btndatphong.Enabled = phanquyen2(47)
         Me.btnkhachdoan.Enabled = phanquyen2(47)

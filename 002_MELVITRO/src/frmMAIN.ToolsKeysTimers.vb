@@ -160,7 +160,7 @@ Partial Public Class frmMAIN
                 Call laythongtinnhanghi()
                 Call reset_panel()
             Case Keys.F9
-                If phanquyen2(40) Then lbdatphongnhanh_Click(sender, e)
+                If phanquyen2(Chuc_nang.Cho_phep_dat_phong) Then lbdatphongnhanh_Click(sender, e)
             Case Keys.F10
                 If phanquyen2(47) Then btndatphong_Click(sender, e)
             Case Keys.F11

@@ -15,7 +15,7 @@ Public Class frmQLkho
         If Not phanquyen2(6) Then
             nhaphang.Visible = False
         End If
-        If Not phanquyen2(15) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_them_hang_moi) Then
             danhsachkho.Visible = False
         End If
         If Not phanquyen2(23) Then

@@ -228,7 +228,7 @@ Public Class frmcafenhanh
 
                 ' Without permission 28, the quantity cannot go below what was already saved. This
                 ' also undoes a return-button decrement on a saved row.
-                If Not phanquyen2(28) Then
+                If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
                     If (dgv_ban_hang.CurrentRow.Cells(2).Value < dgv_ban_hang.CurrentRow.Cells(6).Value) Then
                         dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(6).Value
                     End If

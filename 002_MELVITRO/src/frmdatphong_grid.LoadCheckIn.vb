@@ -224,7 +224,7 @@ Partial Public Class frmdatphong_grid
                 Menutraphong.Enabled = False
                 ' Permission codes used here: 40 new booking, 43 check-in, 44 cancel, 41 or 42
                 ' edit, 45 check-out.
-                Menudatphong.Enabled = phanquyen2(40)
+                Menudatphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_dat_phong)
                 For i = 0 To dgv.GetCellCount(DataGridViewElementStates.Selected) - 1
                     If dgv.SelectedCells(i).Style.ForeColor = setcolor(setting.mauchudp0) Then
                         Menunhandatphong.Enabled = phanquyen2(43)

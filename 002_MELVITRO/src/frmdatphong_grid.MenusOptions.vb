@@ -227,7 +227,7 @@ Partial Public Class frmdatphong_grid
             btnhuydatphong.Enabled = False
             btnsuadatphong.Enabled = False
             btntraphong.Enabled = False
-            btndatphongmoi.Enabled = Cac_ham_dung_chung.phanquyen2(40)
+            btndatphongmoi.Enabled = Cac_ham_dung_chung.phanquyen2(Chuc_nang.Cho_phep_dat_phong)
             If dgv.SelectedCells.Count > 0 Then
 
                 For i = 0 To dgv.GetCellCount(DataGridViewElementStates.Selected) - 1

@@ -15,7 +15,7 @@ Partial Public Class frmkhachdoan
         cbtendoan.ValueMember = "madatphong"
         cbtendoan.DisplayMember = "tendoan"
         'check quyen
-        If Not phanquyen2(40) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_dat_phong) Then
             cbtendoan.DropDownStyle = ComboBoxStyle.DropDownList
             If cbtendoan.Items.Count = 0 Then
                 thongbao("Hiện tại không có đoàn nào")
@@ -38,7 +38,7 @@ Partial Public Class frmkhachdoan
         If phanquyen2(41) Then
             t.Rows.Add(1, "Đặt thêm phòng")
         End If
-        If phanquyen2(46) Then
+        If phanquyen2(Chuc_nang.Cho_phep_chon_thay_doan) Then
             t.Rows.Add(2, "Gộp phòng")
         End If
         ' When the user has none of the three rights, there is no action to choose, so the add

@@ -16,7 +16,7 @@ Partial Public Class frmkhachdoan
         If e.ColumnIndex = 6 And e.RowIndex >= 0 Then
             If dgvphong.CurrentRow.Cells(6).Value = dich("Hủy") Then
                 dgvphong.Rows.RemoveAt(e.RowIndex)
-            ElseIf dgvphong.CurrentRow.Cells(6).Value = dich("Xóa khỏi đoàn") And phanquyen2(46) Then
+            ElseIf dgvphong.CurrentRow.Cells(6).Value = dich("Xóa khỏi đoàn") And phanquyen2(Chuc_nang.Cho_phep_chon_thay_doan) Then
                 dgvphong.CurrentRow.Cells(6).Value = dich("Chờ xóa")
                 dgvphong.CurrentRow.Cells(5).Value = dich("Nhận phòng")
             ElseIf dgvphong.CurrentRow.Cells(6).Value = dich("Chờ xóa") Then

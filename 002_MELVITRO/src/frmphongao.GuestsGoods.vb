@@ -10,7 +10,7 @@ Partial Public Class frmphongao
     Private Sub dgv_ban_hang_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_ban_hang.CellValueChanged
         If e.ColumnIndex = 2 Then
             Try
-                If Not phanquyen2(28) Then
+                If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
                     ' When phanquyen2(28) is false, the quantity cannot go below the value in
                     ' column 6. Writing it back re-enters this handler once, and the clamp then
                     ' holds.

@@ -45,14 +45,14 @@ Partial Public Class frmthuephong
             LabelX1.Text = "Tiền bàn dự kiến"
         End If
         If setting.tabsingleline Then SuperTabStrip1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
-        btnthemhangmoi.Visible = phanquyen2(15)
-        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(32)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(32)
-        dgvchothue.ReadOnly = Not phanquyen2(32)
-        txtphuthu.Enabled = phanquyen2(26)
-        txtgiamtru.Enabled = phanquyen2(27)
-        dgv_ban_hang.Columns(8).Visible = phanquyen2(28)
-        dtp1.Enabled = phanquyen2(18)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
+        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        txtphuthu.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu)
+        txtgiamtru.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru)
+        dgv_ban_hang.Columns(8).Visible = phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi)
+        dtp1.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_thoi_gian_ra_vao)
         ' DoEvents lets queued events, including handlers on these controls, run while the form is
         ' only partly loaded.
         Application.DoEvents()
@@ -156,12 +156,12 @@ Partial Public Class frmthuephong
             cbbnhomphong.SelectedIndex = -1
             ' Without permission 40 the group can only be picked, not typed. With no open groups
             ' it is disabled; otherwise it needs permission 46.
-            If phanquyen2(40) = False Then
+            If phanquyen2(Chuc_nang.Cho_phep_dat_phong) = False Then
                 cbbnhomphong.DropDownStyle = ComboBoxStyle.DropDownList
                 If cbbnhomphong.Items.Count = 0 Then
                     cbbnhomphong.Enabled = False
                 Else
-                    cbbnhomphong.Enabled = phanquyen2(46)
+                    cbbnhomphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_chon_thay_doan)
                 End If
             End If
             ' Places the add-guest button over the guest grid's top-left header cell.

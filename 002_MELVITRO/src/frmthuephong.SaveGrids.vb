@@ -559,7 +559,7 @@ Partial Public Class frmthuephong
             End If
             Try
                 ' Without permission 28 the quantity cannot go below the saved one.
-                If phanquyen2(28) = False Then
+                If phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) = False Then
                     If dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value < dgv_ban_hang.Rows(e.RowIndex).Cells(6).Value Then dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value = dgv_ban_hang.Rows(e.RowIndex).Cells(6).Value
                 End If
                 dgv_ban_hang.Rows(e.RowIndex).Cells(5).Value = CDbl(dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value.ToString) * CDbl(dgv_ban_hang.Rows(e.RowIndex).Cells(4).Value.ToString)

@@ -191,7 +191,7 @@ Partial Public Class frmtrabancafe
                     End If
                     ' Without permission 28 the quantity cannot drop below the quantity loaded
                     ' with the stay.
-                    If Not phanquyen2(28) Then
+                    If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
                         If dgv_ban_hang.CurrentRow.Cells(2).Value < dgv_ban_hang.CurrentRow.Cells(6).Value Then
                             dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(6).Value
                         End If

@@ -7,22 +7,22 @@ Partial Public Class frmtrabancafe
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub frmtraphong_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        GroupPanel9.Visible = phanquyen2(32)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(32)
+        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
         ckbinchitiet.Visible = inorder
 
         If inorder Then ckbinchitiet.Checked = macdinhinorder
         If tabsingleline = True Then SuperTabStrip1.TabLayoutType = eSuperTabLayoutType.SingleLine
 
-        btnthemhangmoi.Visible = phanquyen2(15)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
 
-        If phanquyen2(26) = False Then txtphuthu.Enabled = False
+        If phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu) = False Then txtphuthu.Enabled = False
 
-        If phanquyen2(27) = False Then
+        If phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru) = False Then
             txtgiamtru.Enabled = False : txtgiamtruphantram.Enabled = False
         End If
 
-        If phanquyen2(28) = False Then dgv_ban_hang.Columns(8).Visible = False
+        If phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) = False Then dgv_ban_hang.Columns(8).Visible = False
 
         ' Each hidden group shrinks GroupPanel3 by one 28-pixel row.
         If layvat = False Then ckbvatdichvu.Visible = False : grpvat.Visible = False : GroupPanel3.Height -= 28

@@ -27,7 +27,7 @@ Partial Public Class frmtradoan
             cbtendoan.SelectedValue = madatphong
         End If
 
-        If phanquyen2(27) Then
+        If phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru) Then
             txtgiamtru.Enabled = True
             txtgiamtru.IsInputReadOnly = False
             txtgiamtru.BackgroundStyle.BackColor = Color.White

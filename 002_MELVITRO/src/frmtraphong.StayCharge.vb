@@ -26,7 +26,7 @@ Partial Public Class frmtraphong
             ckbinchitiet.Checked = setting.macdinhinorder
         End If
 
-        btnthemhangmoi.Visible = phanquyen2(15)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
         If setting.layvat = False Then
             ckbvatdichvu.Visible = False
             ckbvattienphong.Visible = False
@@ -39,12 +39,12 @@ Partial Public Class frmtraphong
             SuperTabStrip1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
         End If
 
-        GroupPanel9.Visible = phanquyen2(32)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(32)
-        dgvchothue.ReadOnly = Not phanquyen2(32)
+        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
 
-        If Not phanquyen2(26) Then txtphuthu.Enabled = False
-        If Not phanquyen2(27) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu) Then txtphuthu.Enabled = False
+        If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru) Then
             txtgiamtru.Enabled = False
             txtgiamtruphantram.Enabled = False
             txtgiamtrudichvu.Enabled = False
@@ -59,7 +59,7 @@ Partial Public Class frmtraphong
             txttienphong.Size = New Size(142, 23)
             txttienphong.Location = txtgiamtrutienphong.Location
         End If
-        If Not phanquyen2(28) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
             dgv_ban_hang.Columns(8).Visible = False
         End If
         thuephog = New thuephong(phong.mathuephong)

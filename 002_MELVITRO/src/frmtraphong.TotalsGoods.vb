@@ -243,7 +243,7 @@ Partial Public Class frmtraphong
             End If
             Try
                 ' Without permission 28, the quantity cannot go below the loaded quantity.
-                If phanquyen2(28) = False Then
+                If phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) = False Then
                     If dgv_ban_hang.CurrentRow.Cells(2).Value < dgv_ban_hang.CurrentRow.Cells(6).Value Then dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(6).Value
                 End If
                 ' Amount is quantity times price. If the conversion fails, the error is ignored
