@@ -8,7 +8,7 @@ Public Enum Chuc_nang
     Cho_phep_thay_doi_phu_thu = 26
     Cho_phep_thay_doi_giam_tru = 27
     Cho_phep_giam_so_luong_hang_da_goi = 28
-    Cho_phep_sua_dich_vu_cho_cac_phong_dang_o = 32
+    Cho_phep_ban_hang_dich_vu = 32
     Cho_phep_dat_phong = 40
     Cho_phep_chon_thay_doan = 46
 End Enum

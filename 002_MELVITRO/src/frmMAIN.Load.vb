@@ -245,7 +245,7 @@ Partial Public Class frmMAIN
         ' Nothing here enables it again.
         If phanquyen2(13) = False And phanquyen2(14) = False Then Me.btnTon_kho.Enabled = False
         Me.btngd_noi_bo.Enabled = phanquyen2(16)
-        Me.btn_ban_hang.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        Me.btn_ban_hang.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
 
         Me.lbdatphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_dat_phong)
         Me.btntradoan.Enabled = phanquyen2(45)

@@ -44,7 +44,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     MenuKhach_raNgoai.Enabled = True
                     MenuDoiPhong.Enabled = phanquyen2(39)
                     menuDonPhong.Enabled = True
@@ -277,7 +277,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     MenuKhach_raNgoai.Enabled = True
                     MenuDoiPhong.Enabled = phanquyen2(39)
                     menuDonPhong.Enabled = True
@@ -358,7 +358,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     MenuDoiPhong.Enabled = phanquyen2(39)
                     menuNhanDatPhong.Enabled = True
                     menuHuyDatPhong.Enabled = True
@@ -446,7 +446,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     menuDonPhong.Enabled = True
                     MenuDoiPhong.Enabled = phanquyen2(39)
 
@@ -516,7 +516,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     menuNhanDatPhong.Enabled = True
                     menuHuyDatPhong.Enabled = True
                     MenuDoiPhong.Enabled = phanquyen2(39)
@@ -557,7 +557,7 @@ Partial Public Class frmMAIN
 
                     MenuThuePhong.Enabled = True
                     menuThongtin_thuePhong.Enabled = True
-                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+                    MenuDichVu.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
                     MenuDoiPhong.Enabled = phanquyen2(39)
                     menuDonPhong.Enabled = True
                     Menusuaphong.Enabled = True

@@ -18,9 +18,9 @@ Partial Public Class frmnhanbancafe
         ' The permission can only hide this panel. It never makes a panel visible that was already
         ' hidden.
         If GroupPanel6.Visible Then
-            GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+            GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
         End If
-        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
         If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu) Then
             txtphuthu.Enabled = False
         End If

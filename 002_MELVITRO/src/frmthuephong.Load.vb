@@ -46,9 +46,9 @@ Partial Public Class frmthuephong
         End If
         If setting.tabsingleline Then SuperTabStrip1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
         btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
-        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
-        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
         txtphuthu.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu)
         txtgiamtru.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru)
         dgv_ban_hang.Columns(8).Visible = phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi)

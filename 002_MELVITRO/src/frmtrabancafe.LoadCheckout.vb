@@ -7,8 +7,8 @@ Partial Public Class frmtrabancafe
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub frmtraphong_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
         ckbinchitiet.Visible = inorder
 
         If inorder Then ckbinchitiet.Checked = macdinhinorder

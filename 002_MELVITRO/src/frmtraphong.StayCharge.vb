@@ -39,9 +39,9 @@ Partial Public Class frmtraphong
             SuperTabStrip1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
         End If
 
-        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
-        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_sua_dich_vu_cho_cac_phong_dang_o)
+        GroupPanel9.Visible = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
 
         If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu) Then txtphuthu.Enabled = False
         If Not phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru) Then
