@@ -350,14 +350,14 @@ Module Cac_ham_dung_chung
         Dim maloaiphong As Integer = lp.maloaiphong
         Dim chuoigiareturn As String = lp.chuoigia
 
-        If (Not songuoi = 0) And setting.chucnang(0) Then
+        If (Not songuoi = 0) And setting.chucnang(setting.type_chucnang.giatheosonguoi) Then
             Dim dtgiakhachdacbiet As DataTable = db.filltb("select maloaiphong2, chuoi_gia from giatheokhach inner join loai_phong on giatheokhach.maloaiphong2 = loai_phong.ma_loai_phong where maloaiphong1 = " & maloaiphong & " and magiakhach = " & songuoi)
             If dtgiakhachdacbiet.Rows.Count > 0 Then
                 maloaiphong = dtgiakhachdacbiet.Rows(0)(0).ToString
                 chuoigiareturn = dtgiakhachdacbiet.Rows(0)(1).ToString
             End If
         End If
-        If setting.chucnang(1) Then
+        If setting.chucnang(setting.type_chucnang.giaothoidiem) Then
             Dim wnp As DayOfWeek
             Dim wtp As DayOfWeek
 
@@ -2011,7 +2011,7 @@ Module Cac_ham_dung_chung
     End Function
 
     Public Sub tatthietbiphu(ByVal p As phong)
-        If setting.chucnang(7) Then
+        If setting.chucnang(setting.type_chucnang.thietbiphu) Then
             Dim dt As DataTable = db.filltb("select * from congtacphu where maphong = " & p.maphong)
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1

@@ -151,7 +151,7 @@ Partial Public Class frmBanHang
     End Sub
 
     Private Sub txttimkiem_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If e.KeyChar = Chr(13) And chucnang(5) Then
+        If e.KeyChar = Chr(13) And chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For i As Integer = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(i).Visible Then

@@ -93,15 +93,15 @@ Partial Public Class frmCaiDat
         ckbchuyenphongtheotime.Checked = setting.chuyenphongtheotime
         ckbchuyenphongtheotien.Checked = setting.chuyenphongtheotien
 
-        ckbgiatheosonguoi.Checked = setting.chucnang(0)
-        ckbgiathoidiem.Checked = setting.chucnang(1)
-        ckbchothuedo.Checked = setting.chucnang(2)
-        ckbquanlyquy.Checked = setting.chucnang(3)
-        ckbtichdiem.Checked = setting.chucnang(4)
-        ckbquetmavach.Checked = setting.chucnang(5)
-        ckbota.Checked = setting.chucnang(6)
-        ckbthietbiphu.Checked = setting.chucnang(7)
-        ckbsetkhomau.Checked = setting.chucnang(8)
+        ckbgiatheosonguoi.Checked = setting.chucnang(setting.type_chucnang.giatheosonguoi)
+        ckbgiathoidiem.Checked = setting.chucnang(setting.type_chucnang.giaothoidiem)
+        ckbchothuedo.Checked = setting.chucnang(setting.type_chucnang.thuedo)
+        ckbquanlyquy.Checked = setting.chucnang(setting.type_chucnang.quanlyquy)
+        ckbtichdiem.Checked = setting.chucnang(setting.type_chucnang.tichdiem)
+        ckbquetmavach.Checked = setting.chucnang(setting.type_chucnang.mavach)
+        ckbota.Checked = setting.chucnang(setting.type_chucnang.ota)
+        ckbthietbiphu.Checked = setting.chucnang(setting.type_chucnang.thietbiphu)
+        ckbsetkhomau.Checked = setting.chucnang(setting.type_chucnang.setkhomau)
 
         ckbtudongbackup.Checked = setting.tudongbackup
 

@@ -224,7 +224,7 @@ Partial Public Class frmMAIN
             Me.RibbonBarSOS.Visible = True
         End If
 
-        If setting.chucnang(7) = True Then
+        If setting.chucnang(setting.type_chucnang.thietbiphu) = True Then
             Me.Rbbthietbiphu.Visible = True
         Else
             Me.Rbbthietbiphu.Visible = False

@@ -171,7 +171,7 @@ Partial Public Class frmMAIN
 
                     If s.IndexOf("@tienphong") <> -1 Or s.IndexOf("@tongtien") <> -1 Or s.IndexOf("@conthu") <> -1 Then
                         Dim tienthuedo2 As Integer = 0
-                        If setting.chucnang(2) Then
+                        If setting.chucnang(setting.type_chucnang.thuedo) Then
                             tienthuedo2 = thuedo.tongthuedo(ttp.tp.mathuephong)
                         End If
                         s = s.Replace("@dichvu", themdau(ttp.tiendichvu))

@@ -24,7 +24,7 @@ Public Class frmQLkho
         If setting.quydoidonvi = False Then
             tabquydoi.Visible = False
         End If
-        If setting.chucnang(8) = False Then  'set kho mau 8
+        If setting.chucnang(setting.type_chucnang.setkhomau) = False Then  'set kho mau 8
             tabsetkhomau.Visible = False
         End If
         tabbckho.Visible = phanquyen2(55)

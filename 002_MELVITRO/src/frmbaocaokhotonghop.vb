@@ -549,7 +549,7 @@ Public Class frmbaocaokhotonghop
           SuanhaphangToolStripMenuItem.Visible = False
         End If
 
-        If cbbchonloaibaocao.SelectedIndex = 1 And setting.chucnang(5) Then
+        If cbbchonloaibaocao.SelectedIndex = 1 And setting.chucnang(setting.type_chucnang.mavach) Then
           InMãVạchToolStripMenuItem.Visible = True
         Else
           InMãVạchToolStripMenuItem.Visible = False

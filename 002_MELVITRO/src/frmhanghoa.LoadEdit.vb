@@ -23,9 +23,9 @@ Partial Public Class frmhanghoa
         napdulieu()
 
         ' Renting out (feature 2) and barcodes (feature 5) are shown only when they are on.
-        GroupPanel3.Visible = chucnang(2)
-        txtmavach.Visible = chucnang(5) : LabelX16.Visible = chucnang(5)
-        mavach.Visible = chucnang(5) : MenuinmavachToolStripMenuItem.Visible = chucnang(5)
+        GroupPanel3.Visible = chucnang(setting.type_chucnang.thuedo)
+        txtmavach.Visible = chucnang(setting.type_chucnang.mavach) : LabelX16.Visible = chucnang(setting.type_chucnang.mavach)
+        mavach.Visible = chucnang(setting.type_chucnang.mavach) : MenuinmavachToolStripMenuItem.Visible = chucnang(setting.type_chucnang.mavach)
         ckbchothue_CheckedChanged(sender, e)
         dich(Me)
     End Sub

@@ -322,7 +322,7 @@ Partial Public Class frmnhanbancafe
     End Sub
 
     Private Sub txttimkiem_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If e.KeyChar = Chr(13) And setting.chucnang(5) Then
+        If e.KeyChar = Chr(13) And setting.chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For i As Integer = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(i).Visible Then

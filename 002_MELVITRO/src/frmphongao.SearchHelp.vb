@@ -10,7 +10,7 @@ Partial Public Class frmphongao
     ''' and only the first row whose column 11 matches is opened.
     ''' </summary>
     Private Sub txttimkiem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If e.KeyChar = Chr(13) And chucnang(5) Then
+        If e.KeyChar = Chr(13) And chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For i As Integer = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(i).Visible = True Then

@@ -61,7 +61,7 @@ Public Class frmthongkebaocao
         End If
 
         ' The loyalty-point tab follows setting.chucnang(4) only, with no permission check.
-        tabtichdiem.Visible = setting.chucnang(4)
+        tabtichdiem.Visible = setting.chucnang(setting.type_chucnang.tichdiem)
 
         dich(Me)
 

@@ -105,7 +105,7 @@ Partial Public Class frmthuephong
                 End If
             Next
         End If
-        If setting.chucnang(2) Then
+        If setting.chucnang(setting.type_chucnang.thuedo) Then
             If db.filltb("select * from dich_vu where chothue like '%;%'").Rows.Count > 0 Then
                 Dim tabItem2 As New DevComponents.DotNetBar.SuperTabItem
                 tabItem2.Text = dich("Cho thuê")
@@ -309,7 +309,7 @@ Partial Public Class frmthuephong
                 ' Matches theloai exactly 2, not the last digit. Exactly one store with loaikho =
                 ' 1 prefills the sales grid, with the amount computed as quantity × unit price.
                 ' Zero or several such stores only show the label instead.
-                If ttp.lp.theloai = 2 And setting.chucnang(8) Then
+                If ttp.lp.theloai = 2 And setting.chucnang(setting.type_chucnang.setkhomau) Then
                     Dim kho As DataTable
                     kho = db.filltb("select makho from danhsachkho where loaikho = 1")
                     If kho.Rows.Count = 1 Then

@@ -26,7 +26,7 @@ Partial Public Class frmthuephong
     Private Sub txttimkiem_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttimkiem.KeyPress
         ' Enter triggers a code lookup only when setting.chucnang(5) is on. Hidden rows are
         ' skipped, so the current filter limits matches, and only the first match is added.
-        If e.KeyChar = Chr(13) And setting.chucnang(5) = True Then
+        If e.KeyChar = Chr(13) And setting.chucnang(setting.type_chucnang.mavach) = True Then
             If txttimkiem.Text = "" Then Exit Sub
             For i As Integer = 0 To dgvkho.Rows.Count - 1
                 If dgvkho.Rows(i).Visible = True Then

@@ -215,7 +215,7 @@ Partial Public Class frmthuephong
     End Sub
 
     Private Sub loadchothue()
-        If setting.chucnang(2) = False Then Exit Sub
+        If setting.chucnang(setting.type_chucnang.thuedo) = False Then Exit Sub
         dgvchothue.Rows.Clear()
         Dim tb As DataTable = db.filltb("select madichvu, tendichvu, soluong, dongia, donvi, thanhtien, batdau, ketthuc, tinhtrang, mathue, makho, thuedo.giavon, chung_loai from thuedo left join dich_vu on thuedo.madichvu = dich_vu.ma_dich_vu where mathuephong = @str", ttp.tp.mathuephong)
         For i As Integer = 0 To tb.Rows.Count - 1
@@ -249,7 +249,7 @@ Partial Public Class frmthuephong
     ''' inserted, others updated; a batch header "Cho thuê" is written when one is new or undone.
     ''' </summary>
     Private Sub luuchothue()
-        If setting.chucnang(2) = False Then Exit Sub
+        If setting.chucnang(setting.type_chucnang.thuedo) = False Then Exit Sub
         Dim cothem As Boolean = False
         For i As Integer = 0 To dgvchothue.Rows.Count - 1
             If CBool(dgvchothue.Rows(i).Cells(12).Value) = True Then

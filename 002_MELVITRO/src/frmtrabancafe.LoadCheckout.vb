@@ -143,7 +143,7 @@ Partial Public Class frmtrabancafe
             End If
         End If
 
-        grptichdiem.Visible = chucnang(4)
+        grptichdiem.Visible = chucnang(setting.type_chucnang.tichdiem)
 
         If grptichdiem.Visible = True Then
 

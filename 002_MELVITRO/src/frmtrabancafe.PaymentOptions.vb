@@ -214,7 +214,7 @@ Partial Public Class frmtrabancafe
     End Sub
 
     Private Sub txttimkiem_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If e.KeyChar = ChrW(13) And setting.chucnang(5) Then
+        If e.KeyChar = ChrW(13) And setting.chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For i = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(i).Visible Then

@@ -324,7 +324,7 @@ Partial Public Class frmtraphong
     End Sub
 
     Private Sub txttimkiem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If Asc(e.KeyChar) = 13 And setting.chucnang(5) Then
+        If Asc(e.KeyChar) = 13 And setting.chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For j As Integer = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(j).Visible Then

@@ -78,7 +78,7 @@ Partial Public Class frmtraphong
             Next
         End If
 
-        If setting.chucnang(2) Then
+        If setting.chucnang(setting.type_chucnang.thuedo) Then
 
             If dgvchothue.Rows.Count > 0 Then
                 For i = 0 To dgvchothue.Rows.Count - 1

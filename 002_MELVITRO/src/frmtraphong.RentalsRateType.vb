@@ -16,7 +16,7 @@ Partial Public Class frmtraphong
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub luuchothue()
-        If setting.chucnang(2) = False Then Exit Sub
+        If setting.chucnang(setting.type_chucnang.thuedo) = False Then Exit Sub
         Dim cothem As Boolean = False
         If dgvchothue.Rows.Count > 0 Then
             Dim i As Integer
@@ -63,7 +63,7 @@ Partial Public Class frmtraphong
         End If
     End Sub
     Private Sub loadchothue()
-        If setting.chucnang(2) = False Then Exit Sub
+        If setting.chucnang(setting.type_chucnang.thuedo) = False Then Exit Sub
         Dim tb As DataTable = db.filltb("select madichvu, tendichvu, soluong, dongia, donvi, thanhtien, batdau, " & _
                                        "ketthuc, tinhtrang, mathue, makho, thuedo.giavon, chung_loai from thuedo left join dich_vu on " & _
                                         "thuedo.madichvu = dich_vu.ma_dich_vu where mathuephong = '" + txtmathuephong.Text.Replace("\", "\\").Replace("'", "''") + "'")

@@ -131,7 +131,7 @@ Partial Public Class frmtraphong
                     End If
                 Next
             End If
-            If setting.chucnang(2) Then
+            If setting.chucnang(setting.type_chucnang.thuedo) Then
                 If db.filltb("select * from dich_vu where chothue like '%;%'").Rows.Count > 0 Then
                     Dim tabp As New DevComponents.DotNetBar.SuperTabItem
                     tabp.Text = dich("Cho thuê")
@@ -410,7 +410,7 @@ Partial Public Class frmtraphong
             btntraphong.Text = dich("Lưu lại")
             dgvkho.Columns(2).Visible = False
         End If
-        grptichdiem.Visible = setting.chucnang(4)
+        grptichdiem.Visible = setting.chucnang(setting.type_chucnang.tichdiem)
         If grptichdiem.Visible Then
             Dim chuoitichdiem() As String = Regex.Split(setting.chuoitichdiem, ";")
             ' The points setting needs at least four ";" fields. Field 3 is the unit label and

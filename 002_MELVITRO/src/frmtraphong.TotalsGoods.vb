@@ -116,7 +116,7 @@ Partial Public Class frmtraphong
             Next
         End If
         ' Rental charges count toward services only when setting.chucnang(2) is on.
-        If setting.chucnang(2) = True Then
+        If setting.chucnang(setting.type_chucnang.thuedo) = True Then
             If dgvchothue.Rows.Count > 0 Then
                 For j As Integer = 0 To dgvchothue.Rows.Count - 1
                     tong += dgvchothue.Rows(j).Cells(5).Value

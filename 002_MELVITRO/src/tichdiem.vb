@@ -12,7 +12,7 @@ Public Class tichdiem
         Return db.runquery(sqlstr, New String() {noidung, sohoadon}, New DateTime() {thoigian})
     End Function
     Public Shared Function diemcuakhach(ByVal makhach As Integer) As Integer
-        If setting.chucnang(4) And makhach > 0 Then
+        If setting.chucnang(setting.type_chucnang.tichdiem) And makhach > 0 Then
             ' The balance is sum(sotien * heso). Earning is stored with heso 1 and spending with
             ' heso -1, so spent points subtract.
             Return strtoint(db.filltb("select sum(sotien * heso) from tichdiem where makhach = " & makhach).Rows(0)(0).ToString)
@@ -22,7 +22,7 @@ Public Class tichdiem
     End Function
 
     Public Shared Sub tichdiem(ByVal hdtp As hoadontraphong)
-        If setting.chucnang(4) And hdtp.makhach > 0 Then
+        If setting.chucnang(setting.type_chucnang.tichdiem) And hdtp.makhach > 0 Then
             Dim sotien As Integer = 0
             ' chuoitichdiem is "mode;value". Mode 1 takes value percent of the bill: 500000 at 2
             ' gives 10000. Mode 2 gives one point per value of bill: 500000 at 1000 gives 500. Any
@@ -42,7 +42,7 @@ Public Class tichdiem
         End If
     End Sub
     Public Shared Sub sudungdiem(ByVal hdtp As hoadontraphong, ByVal sotien As Integer)
-        If setting.chucnang(4) And sotien > 0 Then
+        If setting.chucnang(setting.type_chucnang.tichdiem) And sotien > 0 Then
             ' heso -1 makes this amount count against the balance in diemcuakhach.
             Dim td As New tichdiem(frmMAIN.ngaygio, hdtp.makhach, sotien, -1, 3, hdtp.sohoadon, "Sử dụng")
             td.Insert()
