@@ -57,9 +57,9 @@ Module Cac_ham_dung_chung
                 If MELVITRO_GetDateTime(frmMAIN.ngaygio) Then
                     setting.congCOM = scompor(i)
                     If File.Exists(Application.StartupPath & "\com.txt") Then
-                        Dim djext As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
-                        djext.Write(setting.congCOM)
-                        djext.Dispose()
+                        Dim sw As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
+                        sw.Write(setting.congCOM)
+                        sw.Dispose()
                     Else
                         setting.Update_value1(25, setting.congCOM)
                     End If
@@ -81,9 +81,9 @@ Module Cac_ham_dung_chung
                         If hw_on(dtphong.Rows(0).Item(1), dtphong.Rows(0).Item(2)) Then
                             setting.congCOM = scompor(i)
                             If File.Exists(Application.StartupPath & "\com.txt") Then
-                                Dim djext As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
-                                djext.Write(setting.congCOM)
-                                djext.Dispose()
+                                Dim sw As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
+                                sw.Write(setting.congCOM)
+                                sw.Dispose()
                             Else
                                 setting.Update_value1(25, setting.congCOM)
                             End If
@@ -93,9 +93,9 @@ Module Cac_ham_dung_chung
                         If hw_off(dtphong.Rows(0).Item(1), dtphong.Rows(0).Item(2)) Then
                             setting.congCOM = scompor(i)
                             If File.Exists(Application.StartupPath & "\com.txt") Then
-                                Dim djext As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
-                                djext.Write(setting.congCOM)
-                                djext.Dispose()
+                                Dim sw As IO.StreamWriter = New StreamWriter(Application.StartupPath & "\com.txt")
+                                sw.Write(setting.congCOM)
+                                sw.Dispose()
                             Else
                                 setting.Update_value1(25, setting.congCOM)
                             End If

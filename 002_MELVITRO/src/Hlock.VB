@@ -14,7 +14,7 @@ Friend Class Hlock
 
     Public Shared Function rdCard() As Boolean
         Dim re As System.Text.StringBuilder
-        Dim retun As Boolean
+        Dim ketqua As Boolean
         Dim kq As Integer
         If khoathetu.initkhoathetu = 0 Then
             
@@ -33,24 +33,24 @@ Friend Class Hlock
         
 
      
-            retun = False
+            ketqua = False
 
             re = New System.Text.StringBuilder(128)
             kq = ReadCard(1, re)
             If Not kq = 0 Then
                 Cac_ham_dung_chung.MsgBox("Không thể đọc được thẻ, mã lỗi là: " & kq, MsgBoxStyle.Critical)
-                retun = False
+                ketqua = False
             Else
                 If re.ToString.Substring(0, 2) = "55" And re.ToString.Substring(4, 2) = "01" Then
-                    retun = True
+                    ketqua = True
                 Else
                     Cac_ham_dung_chung.MsgBox("Thẻ không có  trong khu vực cảm ứng" & vbLf & re.ToString, MsgBoxStyle.Exclamation)
-                    retun = False
+                    ketqua = False
                 End If
             End If
         
 
-        Return retun
+        Return ketqua
     End Function
 
     Public Shared Function ReadCard(ByRef mathe As String) As Boolean

@@ -55,36 +55,36 @@ Public Class frm_gd_noi_bo
 
         ' Builds the fund ledger by merging four sources into one table. The Quỹ column is left at
         ' 0 here and filled in later by cbbnv_SelectedIndexChanged, from the rows in grid order.
-        Dim nodfr As DataTable = db.filltb("select tai_khoan as [Tài khoản], chot_cong_no as [Thời gian], 'Còn tồn ' as [Nội dung] , con_lai as [Thu], 0 as [Chi], 0 as [Quỹ] from nguoi_dung where con_lai <> 0 ")
-        If nodfr.Rows.Count > 0 Then
-            For index8 As Integer = 0 To nodfr.Rows.Count - 1
-                dt.Rows.Add((nodfr.Rows(index8)(0)), (nodfr.Rows(index8)(1)), (nodfr.Rows(index8)(2)), (nodfr.Rows(index8)(3)), (nodfr.Rows(index8)(4)), (nodfr.Rows(index8)(5)))
+        Dim nguon As DataTable = db.filltb("select tai_khoan as [Tài khoản], chot_cong_no as [Thời gian], 'Còn tồn ' as [Nội dung] , con_lai as [Thu], 0 as [Chi], 0 as [Quỹ] from nguoi_dung where con_lai <> 0 ")
+        If nguon.Rows.Count > 0 Then
+            For index8 As Integer = 0 To nguon.Rows.Count - 1
+                dt.Rows.Add((nguon.Rows(index8)(0)), (nguon.Rows(index8)(1)), (nguon.Rows(index8)(2)), (nguon.Rows(index8)(3)), (nguon.Rows(index8)(4)), (nguon.Rows(index8)(5)))
             Next
         End If
 
-        nodfr = db.filltb("SELECT nhan_vien, date, ghi_chu , ma_hd , tien_thanh_toan FROM hoa_don_tra_phong left join hinhthucthanhtoan on hoa_don_tra_phong.mangoaite = hinhthucthanhtoan.mangoaite  where tt = 0 and  ( loaitien = 0 or loaitien is null ) ")
-        If nodfr.Rows.Count > 0 Then
-            For index8 As Integer = 0 To nodfr.Rows.Count - 1
-                dt.Rows.Add((nodfr.Rows(index8)(0)), (nodfr.Rows(index8)(1)), nodfr.Rows(index8)(2) & " " & nodfr.Rows(index8)(3), nodfr.Rows(index8)(4), 0, 0)
+        nguon = db.filltb("SELECT nhan_vien, date, ghi_chu , ma_hd , tien_thanh_toan FROM hoa_don_tra_phong left join hinhthucthanhtoan on hoa_don_tra_phong.mangoaite = hinhthucthanhtoan.mangoaite  where tt = 0 and  ( loaitien = 0 or loaitien is null ) ")
+        If nguon.Rows.Count > 0 Then
+            For index8 As Integer = 0 To nguon.Rows.Count - 1
+                dt.Rows.Add((nguon.Rows(index8)(0)), (nguon.Rows(index8)(1)), nguon.Rows(index8)(2) & " " & nguon.Rows(index8)(3), nguon.Rows(index8)(4), 0, 0)
             Next
         End If
-        nodfr = db.filltb("SELECT nv, date, noi_dung , thungoai , chiphi  FROM chi_phi where tt = 0")
-        If nodfr.Rows.Count > 0 Then
-            For index8 As Integer = 0 To nodfr.Rows.Count - 1
-                dt.Rows.Add((nodfr.Rows(index8)(0)), (nodfr.Rows(index8)(1)), (nodfr.Rows(index8)(2)), nodfr.Rows(index8)(3), nodfr.Rows(index8)(4), 0)
+        nguon = db.filltb("SELECT nv, date, noi_dung , thungoai , chiphi  FROM chi_phi where tt = 0")
+        If nguon.Rows.Count > 0 Then
+            For index8 As Integer = 0 To nguon.Rows.Count - 1
+                dt.Rows.Add((nguon.Rows(index8)(0)), (nguon.Rows(index8)(1)), (nguon.Rows(index8)(2)), nguon.Rows(index8)(3), nguon.Rows(index8)(4), 0)
             Next
         End If
 
         ' One unsettled handover can add two rows. When tt1 is false, the giver gets a Chi row.
         ' When tt2 is false, the receiver gets a Thu row for the same amount.
-        nodfr = db.filltb("select date, nv_giao, nv_nhan, so_tien, tt1, tt2 from giao_ca where tt1 = 0 or tt2 = 0")
-        If nodfr.Rows.Count > 0 Then
-            For index8 As Integer = 0 To nodfr.Rows.Count - 1
-                If nodfr.Rows(index8)(4) = False Then
-                    dt.Rows.Add((nodfr.Rows(index8)(1)), nodfr.Rows(index8)(0), nodfr.Rows(index8)(1) & " giao ca cho " & nodfr.Rows(index8)(2), 0, (nodfr.Rows(index8)(3)), 0)
+        nguon = db.filltb("select date, nv_giao, nv_nhan, so_tien, tt1, tt2 from giao_ca where tt1 = 0 or tt2 = 0")
+        If nguon.Rows.Count > 0 Then
+            For index8 As Integer = 0 To nguon.Rows.Count - 1
+                If nguon.Rows(index8)(4) = False Then
+                    dt.Rows.Add((nguon.Rows(index8)(1)), nguon.Rows(index8)(0), nguon.Rows(index8)(1) & " giao ca cho " & nguon.Rows(index8)(2), 0, (nguon.Rows(index8)(3)), 0)
                 End If
-                If nodfr.Rows(index8)(5) = False Then
-                    dt.Rows.Add((nodfr.Rows(index8)(2)), nodfr.Rows(index8)(0), nodfr.Rows(index8)(2) & " nhận giao ca từ " & nodfr.Rows(index8)(1), (nodfr.Rows(index8)(3)), 0, 0)
+                If nguon.Rows(index8)(5) = False Then
+                    dt.Rows.Add((nguon.Rows(index8)(2)), nguon.Rows(index8)(0), nguon.Rows(index8)(2) & " nhận giao ca từ " & nguon.Rows(index8)(1), (nguon.Rows(index8)(3)), 0, 0)
                 End If
             Next
         End If

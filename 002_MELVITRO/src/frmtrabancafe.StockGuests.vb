@@ -51,24 +51,24 @@ Partial Public Class frmtrabancafe
                                         ' Each ingredient is deducted (direction -1) by its recipe
                                         ' quantity times the quantity sold. For example, 0.02 per
                                         ' cup for 3 cups deducts 0.06.
-                                        Dim crbn As New chitietlohang(tbcb.Rows(i1)(0), tbcb.Rows(i1)(1) * soluongbanra, 0, CBC.malohang, 0, sol, 0, tbcb.Rows(i1)(2), tbcb.Rows(i1)(3), sol, -1, tbcb.Rows(i1)(4))
-                                        crbn.Insert()
+                                        Dim ct As New chitietlohang(tbcb.Rows(i1)(0), tbcb.Rows(i1)(1) * soluongbanra, 0, CBC.malohang, 0, sol, 0, tbcb.Rows(i1)(2), tbcb.Rows(i1)(3), sol, -1, tbcb.Rows(i1)(4))
+                                        ct.Insert()
                                         ' gvsp becomes the cost of one unit built from the recipe.
                                         ' For example, 0.02 * 100000 + 1 * 5000 = 7000.
                                         If setting.tudongtinhgiavongsp Then gvsp += (tbcb.Rows(i1)(1) * tbcb.Rows(i1)(4))
                                     Next
                                     If setting.tudongtinhgiavongsp Then
-                                        Dim bbc As DataTable = filltb("Select dich_vu.ma_dich_vu, sum(so_luong * heso) as [tonkho], dich_vu.giavon from (( chi_tiet_lo_hang inner join dich_vu on chi_tiet_lo_hang.ma_dich_vu = dich_vu.ma_dich_vu ) inner join theloaihanghoa on dich_vu.the_loai = theloaihanghoa.matheloaihanghoa ) inner join lo_hang on lo_hang.id = chi_tiet_lo_hang.ma_lo_hang where dich_vu.ma_dich_vu = " & CInt(masp) & " group by dich_vu.ma_dich_vu, dich_vu.giavon ")
-                                        If bbc.Rows.Count > 0 Then
+                                        Dim dt As DataTable = filltb("Select dich_vu.ma_dich_vu, sum(so_luong * heso) as [tonkho], dich_vu.giavon from (( chi_tiet_lo_hang inner join dich_vu on chi_tiet_lo_hang.ma_dich_vu = dich_vu.ma_dich_vu ) inner join theloaihanghoa on dich_vu.the_loai = theloaihanghoa.matheloaihanghoa ) inner join lo_hang on lo_hang.id = chi_tiet_lo_hang.ma_lo_hang where dich_vu.ma_dich_vu = " & CInt(masp) & " group by dich_vu.ma_dich_vu, dich_vu.giavon ")
+                                        If dt.Rows.Count > 0 Then
                                             ' The new cost is a weighted average of current stock
                                             ' and the newly made units. For example, 10 in stock
                                             ' at 6000 plus 2 made at 7000 gives (60000 + 14000) /
                                             ' 12 = 6166.67, which the grid shows as 6167. The
                                             ' check avoids dividing by zero when the stock plus
                                             ' the units made total zero.
-                                            If bbc.Rows(0)(1) + soluongbanra <> 0 Then
-                                                dichvu.Updategiavon(masp, (bbc.Rows(0)(1) * bbc.Rows(0)(2) + gvsp * soluongbanra) / (bbc.Rows(0)(1) + soluongbanra))
-                                                dgv_ban_hang.Rows(ii).Cells(11).Value = CInt((bbc.Rows(0)(1) * bbc.Rows(0)(2) + gvsp * soluongbanra) / (bbc.Rows(0)(1) + soluongbanra))
+                                            If dt.Rows(0)(1) + soluongbanra <> 0 Then
+                                                dichvu.Updategiavon(masp, (dt.Rows(0)(1) * dt.Rows(0)(2) + gvsp * soluongbanra) / (dt.Rows(0)(1) + soluongbanra))
+                                                dgv_ban_hang.Rows(ii).Cells(11).Value = CInt((dt.Rows(0)(1) * dt.Rows(0)(2) + gvsp * soluongbanra) / (dt.Rows(0)(1) + soluongbanra))
                                             End If
                                         Else
                                             ' With no stock history for the product, its cost is

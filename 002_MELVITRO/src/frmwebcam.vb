@@ -199,15 +199,15 @@ Public Class frmwebcam
     End Sub
 
     Private Sub btnupload_Click(sender As Object, e As EventArgs) Handles btnupload.Click
-        Dim ope As New OpenFileDialog
+        Dim ofd As New OpenFileDialog
 
-        ope.Filter = "Image files (*.jpg, *.jpeg, *.png) |*.jpg; *.jpeg; *.png"
-        ope.Multiselect = True
+        ofd.Filter = "Image files (*.jpg, *.jpeg, *.png) |*.jpg; *.jpeg; *.png"
+        ofd.Multiselect = True
 
-        Dim dlgrs As DialogResult = ope.ShowDialog
+        Dim dlgrs As DialogResult = ofd.ShowDialog
 
         If dlgrs = Windows.Forms.DialogResult.OK Then
-            For Each Str As String In ope.FileNames
+            For Each Str As String In ofd.FileNames
                 Try
                     If Not System.IO.Directory.Exists(Application.StartupPath & "\" & fordel) Then
                         System.IO.Directory.CreateDirectory(Application.StartupPath & "\" & fordel)
