@@ -240,12 +240,10 @@ Public Class datphong
     ''' group by returns each group name once.
     ''' </summary>
     Public Shared Function fillcbtendoan() As DataTable 'trả về datatable tên đoàn
-        Dim table As DataTable = db.filltb("select tendoan from dat_phong group by tendoan")
-        Return table
+        Return db.filltb("select tendoan from dat_phong group by tendoan")
     End Function
     Public Shared Function fillcbnguon() As DataTable
-        Dim table As DataTable = db.filltb("select nguon from dat_phong group by nguon")
-        Return table
+        Return db.filltb("select nguon from dat_phong group by nguon")
     End Function
     Public Sub Insert() 'Thêm mới đặt phòng
         db.runquery("insert into dat_phong ([ma_dat_phong],[ghi_chu],[makh],[tendoan],[nguon],[mabooking],[mausac], tencty, ttkhach, nguoilon, treem, noibo, extra ,[time],[batdau],[ketthuc], online) values (" & madatphong & " , @str1 , " & makh & ", @str2, @str3, @str4, @str5, @str6, @str7, " & nguoilon & ", " & treem & ", " & noibo & ", " & extra & ", @datetime1, @datetime2, @datetime3, 0)", {ghichu, tendoan, nguon, mabooking, mausac, tencty, ttkhach}, {thoigian, batdau, ketthuc})

@@ -102,8 +102,7 @@ Public Class frmbaocaothuchi
                         ' A time cell that cannot convert leaves the field blank rather than
                         ' stopping the export.
                         Try
-                            Dim ddd As DateTime = CDate(dgv.Rows(i).Cells(j).Value)
-                            userRow(j) = ddd
+                            userRow(j) = CDate(dgv.Rows(i).Cells(j).Value)
                         Catch ex As Exception
                         End Try
                     Else

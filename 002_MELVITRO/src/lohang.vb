@@ -56,14 +56,10 @@ Public Class lohang
         maphong = CInt(tb.Rows(0)("maphong"))
     End Sub
     Public Shared Function filltb(wheresql As String) As DataTable
-        Dim tb As DataTable
-        tb = db.filltb("select * from lo_hang " & wheresql)
-        Return tb
+        Return db.filltb("select * from lo_hang " & wheresql)
     End Function
     Public Shared Function filltb() As DataTable
-        Dim tb As DataTable
-        tb = db.filltb("select * from lo_hang ")
-        Return tb
+        Return db.filltb("select * from lo_hang ")
     End Function
 
     ''' <summary>

@@ -6,8 +6,7 @@ Imports System.IO.Compression
 Module updateonline
     Sub checkupdate()
         Dim appversion As String
-        Dim exane As Boolean = IO.File.Exists(Application.StartupPath & "\update.exe")
-        If exane Then
+        If IO.File.Exists(Application.StartupPath & "\update.exe") Then
             appversion = FileVersionInfo.GetVersionInfo(Application.StartupPath & "\update.exe").FileVersion
         Else
             appversion = ""
