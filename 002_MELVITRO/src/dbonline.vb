@@ -172,7 +172,7 @@ Module dbonline
 
                         If dt.Columns.Count > 0 Then
                             For i As Integer = dt.Columns.Count - 1 To 0 Step -1
-                                If dt.Columns.Item(i).ColumnName.ToString = strtoint(dt.Columns.Item(i).ColumnName.ToString).ToString Then
+                                If dt.Columns.Item(i).ColumnName = strtoint(dt.Columns.Item(i).ColumnName).ToString Then
                                     dt.Columns.RemoveAt(i)
                                 End If
                             Next

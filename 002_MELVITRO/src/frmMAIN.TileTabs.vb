@@ -66,7 +66,7 @@ Partial Public Class frmMAIN
                 '
                 MetroPanel.SuspendLayout()
                 MetroPanel.BackColor = Color.Black
-                MetroPanel.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(66, Byte), Integer))
+                MetroPanel.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(203, 66, 65, 66)
                 MetroPanel.BackgroundStyle.Class = "MetroTilePanel"
                 MetroPanel.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
                 MetroPanel.ContainerControlProcessDialogKey = True
@@ -146,7 +146,7 @@ Partial Public Class frmMAIN
                 '
                 MetroPanel.SuspendLayout()
                 MetroPanel.BackColor = Color.Black
-                MetroPanel.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(66, Byte), Integer))
+                MetroPanel.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(203, 66, 65, 66)
                 MetroPanel.BackgroundStyle.Class = "MetroTilePanel"
                 MetroPanel.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
                 MetroPanel.ContainerControlProcessDialogKey = True

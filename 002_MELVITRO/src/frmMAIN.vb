@@ -77,7 +77,7 @@ Partial Public Class frmMAIN
                     itemp = New DevComponents.DotNetBar.Metro.MetroTilePanel
                     itemp.SuspendLayout()
                     itemp.BackColor = System.Drawing.Color.Black
-                    itemp.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(66, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(66, Byte), Integer))
+                    itemp.BackgroundStyle.BackColor = System.Drawing.Color.FromArgb(203, 66, 65, 66)
                     itemp.BackgroundStyle.Class = "MetroTilePanel"
                     itemp.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
                     itemp.ContainerControlProcessDialogKey = True

@@ -25,9 +25,9 @@ Public Class frmthongtinks
     End Sub
 
     Private Sub btnluu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnluu.Click
-        Update_value1(10, TextBox1.Text.ToString)
-        Update_value1(11, TextBox2.Text.ToString)
-        Update_value1(12, TextBox3.Text.ToString)
+        Update_value1(10, TextBox1.Text)
+        Update_value1(11, TextBox2.Text)
+        Update_value1(12, TextBox3.Text)
         Update_dk2(74, "iif( dk = '2', '1', '0' )")
         ' Close does not leave this handler; the globals, the main header and the online record
         ' below are still updated.

@@ -209,7 +209,7 @@ Partial Public Class frmtrabancafe
                 Select Case tk
                     ' Matches only when the text is exactly an integer's string form, for example
                     ' "42" but not "042".
-                    Case CInt(strtoint(tk)).ToString
+                    Case strtoint(tk).ToString
                         makhach = CInt(tk)
 
                 End Select

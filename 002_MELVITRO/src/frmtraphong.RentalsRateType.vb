@@ -364,7 +364,7 @@ Partial Public Class frmtraphong
                     ' are used.
                     ReDim luutienphongkaraoke(5)
                     luutienphongkaraoke(0) = thuephog.nhanphong.ToString("HH:mm dd/MM/yyyy")
-                    luutienphongkaraoke(1) = CDate(dtp2.Value).ToString("HH:mm dd/MM/yyyy")
+                    luutienphongkaraoke(1) = dtp2.Value.ToString("HH:mm dd/MM/yyyy")
                     luutienphongkaraoke(2) = tien_ban.sophut
                     luutienphongkaraoke(3) = tien_ban.tienbandalamtrong
                     luutienphongkaraoke(4) = tien_ban.gia1h

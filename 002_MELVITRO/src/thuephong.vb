@@ -219,7 +219,7 @@ Public Class thuephong
                         Dim hinhthuc As Integer = strtoint(tb.Rows(i)(8).ToString)
                         Dim congno As Integer = strtoint(tb.Rows(i)(9).ToString)
                         Dim chuyenphong As Integer = strtoint(tb.Rows(i)(10).ToString)
-                        Dim hoahong As Integer = strtoint(strtoint(tb.Rows(i)(11).ToString))
+                        Dim hoahong As Integer = strtoint(tb.Rows(i)(11).ToString)
                         Dim daily As Integer = strtoint(tb.Rows(i)(12).ToString)
                         Dim connodaily As Integer = strtoint(tb.Rows(i)(13).ToString)
                         Dim giatrihopdong As Integer = strtoint(tb.Rows(i)(14).ToString)
@@ -247,7 +247,7 @@ Public Class thuephong
                             End If
                         Else
                             If dbonline.runquery_online("insert into " & license.lic.idonline & "_thue_phong (`HD_thue`, `Tai_san`, `phu_thu`, `giam_tru`, `ghi_chu`, `ma_phong`, `Hinh_thuc`, `cong_no`, `chuyen_phong`, `hoahong`, `daily`, `connodaily`, `giatrihopdong`, `songuoi`, `online`, `chuoigia`, `tl` , `kq` , `mathuephong2`, nguoilon, treem, ansang, madatphong, chotkiemtoan, makhach, nv,  `nhan_phong`, `du_kien_tra`, `timekiemtoan` ) values ( @str1,  @str2,  " & phuthu & ",  " & giamtru & ",  @str3, " & maphong & ", " & hinhthuc & ",  " & congno & ",  " & chuyenphong & ",  " & hoahong & ",  " & daily & ",  " & connodaily & ",  " & giatrihopdong & ",  " & songuoi & ", " & license.lic.idonline & " , @str4, " & tl & ", " & kq & ", @str5 , " & nguoilon & ", " & treem & ", " & ansang & ", " & madatphong & ", " & chotkiemtoan & ", " & makhach & " , @str6 ,  @datetime1, @datetime2, @datetime3 )",
-                               {mathuephong, taisan, ghichu, chuoigia, mathuephong2, CStr(nv)}, {CDate(nhanphong), traphong, CDate(timekiemtoan)}) = True Then
+                               {mathuephong, taisan, ghichu, chuoigia, mathuephong2, nv}, {CDate(nhanphong), traphong, CDate(timekiemtoan)}) = True Then
                                 db.runquery("update thue_phong set online = 2 where hd_thue = '" & mathuephong & "'")
                                 runonline -=1
                             End If

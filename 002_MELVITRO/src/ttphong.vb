@@ -25,7 +25,7 @@ Public Class ttphong
                 tp = New thuephong(tb.Rows(0)(18), tb.Rows(0)(19).ToString, tb.Rows(0)(22).ToString, tb.Rows(0)(20), tb.Rows(0)(21), tb.Rows(0)(23), tb.Rows(0)(26), tb.Rows(0)(27), tb.Rows(0)(28), tb.Rows(0)(29), tb.Rows(0)(30), tb.Rows(0)(31), tb.Rows(0)(24), tb.Rows(0)(25), tb.Rows(0)(32), tb.Rows(0)(33), tb.Rows(0)(35).ToString, tb.Rows(0)(36), tb.Rows(0)(37), tb.Rows(0)(38).ToString, tb.Rows(0)(39).ToString, tb.Rows(0)(40).ToString, tb.Rows(0)(41).ToString, tb.Rows(0)(42).ToString, tb.Rows(0)(43), strtoint(tb.Rows(0)(44).ToString), strtoint(tb.Rows(0)(45).ToString), tb.Rows(0)(46).ToString)
                 ' Sums come from left joins and are NULL when nothing matches, so they pass
                 ' through ToString before strtoint.
-                tiendattruoc = strtoint(strtoint(tb.Rows(0)(48).ToString))
+                tiendattruoc = strtoint(tb.Rows(0)(48).ToString)
                 tiendichvu = strtoint(tb.Rows(0)(49).ToString)
                 tenhinhthuc = tb.Rows(0)(50).ToString
                 mausac = tb.Rows(0)(51).ToString
@@ -51,7 +51,7 @@ Public Class ttphong
         Try
             If p.trangthai Mod 10 = 1 Or p.trangthai Mod 10 = 4 Then
                 tp = New thuephong(dtplp.Rows(hang)(18), dtplp.Rows(hang)(19).ToString, dtplp.Rows(hang)(22).ToString, dtplp.Rows(hang)(20), dtplp.Rows(hang)(21), dtplp.Rows(hang)(23), dtplp.Rows(hang)(26), dtplp.Rows(hang)(27), dtplp.Rows(hang)(28), dtplp.Rows(hang)(29), dtplp.Rows(hang)(30), dtplp.Rows(hang)(31), dtplp.Rows(hang)(24), dtplp.Rows(hang)(25), dtplp.Rows(hang)(32), dtplp.Rows(hang)(33), dtplp.Rows(hang)(35).ToString, dtplp.Rows(hang)(36), dtplp.Rows(hang)(37), dtplp.Rows(hang)(38).ToString, dtplp.Rows(hang)(39).ToString, dtplp.Rows(hang)(40).ToString, dtplp.Rows(hang)(41).ToString, dtplp.Rows(hang)(42).ToString, dtplp.Rows(hang)(43), strtoint(dtplp.Rows(hang)(44).ToString), strtoint(dtplp.Rows(hang)(45).ToString), dtplp.Rows(hang)(46).ToString)
-                tiendattruoc = strtoint(strtoint(dtplp.Rows(hang)(48).ToString))
+                tiendattruoc = strtoint(dtplp.Rows(hang)(48).ToString)
                 tiendichvu = strtoint(dtplp.Rows(hang)(49).ToString)
                 tenhinhthuc = dtplp.Rows(hang)(50).ToString
                 mausac = dtplp.Rows(hang)(51).ToString
