@@ -20,21 +20,21 @@ Partial Public Class frmdatphong_grid
         ' These are the hours covered, counting both end days in full. Example: dtp2 two days
         ' after dtp1 gives (2 + 1) * 24 = 72 hours.
         Dim songaylamchan As Integer = ((dtp2.Value - dtp1.Value).TotalDays + 1) * 24
-        Dim sooco As Integer
+        Dim socot As Integer
         ' The column count is rounded up so a partial last step still gets a column. Example: 72
         ' hours with a 5-hour step give 14 + 1 = 15 columns. The step must not be zero.
         If songaylamchan Mod txttimespace.Value <> 0 Then
-            sooco = songaylamchan \ txttimespace.Value + 1
+            socot = songaylamchan \ txttimespace.Value + 1
         Else
-            sooco = songaylamchan \ txttimespace.Value
+            socot = songaylamchan \ txttimespace.Value
         End If
         ' Only the first 100 time columns are ever built.
-        If sooco > 100 Then
-            sooco = 100
+        If socot > 100 Then
+            socot = 100
             thongbao("Vui lòng kiểm tra lại thông tin được nhập")
         End If
         'phần để tạo cột với nội dung nhất định
-        For i As Integer = 0 To sooco - 1
+        For i As Integer = 0 To socot - 1
             'tạo 1 cột có tên và thêm vào
             Dim thoigian1 As Date = dtp1.Value + New TimeSpan(i * txttimespace.Value, 0, 0)
             Dim thoigian2 As Date = thoigian1 + New TimeSpan(txttimespace.Value, 0, 0)
@@ -116,8 +116,8 @@ Partial Public Class frmdatphong_grid
                     If ((ketthuc - dtp1.Value - New TimeSpan(0, 1, 0)).TotalHours - thoigianketthuc * txttimespace.Value) > 0 Then
                         thoigianketthuc = thoigianketthuc + 1
                     End If
-                    If thoigianketthuc > sooco Then
-                        thoigianketthuc = sooco
+                    If thoigianketthuc > socot Then
+                        thoigianketthuc = socot
                     End If
                     ' If a stay lies wholly outside the range, keyx ends above thoigianketthuc and
                     ' no cell is touched. Later rows overwrite cells that earlier rows already
@@ -240,8 +240,8 @@ Partial Public Class frmdatphong_grid
                     If ((batdau - dtp1.Value).TotalHours - row2 * txttimespace.Value) > 0 Then
                         row2 = row2 + 1
                     End If
-                    If row2 > sooco Then
-                        row2 = sooco
+                    If row2 > socot Then
+                        row2 = socot
                     End If
                     For y = row1 To row2
                         dgv.Rows(lp).Cells(y).Tag = setchuoi(1, soluong, dgv.Rows(lp).Cells(y).Tag)
@@ -279,8 +279,8 @@ Partial Public Class frmdatphong_grid
                     If ((batdau - dtp1.Value).TotalHours - row2 * txttimespace.Value) > 0 Then
                         row2 = row2 + 1
                     End If
-                    If row2 > sooco Then
-                        row2 = sooco
+                    If row2 > socot Then
+                        row2 = socot
                     End If
                     For y = row1 To row2
                         ' kq picks the field. 0 goes to field 2 (assigned), 1 to field 3 (current

@@ -150,7 +150,7 @@ Partial Public Class frmphongao
             Dim hd As Boolean = SuperTabStrip1.SelectedTab.Text = dich("Cho thuê")
             If hd Then
 
-                Dim sod As Integer = giachothue(dgvkho.CurrentRow.Cells(0).Value, frmMAIN.ngaygio, frmMAIN.ngaygio)
+                Dim giathue As Integer = giachothue(dgvkho.CurrentRow.Cells(0).Value, frmMAIN.ngaygio, frmMAIN.ngaygio)
                 Dim sl As Integer = 1
                 Dim serial = dgvkho.CurrentRow.Cells(7).Value
                 ' Option Compare Text makes these unit comparisons case-insensitive.
@@ -158,10 +158,10 @@ Partial Public Class frmphongao
                     ' Units are the total rent divided by the unit price, rounded to an Integer,
                     ' e.g. 150000 / 50000 = 3. For other units, or a zero price, the count stays
                     ' 1.
-                    sl = sod / serial
+                    sl = giathue / serial
                 End If
 
-                dgvchothue.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, sl, serial, dgvkho.CurrentRow.Cells(3).Value, sod, frmMAIN.ngaygio, frmMAIN.ngaygio, "Hủy", "Chưa cho thuê", 0, "", True, cbloaikho.SelectedValue, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
+                dgvchothue.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, sl, serial, dgvkho.CurrentRow.Cells(3).Value, giathue, frmMAIN.ngaygio, frmMAIN.ngaygio, "Hủy", "Chưa cho thuê", 0, "", True, cbloaikho.SelectedValue, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
 
             Else
                 If (dgvkho.Rows(e.RowIndex).Cells(4).Value = 1 Or dgvkho.Rows(e.RowIndex).Cells(4).Value = True) And phanquyen2(53) Then

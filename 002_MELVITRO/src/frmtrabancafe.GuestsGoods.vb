@@ -33,13 +33,13 @@ Partial Public Class frmtrabancafe
         If e.ColumnIndex = 8 And e.RowIndex >= 0 And e.RowIndex < dgvkhach.Rows.Count - 1 Then
             Dim makhach = strtoint(dgvkhach.CurrentRow.Cells(1).Value.ToString)
             If khach.kiemtra(makhach) = True Then
-                Dim uct As New frmkhach
-                uct.suamakhach = makhach
-                uct.ShowDialog()
-                If uct.OK = True Then
-                    dgvkhach.Rows(e.RowIndex).Cells(2).Value = uct.txtcmnd.Text
-                    dgvkhach.Rows(e.RowIndex).Cells(3).Value = uct.txtdienthoai.Text
-                    dgvkhach.Rows(e.RowIndex).Cells(4).Value = uct.txtdiachi.Text
+                Dim fk As New frmkhach
+                fk.suamakhach = makhach
+                fk.ShowDialog()
+                If fk.OK = True Then
+                    dgvkhach.Rows(e.RowIndex).Cells(2).Value = fk.txtcmnd.Text
+                    dgvkhach.Rows(e.RowIndex).Cells(3).Value = fk.txtdienthoai.Text
+                    dgvkhach.Rows(e.RowIndex).Cells(4).Value = fk.txtdiachi.Text
                     ' The name column is rebound so an edited name shows in the list.
                     hoten.DataSource = khach.fillconbobox("")
 
@@ -47,7 +47,7 @@ Partial Public Class frmtrabancafe
                     hoten.DisplayMember = "hoten"
 
                 End If
-                uct.Dispose()
+                fk.Dispose()
             End If
 
         End If

@@ -82,8 +82,8 @@ Partial Public Class frmtrabancafe
                                     ' The finished product is booked into the processing batch
                                     ' (direction 1), so the sale batch below deducts units that
                                     ' were produced.
-                                    Dim bb As New chitietlohang(masp, soluongbanra, 0, CBC.malohang, 0, 0, sol, tendv, dv, sol, 1, gvsp)
-                                    bb.Insert()
+                                    Dim ctnhap As New chitietlohang(masp, soluongbanra, 0, CBC.malohang, 0, 0, sol, tendv, dv, sol, 1, gvsp)
+                                    ctnhap.Insert()
                                 End If
                             End If
                         Next
@@ -99,8 +99,8 @@ Partial Public Class frmtrabancafe
                 If dgv_ban_hang.Rows(i).Cells(2).Value <> dgv_ban_hang.Rows(i).Cells(6).Value Then
                     Dim ma As Object = dgv_ban_hang.Rows(i).Cells(0).Value
 
-                    Dim be As New chitietlohang(ma, (dgv_ban_hang.Rows(i).Cells(2).Value - ((dgv_ban_hang.Rows(i).Cells(6).Value))), dgv_ban_hang.Rows(i).Cells(4).Value, hd.malohang, 0, dgv_ban_hang.Rows(i).Cells(7).Value, 0, dgv_ban_hang.Rows(i).Cells(1).Value, dgv_ban_hang.Rows(i).Cells(3).Value, dgv_ban_hang.Rows(i).Cells(7).Value, -1, dgv_ban_hang.Rows(i).Cells(11).Value)
-                    be.Insert()
+                    Dim ctban As New chitietlohang(ma, (dgv_ban_hang.Rows(i).Cells(2).Value - ((dgv_ban_hang.Rows(i).Cells(6).Value))), dgv_ban_hang.Rows(i).Cells(4).Value, hd.malohang, 0, dgv_ban_hang.Rows(i).Cells(7).Value, 0, dgv_ban_hang.Rows(i).Cells(1).Value, dgv_ban_hang.Rows(i).Cells(3).Value, dgv_ban_hang.Rows(i).Cells(7).Value, -1, dgv_ban_hang.Rows(i).Cells(11).Value)
+                    ctban.Insert()
                 End If
             Next
         End If

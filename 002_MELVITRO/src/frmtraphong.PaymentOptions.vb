@@ -57,17 +57,17 @@ Partial Public Class frmtraphong
                 txtgiamtrudichvu.Value = txtgiamtruphantram.Value
                 txtgiamtrutienphong.Value = txtgiamtruphantram.Value
                 If setting.kogiamgiathuedo Then
-                    Dim su As Integer = 0
+                    Dim tongdv As Integer = 0
                     If dgv_ban_hang.RowCount > 0 Then
                         For s As Integer = 0 To dgv_ban_hang.RowCount - 1
                             ' The sum is kept in an Integer, so it is rounded to a whole number
                             ' after each row.
-                            su = su + dgv_ban_hang.Rows(s).Cells(5).Value
+                            tongdv = tongdv + dgv_ban_hang.Rows(s).Cells(5).Value
                         Next
                     End If
                     ' The service part is taken from column 5 of dgv_ban_hang, not from txtdichvu.
-                    ' For example, room 500000, su 200000 and 10% give 50000 + 20000 = 70000.
-                    txtgiamtru.Value = txttienphong.Value * txtgiamtruphantram.Value / 100 + (su * txtgiamtruphantram.Value) / 100
+                    ' For example, room 500000, tongdv 200000 and 10% give 50000 + 20000 = 70000.
+                    txtgiamtru.Value = txttienphong.Value * txtgiamtruphantram.Value / 100 + (tongdv * txtgiamtruphantram.Value) / 100
                 Else
                     txtgiamtru.Value = (txttienphong.Value + txtdichvu.Value) * txtgiamtruphantram.Value / 100
                 End If
@@ -80,15 +80,15 @@ Partial Public Class frmtraphong
     Private Sub txtgiamtrutienphong_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtgiamtrutienphong.ValueChanged
         If run Then
             If setting.kogiamgiathuedo Then
-                Dim su As Integer = 0
+                Dim tongdv As Integer = 0
                 If dgv_ban_hang.RowCount > 0 Then
                     For s As Integer = 0 To dgv_ban_hang.RowCount - 1
-                        su = su + dgv_ban_hang.Rows(s).Cells(5).Value
+                        tongdv = tongdv + dgv_ban_hang.Rows(s).Cells(5).Value
                     Next
                 End If
                 ' This handler and txtgiamtrudichvu_ValueChanged do the same work, so a change in
                 ' either box recomputes both parts.
-                txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + (su * txtgiamtrudichvu.Value) / 100
+                txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + (tongdv * txtgiamtrudichvu.Value) / 100
             Else
                 txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + txtdichvu.Value * txtgiamtrudichvu.Value / 100
             End If
@@ -111,11 +111,11 @@ Partial Public Class frmtraphong
     End Sub
     Private Sub cbloaikho_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbloaikho.SelectedIndexChanged
         If Not run Then Exit Sub
-        Dim at As DataTable = chitietlohang.filltbkhoban(cbloaikho.SelectedValue, SuperTabStrip1.SelectedTab.Text, setting.lockho)
+        Dim dtkho As DataTable = chitietlohang.filltbkhoban(cbloaikho.SelectedValue, SuperTabStrip1.SelectedTab.Text, setting.lockho)
         ' The columns are cleared first so the button column is not added again on every reload.
         dgvkho.Columns.Clear()
 
-        dgvkho.DataSource = at
+        dgvkho.DataSource = dtkho
 
         Dim col As New DevComponents.DotNetBar.Controls.DataGridViewButtonXColumn
         If SuperTabStrip1.SelectedTab.Text = dich("Cho thuê") Then
