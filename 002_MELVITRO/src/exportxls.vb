@@ -180,15 +180,15 @@ Module exportxls
                 ' Close without saving. The result has already been saved or exported, and this
                 ' avoids a prompt from the hidden Excel instance.
                 xlWorkbook.Close(False)
-                reOject(xlws)
+                releaseObject(xlws)
 
             Catch ex As Exception
             End Try
             ' Reached even if filling the sheet failed, because the inner Catch swallows the
             ' error. The Excel process is then asked to quit.
             app.Quit()
-            reOject(app)
-            reOject(xlWorkbook)
+            releaseObject(app)
+            releaseObject(xlWorkbook)
             If openfile = True Then
                 Process.Start(filename)
             End If
@@ -312,15 +312,15 @@ Module exportxls
 
 
                 xlWorkbook.Close(False)
-                reOject(xlws)
+                releaseObject(xlws)
 
             Catch ex As Exception
 
             End Try
             app.Quit()
 
-            reOject(app)
-            reOject(xlWorkbook)
+            releaseObject(app)
+            releaseObject(xlWorkbook)
             If openfile = True Then
                 Process.Start(filename)
             End If
@@ -446,10 +446,10 @@ Module exportxls
 
         End If
         xlWorkbook.Close(False)
-        reOject(xlws)
+        releaseObject(xlws)
         app.Quit()
-        reOject(app)
-        reOject(xlWorkbook)
+        releaseObject(app)
+        releaseObject(xlWorkbook)
 
         If openfile = True Then
             Try
@@ -611,15 +611,15 @@ Module exportxls
 
                 End If
                 xlWorkbook.Close(False)
-                reOject(xlws)
+                releaseObject(xlws)
 
             Catch ex As Exception
 
             End Try
             app.Quit()
 
-            reOject(app)
-            reOject(xlWorkbook)
+            releaseObject(app)
+            releaseObject(xlWorkbook)
             If openfile = True Then
                 Process.Start(filename)
             End If
@@ -758,15 +758,15 @@ Module exportxls
 
                 End If
                 xlWorkbook.Close(False)
-                reOject(xlws)
+                releaseObject(xlws)
 
             Catch ex As Exception
 
             End Try
             xlWorkbook.Close()
             app.Quit()
-            reOject(app)
-            reOject(xlWorkbook)
+            releaseObject(app)
+            releaseObject(xlWorkbook)
             If openfile = True Then
                 Process.Start(filename)
             End If
@@ -902,11 +902,11 @@ Module exportxls
 
 
         xlWorkbook.Close(False)
-        reOject(xlws)
+        releaseObject(xlws)
 
         app.Quit()
-        reOject(app)
-        reOject(xlWorkbook)
+        releaseObject(app)
+        releaseObject(xlWorkbook)
         If openfile = True Then
             Process.Start(filename)
         End If
@@ -1027,12 +1027,12 @@ Module exportxls
 
         End If
         xlWorkbook.Close(False)
-        reOject(xlws)
+        releaseObject(xlws)
 
         app.Quit()
-        reOject(app)
-        reOject(xlWorkbook)
-        reOject(xlws)
+        releaseObject(app)
+        releaseObject(xlWorkbook)
+        releaseObject(xlws)
         If openfile = True Then
             Process.Start(filename)
         End If
@@ -1127,7 +1127,7 @@ Module exportxls
     ''' Releases the COM reference so the Excel process can exit. A failed release is ignored.
     ''' GC.Collect runs on every call.
     ''' </summary>
-    Private Sub reOject(ByVal obj As Object)
+    Private Sub releaseObject(ByVal obj As Object)
         Try
             Marshal.ReleaseComObject(obj)
             obj = vbNull
