@@ -40,8 +40,8 @@ Partial Public Class frmMAIN
         For i As Integer = 0 To tabview.Tabs.Count - 1
             Dim tabnext As SuperTabItem = tabview.Tabs.Item(i)
             Dim panel As SuperTabControlPanel = tabnext.AttachedControl
-            Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
-            For Each citem As MetroTileItem In test.Items
+            Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+            For Each citem As MetroTileItem In metropanel.Items
                 If citem.Name = maphong.ToString Then update_item_new(citem)
             Next
         Next

@@ -21,9 +21,9 @@ Partial Public Class frmMAIN
             Dim tabnext As SuperTabItem = tabview.Tabs.Item(i)
             Dim panel As SuperTabControlPanel = tabnext.AttachedControl
             ' Each tab panel must hold a control named MetroPanel, or First throws.
-            Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+            Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
             If setting.giaodien <> 2 Then
-                For Each citem As MetroTileItem In test.Items
+                For Each citem As MetroTileItem In metropanel.Items
                     If db.DBtype = 0 Then
                         ' Tag keeps the status in its hundreds and the image index below 100, e.g.
                         ' 305 is status 3, index 5. Tiles with status 0, 5 or 6, or Tag -1, keep
@@ -36,7 +36,7 @@ Partial Public Class frmMAIN
                     End If
                 Next
             Else
-                For Each citem As MetroTileItem In test.Items
+                For Each citem As MetroTileItem In metropanel.Items
                     If db.DBtype = 0 Then
                         ' With layout 2, only tiles whose status ends in 3 are refreshed.
                         If citem.Tag \ 100 Mod 10 = 3 Then
@@ -48,7 +48,7 @@ Partial Public Class frmMAIN
                 Next
             End If
             ' Lays the tiles out again so changed images and sizes show.
-            test.RecalcLayout()
+            metropanel.RecalcLayout()
         Next
         tb = Nothing
         GC.Collect()
@@ -60,8 +60,8 @@ Partial Public Class frmMAIN
         For i As Integer = 0 To tabview.Tabs.Count - 1
             Dim tabnext As SuperTabItem = tabview.Tabs.Item(i)
             Dim panel As SuperTabControlPanel = tabnext.AttachedControl
-            Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
-            For Each citem As MetroTileItem In test.Items
+            Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+            For Each citem As MetroTileItem In metropanel.Items
                 ' Name holds the room id as text, and comparing it with an Integer converts it. A
                 ' non-numeric Name throws.
                 If citem.Name = maphong Then update_item_new(citem)
@@ -106,9 +106,9 @@ Partial Public Class frmMAIN
             If tabnext.Tag = ttp.lp.theloai Then
 
                 Dim panel As SuperTabControlPanel = tabnext.AttachedControl
-                Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+                Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
 
-                For Each citem As MetroTileItem In test.Items
+                For Each citem As MetroTileItem In metropanel.Items
                     If citem.Name = maphong Then
                         If ttp.p.datphong Then
                             citem.Tooltip = ttp.p.thongtindatphong
@@ -120,7 +120,7 @@ Partial Public Class frmMAIN
                         End If
                     End If
                 Next
-                test.RecalcLayout()
+                metropanel.RecalcLayout()
             End If
         Next
     End Sub
@@ -129,11 +129,11 @@ Partial Public Class frmMAIN
         For i As Integer = 0 To tabview.Tabs.Count - 1
             Dim tabnext As SuperTabItem = tabview.Tabs.Item(i)
             Dim panel As SuperTabControlPanel = tabnext.AttachedControl
-            Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+            Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
             Dim lp As loaiphong
             Dim p As phong
 
-            For Each citem As MetroTileItem In test.Items
+            For Each citem As MetroTileItem In metropanel.Items
 
                 ' This loop skips tiles with Tag -1; the other methods skip Name -1.
                 If citem.Tag <> -1 Then
@@ -152,7 +152,7 @@ Partial Public Class frmMAIN
                 End If
 
             Next
-            test.RecalcLayout()
+            metropanel.RecalcLayout()
         Next
 
     End Sub
@@ -163,14 +163,14 @@ Partial Public Class frmMAIN
         For i As Integer = 0 To tabview.Tabs.Count - 1
             Dim tabnext As SuperTabItem = tabview.Tabs.Item(i)
             Dim panel As SuperTabControlPanel = tabnext.AttachedControl
-            Dim test As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
-            For Each citem As MetroTileItem In test.Items
+            Dim metropanel As MetroTilePanel = panel.Controls.Find("MetroPanel", True).First
+            For Each citem As MetroTileItem In metropanel.Items
                 If Not citem.Name = -1 Then
                     ' Tag 305 at slider value v gives itemsize(5, 3, v).
                     citem.TileSize = itemsize(citem.Tag Mod 100, citem.Tag \ 100, SliderItem1.Value)
                 End If
             Next
-            test.RecalcLayout()
+            metropanel.RecalcLayout()
         Next
     End Sub
 

@@ -179,28 +179,28 @@ Public Class frmbaocaokhachhang
             ' becomes a new column after custom, in the same order as the values stored in custom.
             Dim str As String = db.filltb("select value2 from setting where id = 48").Rows(0).Item(0).ToString
             If str <> "" Then
-                Dim Mystr4() As String = System.Text.RegularExpressions.Regex.Split(str, ";")
-                For times = 0 To Mystr4.Length - 1
-                    dt.Columns.Add(Mystr4(times))
+                Dim cacten() As String = System.Text.RegularExpressions.Regex.Split(str, ";")
+                For times = 0 To cacten.Length - 1
+                    dt.Columns.Add(cacten(times))
                 Next
             End If
 
             If dt.Rows.Count > 0 Then
                 For times = 0 To dt.Rows.Count - 1
 
-                    Dim test As String = dt.Rows(times).Item(clms).ToString
-                    If test <> "" Then
-                        Dim Mystr As String() = System.Text.RegularExpressions.Regex.Split(test, ";")
-                        ' The loop runs to Mystr.Length inclusive. The index past the end, and any
+                    Dim custom As String = dt.Rows(times).Item(clms).ToString
+                    If custom <> "" Then
+                        Dim cacgiatri As String() = System.Text.RegularExpressions.Regex.Split(custom, ";")
+                        ' The loop runs to cacgiatri.Length inclusive. The index past the end, and any
                         ' piece with no matching extra column, throws inside the Try, so that cell
                         ' just stays empty.
-                        For i = 0 To Mystr.Length
+                        For i = 0 To cacgiatri.Length
                             Try
                                 ' Each piece carries its own index and one separator character
                                 ' before the value, and this strips them. For example, "0:abc" at
                                 ' i = 0 gives Substring(2, 3) = "abc", and "10:xyz" at i = 10
                                 ' gives Substring(3, 3) = "xyz".
-                                dt.Rows(times).Item(clms + i + 1) = Mystr(i).Substring(i.ToString.Length + 1, Mystr(i).Length - 1 - i.ToString.Length)
+                                dt.Rows(times).Item(clms + i + 1) = cacgiatri(i).Substring(i.ToString.Length + 1, cacgiatri(i).Length - 1 - i.ToString.Length)
                             Catch ex As Exception
 
                             End Try

@@ -18,24 +18,24 @@ Partial Public Class frmtraphong
                         Dim sngay = CInt(dgvtienphong.Rows(j).Cells(8).Value)
                         Dim sgio = CInt(dgvtienphong.Rows(j).Cells(9).Value)
                         Dim ngia = dgvtienphong.Rows(j).Cells(4).Value
-                        Dim ttt = dgvtienphong.Rows(j).Cells(10).Value
+                        Dim dongia = dgvtienphong.Rows(j).Cells(10).Value
                         'truong hop thue theo phuong phap thue tro
                         If sngay = 0 And sgio >= 1 And (hinhthuc = 3 Or hinhthuc = 7) Then
                             ' The row price becomes a per-unit price. For example, price 300000
                             ' with sgio 3 gives 100000, saved as three lines of 100000 each.
-                            ttt = ngia / sgio
-                            ngia = ttt
+                            dongia = ngia / sgio
+                            ngia = dongia
                             ' sngay stays 0 in this loop, so it runs sgio - 1 times. Each pass
                             ' saves one day starting at begin and moves begin on by a day. The
                             ' last unit is left for the Insert below, which runs to the row's end
                             ' time with sgio 1.
                             While sngay = 0 And sgio > 1
-                                chitietthuephong.Insert(begin, begin + New TimeSpan(1, 0, 0, 0), sngay, 1, ngia, thuephog.mathuephong, ttt, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
+                                chitietthuephong.Insert(begin, begin + New TimeSpan(1, 0, 0, 0), sngay, 1, ngia, thuephog.mathuephong, dongia, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
                                 sgio -= 1
                                 begin += New TimeSpan(1, 0, 0, 0)
                             End While
                         End If
-                        chitietthuephong.Insert(begin, en, sngay, sgio, ngia, thuephog.mathuephong, ttt, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
+                        chitietthuephong.Insert(begin, en, sngay, sgio, ngia, thuephog.mathuephong, dongia, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
                     Else
                         chitietthuephong.Insert(dgvtienphong.Rows(j).Cells(1).Value, dgvtienphong.Rows(j).Cells(2).Value, CInt(dgvtienphong.Rows(j).Cells(8).Value), CInt(dgvtienphong.Rows(j).Cells(9).Value), dgvtienphong.Rows(j).Cells(4).Value, thuephog.mathuephong, dgvtienphong.Rows(j).Cells(10).Value, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, CStr(dgvtienphong.Rows(j).Cells(6).Value))
                     End If
