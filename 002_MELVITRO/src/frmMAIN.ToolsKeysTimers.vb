@@ -79,11 +79,11 @@ Partial Public Class frmMAIN
 
             Dim superTabControlPanel As DevComponents.DotNetBar.SuperTabControlPanel = DirectCast(tabview.SelectedTab.AttachedControl, DevComponents.DotNetBar.SuperTabControlPanel)
             Dim metroPanel As DevComponents.DotNetBar.Metro.MetroTilePanel = DirectCast(superTabControlPanel.Controls.Find("MetroPanel", True).First(), DevComponents.DotNetBar.Metro.MetroTilePanel)
-            For Each reo As DevComponents.DotNetBar.Metro.MetroTileItem In metroPanel.Items
+            For Each citem As DevComponents.DotNetBar.Metro.MetroTileItem In metroPanel.Items
                 ' Tiles tagged -1 are skipped. Integer division drops the last two digits of the
                 ' tag, so 1203 becomes 12.
-                If reo.Tag <> -1 Then
-                    changetrangthaiphong_new(reo.Tag \ 100)
+                If citem.Tag <> -1 Then
+                    changetrangthaiphong_new(citem.Tag \ 100)
                 End If
 
             Next
