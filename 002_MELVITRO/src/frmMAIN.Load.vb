@@ -224,7 +224,7 @@ Partial Public Class frmMAIN
             Me.RibbonBarSOS.Visible = True
         End If
 
-        If setting.chucnang(7) = True Then
+        If setting.chucnang(setting.type_chucnang.thietbiphu) = True Then
             Me.Rbbthietbiphu.Visible = True
         Else
             Me.Rbbthietbiphu.Visible = False
@@ -245,9 +245,9 @@ Partial Public Class frmMAIN
         ' Nothing here enables it again.
         If phanquyen2(13) = False And phanquyen2(14) = False Then Me.btnTon_kho.Enabled = False
         Me.btngd_noi_bo.Enabled = phanquyen2(16)
-        Me.btn_ban_hang.Enabled = phanquyen2(32)
+        Me.btn_ban_hang.Enabled = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
 
-        Me.lbdatphong.Enabled = phanquyen2(40)
+        Me.lbdatphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_dat_phong)
         Me.btntradoan.Enabled = phanquyen2(45)
         Me.btndatphong.Enabled = phanquyen2(47)
         Me.btnkhachdoan.Enabled = phanquyen2(47)

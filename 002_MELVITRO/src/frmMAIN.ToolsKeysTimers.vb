@@ -79,11 +79,11 @@ Partial Public Class frmMAIN
 
             Dim superTabControlPanel As DevComponents.DotNetBar.SuperTabControlPanel = DirectCast(tabview.SelectedTab.AttachedControl, DevComponents.DotNetBar.SuperTabControlPanel)
             Dim metroPanel As DevComponents.DotNetBar.Metro.MetroTilePanel = DirectCast(superTabControlPanel.Controls.Find("MetroPanel", True).First(), DevComponents.DotNetBar.Metro.MetroTilePanel)
-            For Each reo As DevComponents.DotNetBar.Metro.MetroTileItem In metroPanel.Items
+            For Each citem As DevComponents.DotNetBar.Metro.MetroTileItem In metroPanel.Items
                 ' Tiles tagged -1 are skipped. Integer division drops the last two digits of the
                 ' tag, so 1203 becomes 12.
-                If reo.Tag <> -1 Then
-                    changetrangthaiphong_new(reo.Tag \ 100)
+                If citem.Tag <> -1 Then
+                    changetrangthaiphong_new(citem.Tag \ 100)
                 End If
 
             Next
@@ -160,7 +160,7 @@ Partial Public Class frmMAIN
                 Call laythongtinnhanghi()
                 Call reset_panel()
             Case Keys.F9
-                If phanquyen2(40) Then lbdatphongnhanh_Click(sender, e)
+                If phanquyen2(Chuc_nang.Cho_phep_dat_phong) Then lbdatphongnhanh_Click(sender, e)
             Case Keys.F10
                 If phanquyen2(47) Then btndatphong_Click(sender, e)
             Case Keys.F11

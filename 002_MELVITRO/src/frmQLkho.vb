@@ -15,7 +15,7 @@ Public Class frmQLkho
         If Not phanquyen2(6) Then
             nhaphang.Visible = False
         End If
-        If Not phanquyen2(15) Then
+        If Not phanquyen2(Chuc_nang.Cho_phep_them_hang_moi) Then
             danhsachkho.Visible = False
         End If
         If Not phanquyen2(23) Then
@@ -24,7 +24,7 @@ Public Class frmQLkho
         If setting.quydoidonvi = False Then
             tabquydoi.Visible = False
         End If
-        If setting.chucnang(8) = False Then  'set kho mau 8
+        If setting.chucnang(setting.type_chucnang.setkhomau) = False Then  'set kho mau 8
             tabsetkhomau.Visible = False
         End If
         tabbckho.Visible = phanquyen2(55)

@@ -10,7 +10,7 @@ Partial Public Class frmphongao
     Private Sub dgv_ban_hang_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_ban_hang.CellValueChanged
         If e.ColumnIndex = 2 Then
             Try
-                If Not phanquyen2(28) Then
+                If Not phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi) Then
                     ' When phanquyen2(28) is false, the quantity cannot go below the value in
                     ' column 6. Writing it back re-enters this handler once, and the clamp then
                     ' holds.
@@ -150,7 +150,7 @@ Partial Public Class frmphongao
             Dim hd As Boolean = SuperTabStrip1.SelectedTab.Text = dich("Cho thuê")
             If hd Then
 
-                Dim sod As Integer = giachothue(dgvkho.CurrentRow.Cells(0).Value, frmMAIN.ngaygio, frmMAIN.ngaygio)
+                Dim giathue As Integer = giachothue(dgvkho.CurrentRow.Cells(0).Value, frmMAIN.ngaygio, frmMAIN.ngaygio)
                 Dim sl As Integer = 1
                 Dim serial = dgvkho.CurrentRow.Cells(7).Value
                 ' Option Compare Text makes these unit comparisons case-insensitive.
@@ -158,10 +158,10 @@ Partial Public Class frmphongao
                     ' Units are the total rent divided by the unit price, rounded to an Integer,
                     ' e.g. 150000 / 50000 = 3. For other units, or a zero price, the count stays
                     ' 1.
-                    sl = sod / serial
+                    sl = giathue / serial
                 End If
 
-                dgvchothue.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, sl, serial, dgvkho.CurrentRow.Cells(3).Value, sod, frmMAIN.ngaygio, frmMAIN.ngaygio, "Hủy", "Chưa cho thuê", 0, "", True, cbloaikho.SelectedValue, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
+                dgvchothue.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, dgvkho.CurrentRow.Cells(1).Value, sl, serial, dgvkho.CurrentRow.Cells(3).Value, giathue, frmMAIN.ngaygio, frmMAIN.ngaygio, "Hủy", "Chưa cho thuê", 0, "", True, cbloaikho.SelectedValue, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
 
             Else
                 If (dgvkho.Rows(e.RowIndex).Cells(4).Value = 1 Or dgvkho.Rows(e.RowIndex).Cells(4).Value = True) And phanquyen2(53) Then

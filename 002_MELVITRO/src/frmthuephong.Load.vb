@@ -45,14 +45,14 @@ Partial Public Class frmthuephong
             LabelX1.Text = "Tiền bàn dự kiến"
         End If
         If setting.tabsingleline Then SuperTabStrip1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
-        btnthemhangmoi.Visible = phanquyen2(15)
-        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(32)
-        dgv_ban_hang.ReadOnly = Not phanquyen2(32)
-        dgvchothue.ReadOnly = Not phanquyen2(32)
-        txtphuthu.Enabled = phanquyen2(26)
-        txtgiamtru.Enabled = phanquyen2(27)
-        dgv_ban_hang.Columns(8).Visible = phanquyen2(28)
-        dtp1.Enabled = phanquyen2(18)
+        btnthemhangmoi.Visible = phanquyen2(Chuc_nang.Cho_phep_them_hang_moi)
+        If GroupPanel6.Visible Then GroupPanel6.Visible = phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgv_ban_hang.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        dgvchothue.ReadOnly = Not phanquyen2(Chuc_nang.Cho_phep_ban_hang_dich_vu)
+        txtphuthu.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_phu_thu)
+        txtgiamtru.Enabled = phanquyen2(Chuc_nang.Cho_phep_thay_doi_giam_tru)
+        dgv_ban_hang.Columns(8).Visible = phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi)
+        dtp1.Enabled = phanquyen2(Chuc_nang.Cho_phep_sua_thoi_gian_ra_vao)
         ' DoEvents lets queued events, including handlers on these controls, run while the form is
         ' only partly loaded.
         Application.DoEvents()
@@ -105,7 +105,7 @@ Partial Public Class frmthuephong
                 End If
             Next
         End If
-        If setting.chucnang(2) Then
+        If setting.chucnang(setting.type_chucnang.thuedo) Then
             If db.filltb("select * from dich_vu where chothue like '%;%'").Rows.Count > 0 Then
                 Dim tabItem2 As New DevComponents.DotNetBar.SuperTabItem
                 tabItem2.Text = dich("Cho thuê")
@@ -156,12 +156,12 @@ Partial Public Class frmthuephong
             cbbnhomphong.SelectedIndex = -1
             ' Without permission 40 the group can only be picked, not typed. With no open groups
             ' it is disabled; otherwise it needs permission 46.
-            If phanquyen2(40) = False Then
+            If phanquyen2(Chuc_nang.Cho_phep_dat_phong) = False Then
                 cbbnhomphong.DropDownStyle = ComboBoxStyle.DropDownList
                 If cbbnhomphong.Items.Count = 0 Then
                     cbbnhomphong.Enabled = False
                 Else
-                    cbbnhomphong.Enabled = phanquyen2(46)
+                    cbbnhomphong.Enabled = phanquyen2(Chuc_nang.Cho_phep_chon_thay_doan)
                 End If
             End If
             ' Places the add-guest button over the guest grid's top-left header cell.
@@ -309,7 +309,7 @@ Partial Public Class frmthuephong
                 ' Matches theloai exactly 2, not the last digit. Exactly one store with loaikho =
                 ' 1 prefills the sales grid, with the amount computed as quantity × unit price.
                 ' Zero or several such stores only show the label instead.
-                If ttp.lp.theloai = 2 And setting.chucnang(8) Then
+                If ttp.lp.theloai = 2 And setting.chucnang(setting.type_chucnang.setkhomau) Then
                     Dim kho As DataTable
                     kho = db.filltb("select makho from danhsachkho where loaikho = 1")
                     If kho.Rows.Count = 1 Then
@@ -340,8 +340,8 @@ Partial Public Class frmthuephong
             ' the price string. For example, 90 there gives start + 90 minutes. With fewer than
             ' six fields t stays 0 and the end equals the start.
             If ttp.lp.theloai Mod 10 = 5 Then
-                Dim ssss = chuoigia(ttp.lp, dtp1.Value, dtp2.Value, cbsonguoi.SelectedValue)
-                Dim arrgia() = System.Text.RegularExpressions.Regex.Split(ssss, ";")
+                Dim chuoi = chuoigia(ttp.lp, dtp1.Value, dtp2.Value, cbsonguoi.SelectedValue)
+                Dim arrgia() = System.Text.RegularExpressions.Regex.Split(chuoi, ";")
                 Dim t As Integer = 0
                 If arrgia.Length >= 6 Then
                     t = strtoint(arrgia(5))

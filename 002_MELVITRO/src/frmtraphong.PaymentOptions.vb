@@ -18,24 +18,24 @@ Partial Public Class frmtraphong
                         Dim sngay = CInt(dgvtienphong.Rows(j).Cells(8).Value)
                         Dim sgio = CInt(dgvtienphong.Rows(j).Cells(9).Value)
                         Dim ngia = dgvtienphong.Rows(j).Cells(4).Value
-                        Dim ttt = dgvtienphong.Rows(j).Cells(10).Value
+                        Dim dongia = dgvtienphong.Rows(j).Cells(10).Value
                         'truong hop thue theo phuong phap thue tro
                         If sngay = 0 And sgio >= 1 And (hinhthuc = 3 Or hinhthuc = 7) Then
                             ' The row price becomes a per-unit price. For example, price 300000
                             ' with sgio 3 gives 100000, saved as three lines of 100000 each.
-                            ttt = ngia / sgio
-                            ngia = ttt
+                            dongia = ngia / sgio
+                            ngia = dongia
                             ' sngay stays 0 in this loop, so it runs sgio - 1 times. Each pass
                             ' saves one day starting at begin and moves begin on by a day. The
                             ' last unit is left for the Insert below, which runs to the row's end
                             ' time with sgio 1.
                             While sngay = 0 And sgio > 1
-                                chitietthuephong.Insert(begin, begin + New TimeSpan(1, 0, 0, 0), sngay, 1, ngia, thuephog.mathuephong, ttt, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
+                                chitietthuephong.Insert(begin, begin + New TimeSpan(1, 0, 0, 0), sngay, 1, ngia, thuephog.mathuephong, dongia, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
                                 sgio -= 1
                                 begin += New TimeSpan(1, 0, 0, 0)
                             End While
                         End If
-                        chitietthuephong.Insert(begin, en, sngay, sgio, ngia, thuephog.mathuephong, ttt, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
+                        chitietthuephong.Insert(begin, en, sngay, sgio, ngia, thuephog.mathuephong, dongia, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, dgvtienphong.Rows(j).Cells(6).Value)
                     Else
                         chitietthuephong.Insert(dgvtienphong.Rows(j).Cells(1).Value, dgvtienphong.Rows(j).Cells(2).Value, CInt(dgvtienphong.Rows(j).Cells(8).Value), CInt(dgvtienphong.Rows(j).Cells(9).Value), dgvtienphong.Rows(j).Cells(4).Value, thuephog.mathuephong, dgvtienphong.Rows(j).Cells(10).Value, CInt(cbb_hinh_thuc.SelectedValue), phong.maphong, CStr(dgvtienphong.Rows(j).Cells(6).Value))
                     End If
@@ -57,17 +57,17 @@ Partial Public Class frmtraphong
                 txtgiamtrudichvu.Value = txtgiamtruphantram.Value
                 txtgiamtrutienphong.Value = txtgiamtruphantram.Value
                 If setting.kogiamgiathuedo Then
-                    Dim su As Integer = 0
+                    Dim tongdv As Integer = 0
                     If dgv_ban_hang.RowCount > 0 Then
                         For s As Integer = 0 To dgv_ban_hang.RowCount - 1
                             ' The sum is kept in an Integer, so it is rounded to a whole number
                             ' after each row.
-                            su = su + dgv_ban_hang.Rows(s).Cells(5).Value
+                            tongdv = tongdv + dgv_ban_hang.Rows(s).Cells(5).Value
                         Next
                     End If
                     ' The service part is taken from column 5 of dgv_ban_hang, not from txtdichvu.
-                    ' For example, room 500000, su 200000 and 10% give 50000 + 20000 = 70000.
-                    txtgiamtru.Value = txttienphong.Value * txtgiamtruphantram.Value / 100 + (su * txtgiamtruphantram.Value) / 100
+                    ' For example, room 500000, tongdv 200000 and 10% give 50000 + 20000 = 70000.
+                    txtgiamtru.Value = txttienphong.Value * txtgiamtruphantram.Value / 100 + (tongdv * txtgiamtruphantram.Value) / 100
                 Else
                     txtgiamtru.Value = (txttienphong.Value + txtdichvu.Value) * txtgiamtruphantram.Value / 100
                 End If
@@ -80,15 +80,15 @@ Partial Public Class frmtraphong
     Private Sub txtgiamtrutienphong_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtgiamtrutienphong.ValueChanged
         If run Then
             If setting.kogiamgiathuedo Then
-                Dim su As Integer = 0
+                Dim tongdv As Integer = 0
                 If dgv_ban_hang.RowCount > 0 Then
                     For s As Integer = 0 To dgv_ban_hang.RowCount - 1
-                        su = su + dgv_ban_hang.Rows(s).Cells(5).Value
+                        tongdv = tongdv + dgv_ban_hang.Rows(s).Cells(5).Value
                     Next
                 End If
                 ' This handler and txtgiamtrudichvu_ValueChanged do the same work, so a change in
                 ' either box recomputes both parts.
-                txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + (su * txtgiamtrudichvu.Value) / 100
+                txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + (tongdv * txtgiamtrudichvu.Value) / 100
             Else
                 txtgiamtru.Value = txttienphong.Value * txtgiamtrutienphong.Value / 100 + txtdichvu.Value * txtgiamtrudichvu.Value / 100
             End If
@@ -111,11 +111,11 @@ Partial Public Class frmtraphong
     End Sub
     Private Sub cbloaikho_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbloaikho.SelectedIndexChanged
         If Not run Then Exit Sub
-        Dim at As DataTable = chitietlohang.filltbkhoban(cbloaikho.SelectedValue, SuperTabStrip1.SelectedTab.Text, setting.lockho)
+        Dim dtkho As DataTable = chitietlohang.filltbkhoban(cbloaikho.SelectedValue, SuperTabStrip1.SelectedTab.Text, setting.lockho)
         ' The columns are cleared first so the button column is not added again on every reload.
         dgvkho.Columns.Clear()
 
-        dgvkho.DataSource = at
+        dgvkho.DataSource = dtkho
 
         Dim col As New DevComponents.DotNetBar.Controls.DataGridViewButtonXColumn
         If SuperTabStrip1.SelectedTab.Text = dich("Cho thuê") Then
@@ -324,7 +324,7 @@ Partial Public Class frmtraphong
     End Sub
 
     Private Sub txttimkiem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttimkiem.KeyPress
-        If Asc(e.KeyChar) = 13 And setting.chucnang(5) Then
+        If Asc(e.KeyChar) = 13 And setting.chucnang(setting.type_chucnang.mavach) Then
             If txttimkiem.Text <> "" Then
                 For j As Integer = 0 To dgvkho.Rows.Count - 1
                     If dgvkho.Rows(j).Visible Then
