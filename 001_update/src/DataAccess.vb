@@ -221,6 +221,7 @@ Module DataAccess
                 xcm.Dispose()
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Sub runquery2(ByVal sql As String, ByVal soluong As Double)
@@ -248,6 +249,7 @@ Module DataAccess
                 xcm.Dispose()
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -337,7 +339,7 @@ Module DataAccess
                     ' NULL and get no parameter, so the later date parameters shift up one
                     ' position on Access.
                     If datetime(i).Year < 1900 Then
-                        cm.CommandText = cm.CommandText.Replace("@datetime" & i + 1, "NULL")
+                        cm.CommandText = System.Text.RegularExpressions.Regex.Replace(cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                     Else
                         cm.Parameters.Add("@datetime" & i + 1, OleDb.OleDbType.Date).Value = datetime(i)
                     End If
@@ -362,7 +364,7 @@ Module DataAccess
             If datetime.Length > 0 Then
                 For i = 0 To datetime.Length - 1
                     If datetime(i).Year < 1900 Then
-                        cm.CommandText = cm.CommandText.Replace("@datetime" & i + 1, "NULL")
+                        cm.CommandText = System.Text.RegularExpressions.Regex.Replace(cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                     Else
                         cm.Parameters.Add("@datetime" & i + 1, MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                     End If
@@ -485,7 +487,7 @@ Module DataAccess
                     ' in the text and gets no parameter. The later dates then move up one position
                     ' in the OLE DB binding order.
                     If datetime(i).Year < 1900 Then
-                        cm.CommandText = cm.CommandText.Replace("@datetime" & i + 1, "NULL")
+                        cm.CommandText = System.Text.RegularExpressions.Regex.Replace(cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                     Else
                         cm.Parameters.Add("@datetime" & i + 1, OleDb.OleDbType.Date).Value = datetime(i)
                     End If
@@ -508,7 +510,7 @@ Module DataAccess
             If datetime.Length > 0 Then
                 For i = 0 To datetime.Length - 1
                     If datetime(i).Year < 1900 Then
-                        cm.CommandText = cm.CommandText.Replace("@datetime" & i + 1, "NULL")
+                        cm.CommandText = System.Text.RegularExpressions.Regex.Replace(cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                     Else
                         cm.Parameters.Add("@datetime" & i + 1, MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                     End If
@@ -732,6 +734,7 @@ Module DataAccess
         If IO.File.Exists(Application.StartupPath & "\link.txt") Then
             Dim iread As New IO.StreamReader(Application.StartupPath & "\link.txt")
             result = iread.ReadLine
+            iread.Dispose()
         End If
         Return result
     End Function

@@ -39,6 +39,14 @@ Public Class DataAccessTests
     End Sub
 
     <Fact>
+    Public Sub Runquery_writes_the_tenth_date_when_the_first_is_unset()
+        Dim ngay(9) As Date
+        ngay(9) = New Date(2026, 3, 4, 8, 30, 0)
+        runquery("insert into kho_test (ten, ngay) values (@str1, coalesce(@datetime1, @datetime2, @datetime3, @datetime4, @datetime5, @datetime6, @datetime7, @datetime8, @datetime9, @datetime10))", {"mười ngày"}, ngay)
+        Assert.Equal(ngay(9), CDate(filltb("select ngay from kho_test where ten = 'mười ngày'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub Checktb_tells_a_good_query_from_a_bad_one()
         Assert.Equal(3, checktb("select * from kho_test"))
         Assert.Equal(2, checktb("select * from kho_missing"))

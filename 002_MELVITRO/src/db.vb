@@ -499,7 +499,7 @@ ThuLanNua:
                             ' with year 1. The placeholder text is replaced, and no parameter is
                             ' added for it.
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                             End If
@@ -709,7 +709,7 @@ ThuLanNua:
                             ' with its placeholder, which keeps the positional order for Access
                             ' aligned.
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), System.Data.OleDb.OleDbType.DBTimeStamp).Value = datetime(i).ToString()
                             End If
@@ -737,7 +737,7 @@ ThuLanNua:
                     If datetime.Length > 0 Then
                         For i = 0 To datetime.Length - 1
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                             End If
