@@ -43,8 +43,8 @@ Public Declare Function DriverCreate Lib "libDriverWrapper.dll" ( _
      ByVal flags As Int32) As Int32
 Public Declare Sub DriverRefDeallocate Lib "libDriverWrapper.dll" (ByVal dref As Int32)
 ''' <summary>
-''' Zero means no driver reference yet. Once DriverCreate returns nonzero, the reference is kept for
-''' the rest of the process and is not released here.
+''' Zero means no driver reference yet. Once DriverCreate returns nonzero, the reference is kept
+''' until a failed card read, write or erase releases it so a new one can be created.
 ''' </summary>
 Public Shared dref As Int32 = 0
 ''' <summary>
@@ -86,6 +86,10 @@ Public Shared Function readcard(ByRef mathe As String) As Boolean
         mathe = ci.EndYear & ci.EndMonth & ci.EndDay & ci.EndHour & ci.EndMinute & ci.nBuildingID & ci.nFloorID & ci.nRoomID
         Return True
     Else
+        If dref <> 0 Then
+            DriverRefDeallocate(dref)
+            dref = 0
+        End If
         initializeUSB()
     End If
     Return False
@@ -131,6 +135,10 @@ Public Shared Function writecard(ByVal makhoaks As String, ByVal makhoaphong As 
         mathe = ci.EndYear & ci.EndMonth & ci.EndDay & ci.EndHour & ci.EndMinute & ci.nBuildingID & ci.nFloorID & ci.nRoomID
         Return True
     Else
+        If dref <> 0 Then
+            DriverRefDeallocate(dref)
+            dref = 0
+        End If
         initializeUSB()
     End If
     Return False
@@ -151,6 +159,10 @@ Public Shared Function DeleteCard() As Boolean
     If num >= 0 Then
         Return True
     Else
+        If dref <> 0 Then
+            DriverRefDeallocate(dref)
+            dref = 0
+        End If
         initializeUSB()
     End If
     Return False
