@@ -54,10 +54,10 @@ Module backup
                                         database = x(1)
                                 End Select
                             Next
-                            gethrm.excuteCmd(Application.StartupPath & "/mysqldump -u " & u & " -p" & p & " " & database & " > " & Application.StartupPath & "/temp/" & DateTime.Now.ToString("yyMMdd_HHmmss") & ".mys")
+                            gethrm.excuteCmd(Application.StartupPath & "/mysqldump" & If(server = "", "", " -h " & server) & " -P " & port & " -u " & u & " -p" & p & " " & database & " > " & Application.StartupPath & "/temp/" & DateTime.Now.ToString("yyMMdd_HHmmss") & ".mys")
                         End If
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End If
 
