@@ -18,6 +18,7 @@ Public Class chiphi
     ''' to the real backlog.
     ''' </summary>
     Public Shared runonline = 1
+    Private Shared ReadOnly uploadLock As New Object
     ''' <summary>
     ''' Column aliases come from dich, and rows are read back through these same fields. Changing an
     ''' alias here changes every reader together.
@@ -232,14 +233,16 @@ Public Class chiphi
     ''' </summary>
     Public Shared Sub Update_online()
         Dim makho As Integer = 0
+        SyncLock uploadLock
         Try
             ' When the counter is 0 the table is not read at all. For example, with 3 pending rows
             ' of which 2 succeed, the counter ends at 1, so the next call retries the failed row.
             If runonline > 0 Then
+                runonline = 0
                 Dim tb = filltb(" where online <> 2 order by id desc")
-                ' Overwrites whatever the callers added with the true number of pending rows, then
-                ' counts down once per success.
-                runonline = tb.Rows.Count
+                ' Adds the true number of pending rows to whatever the callers added since the
+                ' reset, then counts down once per success.
+                runonline += tb.Rows.Count
                 If tb.Rows.Count > 0 Then
                     For i = 0 To tb.Rows.Count - 1
                         ' Column 0 is the id alias. makho is kept outside the loop so the catch
@@ -285,6 +288,7 @@ Public Class chiphi
         Catch ex As Exception
             ghilog(" Lỗi upload chiphi mã : " & makho)
         End Try
+        End SyncLock
 
 
 
