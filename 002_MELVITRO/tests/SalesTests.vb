@@ -130,6 +130,28 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Editing_a_received_line_stores_a_fractional_quantity_in_the_vietnamese_culture()
+        Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+        Try
+            Dim lh As New lohang(0, "", 0, 20000, "Nhập hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, 0, 0, 1, 0)
+            lh.Insert()
+            Call New chitietlohang(CAPHE, 1, 20000, lh.malohang, lh.malohang, 0, KHO, "Cà phê sữa", "Ly", KHO, 1, "20000").Insert()
+            ' As the stock report's "Sửa nhập hàng" opens it; 2,5 typed over the 1. A failed save's message box is closed.
+            Using f As New frmdoigia With {.manhaphang = lh.malohang, .madichvu = CAPHE}, t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+                t.Start()
+                f.Show()
+                f.txtsoluong.Value = 2.5
+                f.btnok.PerformClick()
+            End Using
+            Assert.Equal(2.5, CDbl(db.filltb("select so_luong from chi_tiet_lo_hang where ma_lo_hang = " & lh.malohang).Rows(0)(0)))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Counter_sale_is_saved_with_its_invoice_and_lowers_the_stock()
         NhapHang(CAPHE, 5)
         Dim truoc = TonKho(CAPHE)
