@@ -11,6 +11,7 @@ Public Class datloaiphong
     ''' again.
     ''' </summary>
     Public Shared runonline = 1
+    Private Shared ReadOnly khoaupload As New Object
     Public madatphong As Integer
     Public maloaiphong As Integer
     Public soluong As Integer
@@ -104,11 +105,13 @@ Public Class datloaiphong
     Public Shared Sub Update_online()
         Dim madatphong As Integer = 0, maloaiphong As Integer = 0
         Try
+            SyncLock khoaupload
             If runonline > 0 Then
+                runonline = 0
                 Dim table As DataTable = db.filltb("select * from datloaiphong where online <> 2 order by madatphong desc")
-                ' Reset to the pending count, then lowered once per row sent. Anything left over
-                ' makes the next call scan again.
-                runonline = table.Rows.Count
+                ' Reset, then the pending count added to what the callers added since, and lowered
+                ' once per row sent. Anything left over makes the next call scan again.
+                runonline += table.Rows.Count
                 If table.Rows.Count > 0 Then
 
                     Dim hinhthuc, soluong, giatrihd, hoahong, nguoilon, treem As Integer
@@ -146,6 +149,7 @@ Public Class datloaiphong
                     Next
                 End If
             End If
+            End SyncLock
         Catch ex As Exception
             ' An exception, such as a null column in the casts above, ends the whole pass. The log
             ' names the last keys read, and later rows wait for the next pass.
@@ -168,6 +172,7 @@ End Class
 ''' </summary>
 Public Class datphong
     Public Shared runonline = 1
+    Private Shared ReadOnly khoaupload As New Object
     Public madatphong, makh, nguoilon, treem, noibo, extra As Integer
     Public thoigian, batdau, ketthuc As Date
     Public ghichu, tendoan, nguon, mabooking, mausac, tencty, ttkhach As String
@@ -285,15 +290,19 @@ Public Class datphong
         Return Id
     End Function
     Public Shared Sub Update_ghichu(ByVal madatphong As Integer, ByVal ghichu As String)
-        ' Only ghi_chu changes; the online state and runonline are left as they are.
-        db.runquery("update dat_phong set ghi_chu = @str1 where ma_dat_phong = " & madatphong, New String() {ghichu}, New Date() {})
+        ' Only ghi_chu changes; a booking already sent is marked for an online update.
+        db.runquery("update dat_phong set ghi_chu = @str1, online = iif(online=0,0,1) where ma_dat_phong = " & madatphong, New String() {ghichu}, New Date() {})
+        runonline += 1
+        Upload()
     End Sub
     Public Shared Sub Update_online()
         Dim madatphong As Integer = 0
         Try
+            SyncLock khoaupload
             If runonline > 0 Then
+                runonline = 0
                 Dim table As DataTable = db.filltb("select * from dat_phong where online <> 2 order by ma_dat_phong desc")
-                runonline = table.Rows.Count
+                runonline += table.Rows.Count
                 If table.Rows.Count > 0 Then
                     Dim makh, nguoilon, treem, noibo, extra As Integer
 
@@ -354,6 +363,7 @@ Public Class datphong
                     Next
                 End If
             End If
+            End SyncLock
         Catch ex As Exception
             ghilog(" Lỗi upload datphong madatphong : " & madatphong)
         End Try

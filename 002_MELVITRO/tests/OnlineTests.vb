@@ -87,6 +87,35 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub A_booking_cancelled_after_its_upload_shows_cancelled_in_the_online_copy()
+        Dim cu = MELVITRO.license.lic, dv = MELVITRO.license.service, ol = MELVITRO.setting.chedoonline, bancu = MELVITRO.setting.dbonlineversion, up = MELVITRO.setting.kiemtraupload
+        MELVITRO.license.lic = New MELVITRO.active("", cu.idmay, "7", cu.ngay.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), cu.sophong, cu.loaiquanly, 0, 0, 0, 0, 0, 0, 0, "", "", "")
+        MELVITRO.license.service = True
+        MELVITRO.setting.chedoonline = True
+        MELVITRO.setting.dbonlineversion = ""
+        Try
+            Assert.True(MELVITRO.kiemtra_upload())
+            Assert.True(MELVITRO.dbonline.kiemtraphienbanonline())
+            Dim d As Date = MELVITRO.frmMAIN.ngaygio
+            MELVITRO.db.runquery("insert into dat_phong (ma_dat_phong, ghi_chu, `time`, batdau, ketthuc, online) values (9071, 'Agoda', @datetime1, @datetime1, @datetime2, 0)", d, d.AddDays(2))
+            MELVITRO.datphong.runonline = 1
+            MELVITRO.datphong.Update_online()
+            Assert.Equal("Agoda", dongonline("select ghi_chu from 7_dat_phong where ma_dat_phong = 9071").Rows(0)(0))
+            ' The channel cancels it (hotellink.getbooking); the pass runs here, not on a thread of its own.
+            MELVITRO.setting.kiemtraupload = False
+            MELVITRO.datphong.Update_ghichu(9071, "Cancelled")
+            MELVITRO.datphong.Update_online()
+            Assert.Equal("Cancelled", dongonline("select ghi_chu from 7_dat_phong where ma_dat_phong = 9071").Rows(0)(0))
+        Finally
+            MELVITRO.license.lic = cu
+            MELVITRO.license.service = dv
+            MELVITRO.setting.chedoonline = ol
+            MELVITRO.setting.dbonlineversion = bancu
+            MELVITRO.setting.kiemtraupload = up
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub The_online_host_refuses_a_licence_lookup()
         Using c As New MySqlConnection(onlineconn)
             c.Open()
