@@ -60,8 +60,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 ' Leaves the Try with run already reset, so the give-up check below and any retry
                 ' can take the gate again.
                 GoTo LoiFuncNay
@@ -111,8 +111,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -155,8 +155,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -199,8 +199,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -251,8 +251,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -296,8 +296,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -362,8 +362,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -421,8 +421,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -515,8 +515,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -591,8 +591,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -662,8 +662,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -753,8 +753,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return kq
@@ -825,8 +825,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -891,8 +891,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -949,8 +949,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1004,8 +1004,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return kq
@@ -1055,8 +1055,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1109,8 +1109,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1206,6 +1206,7 @@ LoiFuncNay:
             Dim r As New System.IO.StreamReader(Application.StartupPath & "\link.txt")
             ' An empty link.txt makes ReadLine return Nothing, which leaves the Data Source blank.
             str_file = r.ReadLine
+            r.Dispose()
         End If
         Return str_file
     End Function
