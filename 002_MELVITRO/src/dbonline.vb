@@ -17,7 +17,7 @@ Module dbonline
 
     Public Function runquery_online(ByVal sql As String) As Boolean
 
-        Return SendPostData(0, sql)
+        Return SendPostData(0, sql.Replace("&", "char(38)"))
     End Function
 
     Public Function runquery_online(sql As String, str As String(), datetime As DateTime()) As Boolean
@@ -185,6 +185,7 @@ Module dbonline
 
                 response.Close()
             Catch ex As Exception
+                check = False
             End Try
             dataStream.Close()
         Catch ex As Exception
@@ -249,6 +250,7 @@ Module dbonline
             request = WebRequest.Create(uriString)
 
             response = request.GetResponse()
+            Using response
 
             Dim dataStream As Stream = response.GetResponseStream()
 
@@ -262,6 +264,7 @@ Module dbonline
             reader.Dispose()
 
             Return str
+            End Using
 
         Catch ex As Exception
             Return ""
