@@ -66,7 +66,7 @@ Partial Public Class frmBanHang
         Try
             cbloaikho_SelectedIndexChanged(sender, e)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub txtthanhtoan_ValueChanged(sender As Object, e As EventArgs) Handles txtthanhtoan.ValueChanged
@@ -135,9 +135,9 @@ Partial Public Class frmBanHang
             If (txtthanhtoan.Value * num) < txt_tong_tien.Value Then
                 txtthanhtoan.Value += 1
             End If
-            ' Right after a currency switch the payment is at least the total, so nothing is left
-            ' owing.
-            txt_con_no.Value = 0
+            ' Right after a currency switch the payment is at least the total, so the remainder is
+            ' zero or the amount overpaid.
+            txt_con_no.Value = txt_tong_tien.Value - (txtthanhtoan.Value * num)
         End If
     End Sub
 

@@ -185,6 +185,30 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Counter_sale_paid_in_a_foreign_currency_shows_the_change_due()
+        NhapHang(CAPHE, 5)
+        db.runquery("insert ignore into hinhthucthanhtoan (tygia, mangoaite, loaitien) values (25000, 'USD', 1)")
+        Dim f As New frmBanHang
+        f.Show()
+        Try
+            f.cbloaikho.SelectedValue = KHO
+            For i = 0 To f.dgvkho.Rows.Count - 1
+                If CInt(f.dgvkho.Rows(i).Cells(0).Value) = CAPHE Then
+                    Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                    Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                End If
+            Next
+            Assert.Equal(40000, f.txt_tong_tien.Value)
+            ' 40000 at 25000 is rounded up to 2 USD, 50000: 10000 is given back.
+            f.cbbngoaite.SelectedIndex = f.cbbngoaite.FindStringExact("USD")
+            Assert.Equal(2, f.txtthanhtoan.Value)
+            Assert.Equal(-10000, f.txt_con_no.Value)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Catalogue_item_is_added_edited_and_deleted()
         Dim f As New frmhanghoa
         f.Show()
