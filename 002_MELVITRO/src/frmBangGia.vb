@@ -304,4 +304,10 @@ Public Class frmBangGia
         ' This reloads even when the same type is re-chosen, so unsaved edits are discarded.
         dientt()
     End Sub
+
+    Private Sub cbbmaloaiphong_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbbmaloaiphong.SelectedIndexChanged
+        ' The arrow keys and the mouse wheel change the type with the list closed, and Mono raises
+        ' no SelectionChangeCommitted for them. The binding in Load runs while the box has no focus.
+        If cbbmaloaiphong.Focused Then dientt()
+    End Sub
 End Class

@@ -200,6 +200,25 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Price_table_follows_a_room_type_picked_with_the_list_closed()
+        Call New loaiphong(8301, 0, "Don", "0,0,0,0,22,6,200000,0,12,250000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Call New loaiphong(8302, 0, "Doi", "0,0,0,0,22,6,300000,0,12,350000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Using f As New frmBangGia
+            f.Show()
+            f.cbbmaloaiphong.SelectedValue = 8301
+            f.cbbmaloaiphong.Focus()
+            Assert.True(f.cbbmaloaiphong.Focused)
+            ' As the down arrow or the mouse wheel moves the box on.
+            f.cbbmaloaiphong.SelectedValue = 8302
+            Assert.Equal(300000, f.txtnghidem.Value)
+            Assert.Equal(350000, f.txtnghingay.Value)
+            f.btnluu.PerformClick()
+        End Using
+        ' The night price (field 6) of the type saved is its own, not the first type's.
+        Assert.Equal("300000", New loaiphong(8302).chuoigia.Split(","c)(6))
+    End Sub
+
+    <Fact>
     Public Sub Group_check_in_lets_the_unbooked_rooms_box_be_unticked()
         Dim f As New frmkhachdoan
         f.Show()
