@@ -151,10 +151,9 @@ Partial Public Class frmCaiDat
         End If
         Try
 
-            Dim rk As Microsoft.Win32.RegistryKey
             ' Reads the per-user Run key. If the key or value is missing, the exception is
             ' swallowed and the checkbox keeps its designer default.
-            rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
+            Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
             ' Ticked only when the registered path equals the current executable path, so a moved
             ' install shows as off.
             If rk.GetValue("OHOTEL") = Windows.Forms.Application.ExecutablePath.ToString Then
@@ -162,6 +161,7 @@ Partial Public Class frmCaiDat
             Else
                 ckbkhoidong.Checked = False
             End If
+            End Using
         Catch ex As Exception
         End Try
         ' Assumes a setting row with id 48 exists; Rows(0) on an empty result throws.
@@ -200,16 +200,15 @@ Partial Public Class frmCaiDat
     Private Sub btnluu_Click(sender As Object, e As System.EventArgs) Handles btnluu.Click
         Try
             If ckbkhoidong.Checked = True Then
-                Dim rk As Microsoft.Win32.RegistryKey
-                rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
+                Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
 
                 rk.SetValue("OHOTEL", Windows.Forms.Application.ExecutablePath.ToString)
+                End Using
             Else
-                Dim rk As Microsoft.Win32.RegistryKey
-
-                rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
+                Using rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
                 ' Passing False means no exception when the value is already absent.
                 rk.DeleteValue("OHOTEL", False)
+                End Using
             End If
         Catch ex As Exception
         End Try
