@@ -199,7 +199,7 @@ Partial Class frmInMaVach
         Me.Controls.Add(Me.dgv)
         Me.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MaximizeBox = True
+        Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmInMaVach"
         Me.Text = "In tem"
