@@ -48,6 +48,7 @@ Public Class frmKhuVuc
 
     Private Sub dgvloaiphong_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvkhuvuc.CellClick
         ' Cells 1 to 3 hold makhuvuc, tenkhuvuc and phankhu, shifted by the xoa column.
+        If dgvkhuvuc.CurrentRow Is Nothing OrElse dgvkhuvuc.CurrentRow.IsNewRow Then Exit Sub
         txttenkhuvuc.Text = dgvkhuvuc.CurrentRow.Cells(2).Value.ToString
         txtmakhuvuc.Value = dgvkhuvuc.CurrentRow.Cells(1).Value()
         txtphankhu.Value = dgvkhuvuc.CurrentRow.Cells(3).Value

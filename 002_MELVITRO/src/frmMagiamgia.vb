@@ -68,7 +68,7 @@ Public Class frmMaGiamGia
     Private Sub dgvkhuvuc_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvkhuvuc.CellClick
         ' Column 0 is the delete image column, so clicks there do not load the row; data cells run
         ' from 1 (magg) to 7 (ketthuc) in select order.
-        If e.ColumnIndex > 0 Then
+        If e.ColumnIndex > 0 AndAlso dgvkhuvuc.CurrentRow IsNot Nothing Then
             txtmagiamgia.Text = dgvkhuvuc.CurrentRow.Cells(1).Value
             txtpttienphong.Value = dgvkhuvuc.CurrentRow.Cells(2).Value
             txttienphong.Value = dgvkhuvuc.CurrentRow.Cells(3).Value

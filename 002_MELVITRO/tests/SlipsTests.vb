@@ -229,6 +229,17 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Area_list_with_no_areas_takes_a_header_click()
+        Using f As New frmKhuVuc
+            f.Show()
+            Assert.Equal(0, f.dgvkhuvuc.Rows.Count)
+            ' A click on the name column's header raises CellClick with row -1.
+            f.GetType().GetMethod("dgvloaiphong_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvkhuvuc, New DataGridViewCellEventArgs(2, -1)})
+            Assert.Equal("", f.txttenkhuvuc.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Lost_property_keeps_the_status_of_each_item_saved()
         Dim f As New frmdokhachquen
         f.Show()
