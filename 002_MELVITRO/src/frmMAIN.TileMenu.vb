@@ -480,7 +480,7 @@ Partial Public Class frmMAIN
                             menuThongtin_thuePhong.Enabled = phanquyen2(35)
                             MenuThuePhong.Text = dich("Thanh toán")
                             menuDonPhong.Enabled = False
-                            MenuDoiPhong.Enabled = True
+                            MenuDoiPhong.Enabled = phanquyen2(39)
                         Case 3
                             MenuThuePhong.Enabled = False
                             menuThongtin_thuePhong.Enabled = False
