@@ -135,7 +135,7 @@ Partial Public Class frmMAIN
         Application.DoEvents()
         ' Here theloai is matched as a whole, not by its last digit.
         Select Case ttp.lp.theloai
-            Case 4 'ca fe nhanh
+            Case 4, 14 'ca fe nhanh
                 ' Rental details open only for an occupied room (1) or one whose guest is out (4).
                 If ttp.p.trangthai = 1 Or ttp.p.trangthai = 4 Then
                     Dim f3 As New frmnhanbancafe
@@ -144,7 +144,7 @@ Partial Public Class frmMAIN
                     f3.ShowDialog()
                     f3.Dispose()
                 End If
-            Case 3 'ca fe nhanh
+            Case 3, 13 'ca fe nhanh
                 If ttp.p.trangthai = 1 Or ttp.p.trangthai = 4 Then
                     Dim f3 As New frmnhanbancafe
                     f3.p = ttp.p
@@ -190,10 +190,11 @@ Partial Public Class frmMAIN
         If p.trangthai = 6 Or p.trangthai = 0 Then
             If boquadonphong = False Then
                 If hw_on(p.bomach, p.cong) Then
+                    Dim trangthaicu As Integer = p.trangthai
                     p.trangthai = 3
                     p.thoigian = ngaygio
                     p.Update()
-                    If phanloaidonphong And p.mathuephong.ToString.Trim <> "" And p.trangthai = 6 Then
+                    If phanloaidonphong And p.mathuephong.ToString.Trim <> "" And trangthaicu = 6 Then
                         Dim tp As New thuephong(p.mathuephong)
                         If tp.hinhthuc = 1 Then
                             nhatky.Insert(asset.taikhoan.taikhoan, "Dọn phòng nhanh " & p.tenphong, ngaygio, p.maphong, "", p.trangthai)

@@ -149,6 +149,26 @@ Public Class StartPathTests
     End Sub
 
     <Fact>
+    Public Sub Cleaning_a_dirty_room_after_a_short_stay_is_logged_as_a_quick_clean()
+        Dim truoc As Boolean = setting.phanloaidonphong
+        DangNhap()
+        Sql("delete from thue_phong where hd_thue = 'TPDON'")
+        Dim o As New thuephong("TPDON", "", "", 0, 0, 905, 1, 0, 0, 0, 0, 0, Now.AddHours(-3), Now.AddHours(-1), 0, 0, "", 0, 2, "", 0, 0, 0, 0, Now.AddHours(-3), 0, 0, "")
+        o.Insert()
+        TaoPhong(905, 6, "TPDON")
+        Dim frm = ManHinh(905)
+        Try
+            setting.phanloaidonphong = True
+            Goi(frm, "menuDonPhong_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(3, New phong(905).trangthai)
+            Assert.Equal(1, db.filltb("select id from nhatky where tac_dong = @str", "Dọn phòng nhanh P905").Rows.Count)
+        Finally
+            setting.phanloaidonphong = truoc
+            frm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub The_tile_menus_check_in_or_cancel_only_a_waiting_booking_near_now()
         frmMAIN.ngaygio = Now
         TaoPhong(903, 0)
