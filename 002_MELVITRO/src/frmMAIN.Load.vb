@@ -37,6 +37,7 @@ Partial Public Class frmMAIN
         If File.Exists(Application.StartupPath + "\quanlychinh") = True Then
             Dim tmp As New StreamReader(Application.StartupPath + "\quanlychinh")
             quanlychinh = tmp.ReadLine
+            tmp.Close()
             Select Case quanlychinh
                 Case 0
                     Me.Text = dich("HỆ THỐNG QUẢN LÝ KHÁCH SẠN OHOTEL") & " " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
@@ -162,7 +163,7 @@ Partial Public Class frmMAIN
         Timersentmailngay.Enabled = mailngay
         Timersentmailtuan.Enabled = mailtuan
         Timersentmailthang.Enabled = mailthang
-        Timerxinchao.Enabled = False
+        Timerxinchao.Enabled = tichhopLED
 
         threadupload()
         ' Set only after every timer and thread has been started.
