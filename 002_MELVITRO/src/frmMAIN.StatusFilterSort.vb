@@ -219,7 +219,7 @@ Partial Public Class frmMAIN
     ''' <summary>
     ''' ham don doan doi cho tile
     ''' </summary>
-    Private Sub doichoitem(item1 As MetroTileItem, item2 As MetroTileItem)
+    Private Sub doichoitem(ByRef item1 As MetroTileItem, ByRef item2 As MetroTileItem)
 
 
         Dim ct As MetroTileItem
@@ -228,7 +228,6 @@ Partial Public Class frmMAIN
 
         item1 = item2
         item2 = ct
-        ct.Dispose()
 
     End Sub
 
