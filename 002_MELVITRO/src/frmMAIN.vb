@@ -73,6 +73,7 @@ Partial Public Class frmMAIN
 
                 If ttphong.lp.theloai <> cur_theloai Then ' đang xét phòng thuộc loại phòng mới
                     cur_theloai = ttphong.lp.theloai
+                    cur_loai = -1
 
                     itemp = New DevComponents.DotNetBar.Metro.MetroTilePanel
                     itemp.SuspendLayout()
