@@ -55,7 +55,7 @@ Public Class frmMaGiamGia
 
 
     Private Sub dgvkhuvuc_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvkhuvuc.CellContentClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             If MsgBox(dich("Bạn muốn xóa mã giảm giá này phải không ?"), MsgBoxStyle.YesNo + MsgBoxStyle.Question, dich("Xóa mã giảm giá")) = MsgBoxResult.Yes Then
                 ' The code sits in Cells(1) because the delete column is index 0.
                 magiamgia.Delete(dgvkhuvuc.CurrentRow.Cells(1).Value.ToString)
