@@ -40,7 +40,7 @@ Public Class frmNhomnguoidung
     End Sub
 
     Private Sub dgvloaiphong_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvloaiphong.CellClick
-        If dgvloaiphong.CurrentRow Is Nothing Then Exit Sub
+        If dgvloaiphong.CurrentRow Is Nothing OrElse dgvloaiphong.CurrentRow.IsNewRow Then Exit Sub
         txttennhom.Text = dgvloaiphong.CurrentRow.Cells(2).Value.ToString
         txtmanhom.Value = dgvloaiphong.CurrentRow.Cells(1).Value
         cbdangnhap.Checked = dgvloaiphong.CurrentRow.Cells(4).Value
