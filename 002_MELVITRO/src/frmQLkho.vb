@@ -28,7 +28,7 @@ Public Class frmQLkho
             tabsetkhomau.Visible = False
         End If
         tabbckho.Visible = phanquyen2(55)
-        chuyenhangnoibo.Visible = phanquyen2(55)
+        chuyenhangnoibo.Visible = phanquyen2(62)
         dich(CType(Me, DevComponents.DotNetBar.OfficeForm))
     End Sub
 
