@@ -199,7 +199,7 @@ Public Class frm_gd_noi_bo
         End If
         ' Printing and logging must happen before this line. Resetting the selection reloads every
         ' amount box.
-        cbbnv.SelectedIndex = 0
+        If phanquyen2(21) Then cbbnv.SelectedIndex = 0
         loaddgvquy()
         ' Setting SelectedIndex above raises the handler before loaddgvquy has run, and raises
         ' nothing if index 0 was already selected. This call refreshes against the reloaded ledger
@@ -255,6 +255,8 @@ Public Class frm_gd_noi_bo
         ' If the ledger tab was not already selected, switching to it raises SelectedTabChanged,
         ' which rebuilds the report tabs for the current selection.
         SuperTabControl1.SelectedTab = SuperTabItem5
+        ' The empty filter set below for a user without ledger rows is lifted on every change.
+        CType(dgvquy.DataSource, DataTable).DefaultView.RowFilter = ""
         If cbbnv.SelectedIndex = 0 Then
             If dgvquy.Rows.Count > 0 Then
                 For index As Integer = 0 To dgvquy.Rows.Count - 1
@@ -284,6 +286,10 @@ Public Class frm_gd_noi_bo
                         dgvquy.CurrentCell = dgvquy.Rows(index).Cells(0)
                     End If
                 Next
+                ' The bound grid cannot hide the row at its list position either, and only a
+                ' row of this user can take it: with none, as after settling, the list is
+                ' filtered empty.
+                If dgvquy.CurrentCell Is Nothing OrElse dgvquy.CurrentRow.Cells(0).Value.ToString <> cbbnv.SelectedValue.ToString Then CType(dgvquy.DataSource, DataTable).DefaultView.RowFilter = "1 = 0"
                 For index As Integer = 0 To dgvquy.Rows.Count - 1
                     If dgvquy.Rows(index).Cells(0).Value.ToString <> cbbnv.SelectedValue.ToString Then
                         ' DataGridView cannot hide the row that holds the current cell, so the
@@ -299,7 +305,12 @@ Public Class frm_gd_noi_bo
     End Sub
     Private Sub showfrmintab(frm As Windows.Forms.Form, tab As SuperTabControlPanel)
         ' Clearing the panel first means each rebuild shows only the newest report form.
+        Dim olds(tab.Controls.Count - 1) As Control
+        tab.Controls.CopyTo(olds, 0)
         tab.Controls.Clear()
+        For Each old As Control In olds
+            If TypeOf old Is Windows.Forms.Form Then old.Dispose()
+        Next
         frm.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         frm.WindowState = FormWindowState.Maximized
         ' A Form must stop being top-level before it can be placed inside a tab panel.

@@ -232,6 +232,33 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Staff_without_the_all_users_right_settling_twice_leaves_the_others_unsettled()
+        Dim quyen = New String("1"c, 64).ToCharArray
+        quyen(21) = "0"c
+        Call New nguoidung("bcthu", Raltavik.mahoa.md5("1"), "Thu ngân báo cáo", New String(quyen), NGAY, 0, 1).Insert()
+        Call New chiphi(NGAY.AddDays(26), "bcthu", "Thu của thu ngân", 0, 0, 0, 0, 0, 0, False, "", 50000).Insert()
+        Call New chiphi(NGAY.AddDays(26), "admin", "Chi của quản trị", 30000, 0, 0, 0, 0, 0, False, "", 0).Insert()
+        Dim admin = asset.taikhoan
+        Try
+            asset.taikhoan = New nguoidung("bcthu")
+            Using f As New frm_gd_noi_bo, t As New Timer With {.Interval = 300}
+                f.Show()
+                f.ckinhoadon.Checked = False
+                ' Yes to the confirmation and OK to the notice (both modal) once they show.
+                AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+                t.Start()
+                Bam(f, "btnthanhtoan_Click")
+                Bam(f, "btnthanhtoan_Click")
+                Assert.Equal("bcthu", f.cbbnv.SelectedValue.ToString)
+            End Using
+            Assert.Equal(1L, CLng(db.filltb("select tt from chi_phi where noi_dung = 'Thu của thu ngân'").Rows(0)(0)))
+            Assert.Equal(0L, CLng(db.filltb("select tt from chi_phi where noi_dung = 'Chi của quản trị'").Rows(0)(0)))
+        Finally
+            asset.taikhoan = admin
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Revenue_analysis_export_returns_its_file_where_no_program_opens_it()
         Dim dt As New DataTable
         dt.Columns.Add("Ngày") : dt.Columns.Add("Thu", GetType(Double))
