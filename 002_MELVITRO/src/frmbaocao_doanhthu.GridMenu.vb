@@ -20,7 +20,7 @@ Partial Public Class frmbaocao_doanhthu
     End Sub
 
     Private Sub btnin_Click(sender As Object, e As EventArgs) Handles btnin.Click
-        If dgv.CurrentRow.Index >= 0 Then
+        If dgv.CurrentRow IsNot Nothing AndAlso dgv.CurrentRow.Index >= 0 Then
             If ckbhoadondoan.Checked Then
                 ' Single quotes are doubled so the code stays inside the SQL string literal. If
                 ' the stay has no booking row, printing falls through to the normal invoice below.
@@ -365,6 +365,7 @@ Partial Public Class frmbaocao_doanhthu
         If MsgBox(dich(thongbaochuoi("Xóa dữ liệu hóa đơn $1 " & vbCrLf & " CẢNH BÁO : Việc xóa có thể gây lỗi hoặc sai lệch dữ liệu. Bạn có chắc chắn muốn làm việc này ko ?", dgv.CurrentCell.Value.ToString)), 4, dich(thongbaochuoi("Xóa lượt thuê mã $1", dgv.CurrentCell.Value.ToString))) = MsgBoxResult.No Then Exit Sub
         hoadontraphong.Delete_sohoadon(sohoadon)
         dgv.Rows.RemoveAt(dgv.CurrentRow.Index)
+        tinhtong()
     End Sub
     Private Sub frmbaocao_doanhthu_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()

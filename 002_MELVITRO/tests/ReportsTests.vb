@@ -80,6 +80,32 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Revenue_report_prints_nothing_on_an_empty_period_and_takes_a_deleted_invoice_out_of_its_total()
+        TraPhong("BC5", P2, NGAY.AddDays(25).AddHours(8), NGAY.AddDays(25).AddHours(10), "BCHD5", 250000, 250000, 0)
+        TraPhong("BC6", P2, NGAY.AddDays(25).AddHours(11), NGAY.AddDays(25).AddHours(12), "BCHD6", 150000, 150000, 0)
+        Using f As New frmbaocao_doanhthu, t As New Timer With {.Interval = 300}
+            f.Show()
+            f.dtp1.Value = NGAY.AddDays(40)
+            f.dtp2.Value = NGAY.AddDays(41)
+            Bam(f, "btn_xem_Click")
+            ' No row, so no current row: the print button does nothing.
+            Bam(f, "btnin_Click")
+            f.dtp1.Value = NGAY.AddDays(25)
+            f.dtp2.Value = NGAY.AddDays(26)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal(400000.0, CDbl(f.txt_tong_tien.Value))
+            ' Yes to the delete's confirmation (modal) once it shows.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            Dim dong = f.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Số hóa đơn").Value.ToString = "BCHD5")
+            f.dgv.CurrentCell = dong.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Bam(f, "menuxoahoadonToolStripMenuItem_Click")
+            Assert.Equal("BCHD6", String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString)))
+            Assert.Equal(150000.0, CDbl(f.txt_tong_tien.Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Debt_report_lists_the_stays_still_owing_with_their_totals()
         Dim f As New frmbaocaocongno
         f.Show()
