@@ -402,6 +402,7 @@ Public Class frm_gd_noi_bo
     End Sub
 
     Private Sub frm_gd_noi_bo_HelpButtonClicked(sender As Object, e As ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() Then
             If quanlychinh = 1 Then
                 Process.Start("https://help.example/hdbida/index.htm#t=Thu_l%E1%BA%A1i_ti%E1%BB%81n_t%E1%BB%AB_nh%C3%A2n_vi%C3%AAn.htm")

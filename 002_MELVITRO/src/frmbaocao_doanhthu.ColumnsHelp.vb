@@ -46,6 +46,7 @@ Partial Public Class frmbaocao_doanhthu
     End Sub
 
     Private Sub frmbaocao_doanhthu_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() = True Then
             If license.quanlychinh = 1 Then
                 Process.Start("https://docs.example/hdhotel/index.htm#t=In_h%C3%B3a_%C4%91%C6%A1n_tr%E1%BA%A3.htm&rhsearch=h%C3%B3a%20%C4%91%C6%A1n&rhsyns=%20&rhhlterm=h%C3%B3a%20%C4%91%C6%A1n")

@@ -159,6 +159,7 @@ Public Class frmchi_phi
 
     End Sub
     Private Sub frmchi_phi_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() Then
             If license.quanlychinh = 1 Then
                 System.Diagnostics.Process.Start("https://help.example/hdbida/index.htm#t=Nh%E1%BA%ADp_chi.htm")

@@ -104,6 +104,7 @@ Public Class frmchuyentien
     End Sub
 
     Private Sub frmchuyentien_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
 
         If IsConnectedToInternet() Then
             If MELVITRO.license.quanlychinh = 1 Then

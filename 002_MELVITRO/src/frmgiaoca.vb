@@ -198,6 +198,7 @@ Public Class frmgiaoca
 
 
     Private Sub frmgiaoca_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() Then
             If license.quanlychinh = 1 Then
                 Process.Start("https://help.example/hdbida/index.htm?#rhsyns=%20&t=Giao_ca.htm")

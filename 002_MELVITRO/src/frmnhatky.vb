@@ -189,6 +189,7 @@ Public Class frmnhatky
     End Sub
 
     Private Sub frmnhatky_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() Then
             If License.quanlychinh = 0 Then
                 Process.Start("https://help.example/hdhotel/index.htm#t=Nh%E1%BA%ADt_k%C3%BD_s%E1%BB%AD_d%E1%BB%A5ng_ph%E1%BA%A7n_m%E1%BB%81m.htm")

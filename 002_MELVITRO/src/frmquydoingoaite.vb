@@ -78,6 +78,7 @@ Public Class frmquydoingoaite
     End Sub
 
     Private Sub frmquydoingoaite_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() = True Then
             ' Any value other than 1 opens the same guide as 2.
             If license.quanlychinh = 1 Then
