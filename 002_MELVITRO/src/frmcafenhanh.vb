@@ -296,7 +296,7 @@ Public Class frmcafenhanh
                 thuephog.Update()
             Else
                 Dim mathuephong = thuephong.taoma
-                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, 0, "", lp1.theloai, 1, "", txtnguoilon.Value, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
+                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, txtnguoilon.Value, "", lp1.theloai, 1, "", 0, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
                 thuephog.nhanphong = frmMAIN.ngaygio
                 If thuephog.Insert Then
                     p.trangthai = 1
@@ -550,8 +550,9 @@ Public Class frmcafenhanh
             Else
                 ' A direct checkout leaves the table's status unchanged, so the table stays free.
                 Dim mathuephong = thuephong.taoma
-                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, 0, "", lp1.theloai, 0, "", txtnguoilon.Value, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
+                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, txtnguoilon.Value, "", lp1.theloai, 0, "", 0, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
                 thuephog.nhanphong = frmMAIN.ngaygio
+                thuephog.kq = 2
                 If thuephog.Insert Then
                     hoadon = New hoadontraphong(hoadontraphong.sinhmahoadon, thuephog.mathuephong, "Thanh toán " & p.tenphong, asset.taikhoan.taikhoan, "VNĐ", "", txtthanhtoan.Value, 0, dichvu, 0, txtthanhtoan.Value, 0, 0, 0, txtthanhtoan.Value, thuephog.makhach, 0, frmMAIN.ngaygio, False, 1)
                     hoadon.Insert()

@@ -257,6 +257,24 @@ Public Class SalesTests
         Assert.Equal(2, New thuephong(p.mathuephong).kq)
     End Sub
 
+    <Fact>
+    Public Sub Quick_cafe_order_saved_on_a_free_table_shows_its_guest_count_when_the_table_is_reopened()
+        Const BAN5 As Integer = 75
+        NhapHang(CAPHE, 2)
+        Call New phong(BAN5, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN5, Now, "", "").Insert()
+        Dim f As New frmcafenhanh With {.p = New phong(BAN5), .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Dim o = f.MetroTilePanel1.Items.Cast(Of DevComponents.DotNetBar.BaseItem).First(Function(t) t.Name = CAPHE.ToString)
+        Goi(f, "item_click", o, EventArgs.Empty)
+        f.txtnguoilon.Value = 3
+        f.btnluu.PerformClick()
+        Assert.Equal(1, phong.gettrangthai(BAN5))
+        Dim g As New frmcafenhanh With {.p = New phong(BAN5), .lp = New loaiphong(LOAIBAN)}
+        g.Show()
+        Assert.Equal(3, g.txtnguoilon.Value)
+        g.Close()
+    End Sub
+
     ''' <summary>The sheet the export wrote (Application.StartupPath\BC\name), every cell as text.</summary>
     Private Shared Function DocBaoCao(ten As String) As List(Of String)
         Dim duongdan = Path.Combine(Application.StartupPath, "BC", ten)
