@@ -1,6 +1,7 @@
 Option Compare Text
 Imports System.ComponentModel
 Public Class frmchi_phi
+    Dim baocao As frmbaocaothuchi
     Private Sub frmchiphi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ckinhoadon.Checked = MELVITRO.setting.inhoadon
@@ -55,10 +56,12 @@ Public Class frmchi_phi
         ' was.
         Dim sa = setting.chonthoigian_index
         setting.chonthoigian_index = 1
-        ' Each call builds a new report form, so the old one is removed first. Without this,
-        ' reports would stack up in the panel.
+        ' Each call builds a new report form, so the old one is released and removed first.
+        ' Without this, reports would stack up in the panel.
+        If baocao IsNot Nothing Then baocao.Dispose()
         GroupPanel1.Controls.Clear()
         Dim frm As New MELVITRO.frmbaocaothuchi
+        baocao = frm
         frm.loaibaocao = -1
         frm.TopLevel = False
         frm.FormBorderStyle = Windows.Forms.FormBorderStyle.None
