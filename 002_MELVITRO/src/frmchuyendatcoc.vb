@@ -28,8 +28,8 @@ Public Class frmchuyendatcoc
     End Sub
 
     Private Sub btndoi_phong_Click(sender As Object, e As EventArgs) Handles btndoi_phong.Click
-        ok = True
         hoadontraphong.Update(CStr(cbbphong.SelectedValue), txtmadatphong.Value)
+        ok = True
         Me.Close()
     End Sub
 End Class
