@@ -180,7 +180,7 @@ Partial Class frmchuyentien
         Me.DoubleBuffered = True
         Me.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MaximizeBox = True
+        Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmchuyentien"
         Me.Opacity = 0.95R
