@@ -12,7 +12,7 @@ Public Class frmchuyentien
 
     ''' <summary>
     ''' p must be set before showing unless suapostien is True. The group checkbox reads p.maphong
-    ''' in either mode.
+    ''' when p is set and does nothing otherwise.
     ''' </summary>
     Private Sub frmchuyentien_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If suapostien = False Then
@@ -36,6 +36,7 @@ Public Class frmchuyentien
     End Sub
 
     Private Sub CheckBoxX1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxX1.CheckedChanged
+        If p Is Nothing Then Exit Sub
         If CheckBoxX1.Checked = True Then
             ' The group is the source room's madatphong. If the room has no rental row, the list
             ' stays unchanged.
