@@ -23,7 +23,7 @@ Partial Public Class frmdatphognhanh
         End If
         ' Works on CurrentRow, not e.RowIndex, so it relies on the edited row being the current
         ' one.
-        If (e.ColumnIndex = 5 Or e.ColumnIndex = 3) And e.RowIndex >= 0 Then
+        If (e.ColumnIndex = 5 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4) And e.RowIndex >= 0 Then
             Dim tongtien As Integer = 0
             ' A contract price of 0 means no contract, and the list price in column 2 is used.
             If dgvloaiphong.CurrentRow.Cells(4).Value <> 0 Then
@@ -96,7 +96,7 @@ Partial Public Class frmdatphognhanh
 
 
     ''' <summary>
-    ''' Only ticked rooms (column 2) count. A nonzero contract price is taken as entered; otherwise
+    ''' Only ticked rooms (column 2) count. A nonzero contract price is charged through tiengiahd; otherwise
     ''' the list price in column 1 is used. The commission and net totals are not touched here.
     ''' </summary>
     Private Sub dgvdatnhanh_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvphong.CellEndEdit
@@ -107,7 +107,7 @@ Partial Public Class frmdatphognhanh
             ' An unset checkbox cell compares as False and counts as unticked.
             If dgvphong.Rows(i).Cells(2).Value = True Then
                 If dgvphong.Rows(i).Cells(4).Value <> 0 Then
-                    txttongtien2.Value += dgvphong.Rows(i).Cells(4).Value
+                    txttongtien2.Value += tiengiahd(i)
                 Else
                     txttongtien2.Value += dgvphong.Rows(i).Cells(1).Value
 
@@ -127,7 +127,7 @@ Partial Public Class frmdatphognhanh
             If dgvphong.Rows(i).Cells(2).Value = True Then
 
                 If dgvphong.Rows(i).Cells(4).Value <> 0 Then
-                    txttongtien2.Value += dgvphong.Rows(i).Cells(4).Value
+                    txttongtien2.Value += tiengiahd(i)
                 Else
                     txttongtien2.Value += dgvphong.Rows(i).Cells(1).Value
                 End If
@@ -146,7 +146,7 @@ Partial Public Class frmdatphognhanh
             If dgvphong.Rows(i).Cells(2).Value = True Then
 
                 If dgvphong.Rows(i).Cells(4).Value <> 0 Then
-                    txttongtien2.Value += dgvphong.Rows(i).Cells(4).Value
+                    txttongtien2.Value += tiengiahd(i)
                 Else
                     txttongtien2.Value += dgvphong.Rows(i).Cells(1).Value
                 End If
@@ -165,7 +165,7 @@ Partial Public Class frmdatphognhanh
             If dgvphong.Rows(i).Cells(2).Value = True Then
 
                 If dgvphong.Rows(i).Cells(4).Value <> 0 Then
-                    txttongtien2.Value += dgvphong.Rows(i).Cells(4).Value
+                    txttongtien2.Value += tiengiahd(i)
                 Else
                     txttongtien2.Value += dgvphong.Rows(i).Cells(1).Value
                 End If
@@ -174,6 +174,18 @@ Partial Public Class frmdatphognhanh
         Next
 
     End Sub
+
+    Private Function tiengiahd(ByVal i As Integer) As Object
+        If cbgiahd = 0 Then
+            Dim p As phong = New phong(dgvphong.Rows(i).Cells(0).Value)
+            Dim lp As loaiphong = New loaiphong(p.maloaiphong)
+            Dim chuoi As String = returnchuoigia(lp.chuoigia, dgvphong.Rows(i).Cells(4).Value)
+            Dim tp As New Tien_phong
+            tp.set(chuoi, dt1, dt2, setting.thoigiantrongio, setting.thoigiantre)
+            Return tp.nghingay() * setting.nhantien
+        End If
+        Return dgvphong.Rows(i).Cells(4).Value
+    End Function
 
     Private Sub ckbgiatheohd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbgiatheohd.CheckedChanged
         If ckbgiatheohd.Checked Then
@@ -249,17 +261,7 @@ Partial Public Class frmdatphognhanh
             If dgvphong.Rows(i).Cells(2).Value = True Then
 
                 If dgvphong.Rows(i).Cells(4).Value <> 0 Then
-                    If cbgiahd = 0 Then
-                        Dim p As phong = New phong(dgvphong.Rows(i).Cells(0).Value)
-                        Dim lp As loaiphong = New loaiphong(p.maloaiphong)
-                        Dim chuoi As String = returnchuoigia(lp.chuoigia, dgvphong.Rows(i).Cells(4).Value)
-                        Dim tp As New Tien_phong
-                        tp.set(chuoi, dt1, dt2, setting.thoigiantrongio, setting.thoigiantre)
-                        txttongtien2.Value += tp.nghingay() * setting.nhantien
-                    Else
-                        txttongtien2.Value += dgvphong.Rows(i).Cells(4).Value
-
-                    End If
+                    txttongtien2.Value += tiengiahd(i)
 
 
                 Else
