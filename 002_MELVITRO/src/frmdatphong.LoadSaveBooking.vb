@@ -103,6 +103,7 @@ Partial Public Class frmdatphong
                 End If
 
             Else
+                Me.ckbgiatheohd.Checked = False
                 Me.dgvphong.Columns(8).Visible = False
             End If
 
@@ -253,9 +254,11 @@ Partial Public Class frmdatphong
         ' Events are ignored while run is False.
         If run = False Then Exit Sub
         Try
-            ' Load errors are ignored, so the form may keep partly filled fields.
+            ' Load errors are shown, and the form may keep partly filled fields.
             loaddatphong()
         Catch ex As Exception
+            tb.Text = ex.Message
+            tb.Show()
         End Try
 
     End Sub
@@ -341,6 +344,10 @@ Partial Public Class frmdatphong
                 Me.dgvphong.CurrentRow.Cells(7).Value = 1
             End If
         Catch ex As Exception
+            If e.ColumnIndex = 3 Or e.ColumnIndex = 4 Then
+                MsgBox(ex.Message)
+                Me.dgvphong.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = dt
+            End If
         End Try
     End Sub
     Private Sub dgvphong_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvphong.CellBeginEdit

@@ -55,6 +55,33 @@ Public Class PolishTests
     End Sub
 
     <Fact>
+    Public Sub Booking_without_contract_price_loaded_after_one_with_it_is_saved_without_it()
+        dangnhap()
+        MELVITRO.db.runquery("insert into loai_phong values (63, 'Phòng bốn', '" & chuoigiakhachsan & "', 0, 0)")
+        MELVITRO.db.runquery("insert ignore into khuvuc (makhuvuc, tenkhuvuc) values (62, 'Tầng 6')")
+        For Each ma In {63, 64}
+            MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (" & ma & ", '" & (ma + 540) & "', 63, 0, now(), 0, 0, '', 62, 0, 0, '', '')")
+        Next
+        ' Booking 6301 has a contract price of 300000 a day; booking 6401 has none.
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, hinh_thuc, chuoigia, timekiemtoan) values ('TPDAT63', 63, @datetime1, @datetime2, 6301, 7, @str1, @datetime3)", {MELVITRO.returnchuoigia(chuoigiakhachsan, 300000)}, {Now.AddDays(3), Now.AddDays(5), Now.AddDays(3)})
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('TPDAT64', 64, @datetime1, @datetime2, 6401, @datetime1)", Now.AddDays(3), Now.AddDays(5))
+        Using f As New MELVITRO.frmdatphong
+            Dim nap = f.GetType().GetMethod("loaddatphong", BindingFlags.Instance Or BindingFlags.NonPublic)
+            f.txtmadatphong.Text = "6301"
+            nap.Invoke(f, Nothing)
+            Assert.True(f.ckbgiatheohd.Checked)
+            f.txtmadatphong.Text = "6401"
+            nap.Invoke(f, Nothing)
+            ' The room's dates are edited, so its row is saved.
+            f.dgvphong.Rows(0).Cells(7).Value = 1
+            f.GetType().GetMethod("dgvphongdat", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+        End Using
+        Dim t As New MELVITRO.thuephong("TPDAT64")
+        Assert.Equal(0, t.hinhthuc)
+        Assert.Equal("", t.chuoigia)
+    End Sub
+
+    <Fact>
     Public Sub Rate_typed_into_the_empty_rate_box_is_saved_as_typed()
         Using f As New MELVITRO.frmquydoingoaite
             f.Show()
