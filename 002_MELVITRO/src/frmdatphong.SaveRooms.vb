@@ -98,7 +98,9 @@ Partial Public Class frmdatphong
                         thuephong.hinhthuc = loaihopdong.theongay
                     End If
 
-                    thuephong.giatrihopdong = Me.dgvphong.Rows(i).Cells(8).Value
+                    If Me.ckbgiatheohd.Checked = False Then
+                        thuephong.giatrihopdong = Me.dgvphong.Rows(i).Cells(8).Value
+                    End If
                     thuephong.nhanphong = Me.dgvphong.Rows(i).Cells(3).Value
                     thuephong.traphong = Me.dgvphong.Rows(i).Cells(4).Value
                     ' Same seconds trim as for new rentals, so updated and inserted check-out

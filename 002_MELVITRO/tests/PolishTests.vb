@@ -54,6 +54,29 @@ Public Class PolishTests
         Assert.Equal("Nhận đặt phòng", New MELVITRO.thuephong("TPDAT61").ghichu)
     End Sub
 
+    Private Const chuoigiakhachsan As String = "0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@"
+
+    <Fact>
+    Public Sub Booked_room_saved_with_a_one_day_contract_price_keeps_no_contract_total()
+        dangnhap()
+        MELVITRO.db.runquery("insert into loai_phong values (62, 'Phòng ba', '" & chuoigiakhachsan & "', 0, 0)")
+        MELVITRO.db.runquery("insert ignore into khuvuc (makhuvuc, tenkhuvuc) values (62, 'Tầng 6')")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (62, '602', 62, 0, now(), 0, 0, '', 62, 0, 0, '', '')")
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('TPDAT62', 62, @datetime1, @datetime2, 6201, @datetime1)", Now.AddDays(3), Now.AddDays(5))
+        Using f As New MELVITRO.frmdatphong
+            f.txtmadatphong.Text = "6201"
+            ' Contract price per day, 300000 a day, on the booked room's row (changed, so it is saved).
+            f.ckbgiatheohd.Checked = True
+            f.cbbchonhd.SelectedIndex = 0
+            f.dgvphong.Rows.Add(Nothing, 62, "602", Now.AddDays(3), Now.AddDays(5), "TPDAT62", "0", 1, 300000)
+            f.GetType().GetMethod("dgvphongdat", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+        End Using
+        Dim t As New MELVITRO.thuephong("TPDAT62")
+        Assert.Equal(7, t.hinhthuc)
+        Assert.Equal(300000, CInt(MELVITRO.returngiangay(t.chuoigia)))
+        Assert.Equal(0, t.giatrihopdong)
+    End Sub
+
     <Fact>
     Public Sub Booking_without_contract_price_loaded_after_one_with_it_is_saved_without_it()
         dangnhap()
