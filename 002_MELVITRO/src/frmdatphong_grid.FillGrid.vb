@@ -103,7 +103,7 @@ Partial Public Class frmdatphong_grid
                     ' Time columns start at index 1 because column 0 holds the label, hence the
                     ' +1. With a 3-hour step, a start 7 hours after dtp1 gives 7 \ 3 + 1 = column
                     ' 3. Starts before dtp1 are pulled to the first time column.
-                    keyx = (batdau - dtp1.Value).TotalHours \ txttimespace.Value + 1
+                    keyx = Math.Floor((batdau - dtp1.Value).TotalHours / txttimespace.Value) + 1
                     If keyx < 1 Then
                         keyx = 1
                     End If
@@ -230,7 +230,7 @@ Partial Public Class frmdatphong_grid
                     start = tbsoluongconlaitheongay.Rows(i).Item(1)
                     batdau = tbsoluongconlaitheongay.Rows(i).Item(2)
                     soluong = tbsoluongconlaitheongay.Rows(i).Item(0)
-                    row1 = (start - dtp1.Value).TotalHours \ txttimespace.Value + 1
+                    row1 = Math.Floor((start - dtp1.Value).TotalHours / txttimespace.Value) + 1
                     If row1 < 1 Then
                         row1 = 1
                     End If
@@ -271,7 +271,7 @@ Partial Public Class frmdatphong_grid
                             batdau = frmMAIN.ngaygio
                         End If
                     End If
-                    row1 = (start - dtp1.Value).TotalHours \ txttimespace.Value + 1
+                    row1 = Math.Floor((start - dtp1.Value).TotalHours / txttimespace.Value) + 1
                     If row1 < 1 Then
                         row1 = 1
                     End If

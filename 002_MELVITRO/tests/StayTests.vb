@@ -244,6 +244,33 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Booking_grid_draws_a_booking_from_the_column_its_start_falls_in()
+        ' Room 32, alone in its type, booked from 11:36 with a second room of the type still to
+        ' assign. With 6-hour columns from midnight, 11:36 falls in column 2 (06:00 to 12:00).
+        MELVITRO.db.runquery("insert into loai_phong values (32, 'Phòng ba', '0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@', 0, 0)")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (32, '212', 32, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Dim ngay = Now.Date.AddDays(30)
+        Dim madp As Integer = MELVITRO.datphong.taoma()
+        Call New MELVITRO.datphong(madp, 0, Now, "", "", ngay, ngay.AddDays(1), "", "", "", "", "", 1, 0, 0, 0).Insert()
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('" & MELVITRO.thuephong.taoma() & "', 32, @datetime1, @datetime2, " & madp & ", @datetime1)", ngay.AddMinutes(696), ngay.AddHours(20))
+        MELVITRO.db.runquery("insert into datloaiphong (madatphong, maloaiphong, soluong, batdau, ketthuc) values (" & madp & ", 32, 1, @datetime1, @datetime2)", ngay.AddMinutes(696), ngay.AddHours(20))
+        Dim f As New MELVITRO.frmdatphong_grid
+        f.Show()
+        f.ckbviewphong.Checked = True
+        f.ckbviewloaiphong.Checked = True
+        f.txttimespace.Value = 6
+        f.dtp1.Value = ngay
+        f.dtp2.Value = ngay.AddDays(1)
+        goi(f, "xem")
+        Dim phong = f.dgv.Rows(CInt(goi(f, "returnrow", 32)))
+        Assert.Equal(CStr(madp), CStr(phong.Cells(2).Tag))
+        ' The type's summary for column 2: one room, one to assign, one assigned.
+        Dim loai = f.dgv.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(0).Tag).StartsWith("LP;32;"))
+        Assert.Equal("1;1;1;0;0", CStr(loai.Cells(2).Tag))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Room_list_opened_before_any_area_ends_with_its_message()
         MELVITRO.db.runquery("delete from khuvuc")
         Try
