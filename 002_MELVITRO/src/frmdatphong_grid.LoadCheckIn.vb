@@ -285,7 +285,7 @@ Partial Public Class frmdatphong_grid
                                     Dim phg As New phong(maphong)
                                     'tìm sau khi check
                                     Dim dtgia As DataTable = db.filltb("select ngay, sotien from ota_banggia where madatphong = " & id & " and maloaiphong = " & phg.maloaiphong & " order by ngay asc")
-                                    If dtgia.Rows.Count > 0 Then
+                                    If dtgia.Rows.Count > 0 AndAlso phg.trangthai = 1 Then
                                         Dim thuephong As New thuephong(id_thuephong)
                                         Dim ngayketoan As Date
                                         For k = 0 To dtgia.Rows.Count - 1
