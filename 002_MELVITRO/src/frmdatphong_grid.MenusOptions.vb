@@ -127,6 +127,9 @@ Partial Public Class frmdatphong_grid
 
         Next
 
+        If dgv.GetCellCount(DataGridViewElementStates.Selected) = 0 Then
+            Exit Sub
+        End If
         If dgv.SelectedCells(dgv.GetCellCount(DataGridViewElementStates.Selected) - 1).RowIndex < sophong Then
             Dim dsmaphong As String = ""
             For i = 0 To dgv.GetCellCount(DataGridViewElementStates.Selected) - 1

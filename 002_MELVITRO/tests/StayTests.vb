@@ -271,6 +271,16 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub New_booking_button_with_no_cell_selected_does_nothing()
+        Dim f As New MELVITRO.frmdatphong_grid
+        f.Show()
+        f.dgv.ClearSelection()
+        Assert.True(f.btndatphongmoi.Enabled)
+        f.btndatphongmoi.PerformClick()
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Room_list_opened_before_any_area_ends_with_its_message()
         MELVITRO.db.runquery("delete from khuvuc")
         Try
