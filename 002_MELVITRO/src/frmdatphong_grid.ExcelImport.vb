@@ -17,9 +17,11 @@ Partial Public Class frmdatphong_grid
             Dim xlApp As New Excel.Application
             Dim misValue As Object = System.Reflection.Missing.Value
 
-            Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Open(op.FileName)
-            Dim xlSheet As Excel.Worksheet = xlWorkBook.Worksheets.Item(1)
+            Dim xlWorkBook As Excel.Workbook = Nothing
+            Dim xlSheet As Excel.Worksheet = Nothing
             Try
+                xlWorkBook = xlApp.Workbooks.Open(op.FileName)
+                xlSheet = xlWorkBook.Worksheets.Item(1)
                 ' Row 3, columns 8 to 10, hold the names for the three extras columns. The order
                 ' matches string_name(0) to string_name(2) used in pass two.
                 Dim string_name() As String = {xlSheet.Cells(3, 8).Text, xlSheet.Cells(3, 9).Text, xlSheet.Cells(3, 10).Text}
@@ -51,7 +53,7 @@ Partial Public Class frmdatphong_grid
                     ' before anything is saved.
                     If kt <= frmMAIN.ngaygio Then
                         MsgBox("Thời gian khách đặt ở quá khứ. Vui lòng nhập lại")
-                        Exit Sub
+                        Exit Try
                     End If
 
                     If row_Datphong.ToString.Trim <> "" Then
@@ -78,7 +80,7 @@ Partial Public Class frmdatphong_grid
                     ' Answering Yes continues with the import. Rooms that failed validation are
                     ' then skipped in pass two, not reported again.
                     If MsgBox(dich(ms & vbNewLine), MsgBoxStyle.Question + MsgBoxStyle.YesNo, dich("Bạn muốn bỏ qua lỗi và tiếp tục không")) = vbNo Then
-                        Exit Sub
+                        Exit Try
                     End If
 
                 End If
@@ -218,7 +220,7 @@ Partial Public Class frmdatphong_grid
                                 ' The checks run again because pass two can run after the user
                                 ' chose to ignore errors. Only rooms passing both checks are
                                 ' booked.
-                                If phong.kiemtra(data_Datphong(i)) And btnadd_check(data_Datphong(i), dt1, dt2) Then
+                                If phong.kiemtra(data_Datphong(i)) AndAlso btnadd_check(data_Datphong(i), dt1, dt2) Then
                                     Dim ptmp As New thuephong(thuephong.taoma, "", "", 0, 0, strtoint(data_Datphong(i)), 0, 0, 0, 0, 0, 0, datphongtmp.batdau, datphongtmp.ketthuc, 0, 0, "", 0, 0, "", 0, 0, 0, datphongtmp.madatphong, frmMAIN.ngaygio, 0, 0, "")
                                     ptmp.Insert()
                                     ' Updates the room view for each room as it is assigned.
@@ -242,7 +244,7 @@ Partial Public Class frmdatphong_grid
             ' This runs after both success and a caught error.
             xlSheet = Nothing
 
-            xlWorkBook.Close()
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close()
             xlWorkBook = Nothing
 
             xlApp.Quit()
