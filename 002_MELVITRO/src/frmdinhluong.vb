@@ -9,7 +9,7 @@ Public Class frmdinhluong
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
         If Me.dgvnguyenlieu.RowCount > 0 Then
             For i As Integer = 0 To Me.dgvnguyenlieu.RowCount - 1
-                ' Column 4 is the hidden copy of each quantity as it was loaded, so only rows
+                ' Column 4 is the hidden copy of each quantity as last loaded or saved, so only rows
                 ' whose edited amount differs from it are written back.
                 If Cac_ham_dung_chung.strtodouble(dgvnguyenlieu.Rows(i).Cells(2).Value.ToString) <> Cac_ham_dung_chung.strtodouble(dgvnguyenlieu.Rows(i).Cells(4).Value.ToString) Then
                     ' A new amount of zero removes the ingredient from the recipe. A loaded amount
@@ -23,6 +23,7 @@ Public Class frmdinhluong
                         chebien.Update(Me.dgvsanpham.CurrentRow.Cells(0).Value, Me.dgvnguyenlieu.Rows(i).Cells(0).Value, Me.dgvnguyenlieu.Rows(i).Cells(2).Value)
 
                     End If
+                    Me.dgvnguyenlieu.Rows(i).Cells(4).Value = Me.dgvnguyenlieu.Rows(i).Cells(2).Value
                 End If
             Next
         End If

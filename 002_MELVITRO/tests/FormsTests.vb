@@ -224,6 +224,26 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub A_new_recipe_quantity_saved_and_then_changed_is_updated()
+        dangnhap()
+        MELVITRO.db.runquery("insert ignore into dich_vu (ma_dich_vu, ten_dich_vu, don_vi, don_gia, chung_loai, the_loai, nhaphang, banhang, thaydoigia, nguyenlieu, sanpham, inhoadon, chothue, donvi2, solan, online, giavon, mavach) values " &
+                             "(911, 'Tra dao', 'ly', 25000, '', 1, 0, 1, 0, 0, 1, 1, 0, '', 0, 0, 0, ''), (912, 'Dao ngam', 'mieng', 0, '', 1, 1, 0, 0, 1, 0, 1, 0, '', 0, 0, 3000, '')")
+        Using f As New MELVITRO.frmdinhluong, t As New Timer With {.Interval = 300}
+            f.Show()
+            ' The notice after each save (modal) is closed once it shows.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+            t.Start()
+            f.dgvsanpham.CurrentCell = f.dgvsanpham.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 911).Cells(1)
+            Dim dao = Function() f.dgvnguyenlieu.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 912)
+            dao().Cells(2).Value = "2"
+            f.btnluu.PerformClick()
+            dao().Cells(2).Value = "3"
+            f.btnluu.PerformClick()
+        End Using
+        Assert.Equal(3.0, so("select sum(soluong) from chebien where masanpham = 911 and manguyenlieu = 912"))
+    End Sub
+
+    <Fact>
     Public Sub Other_sales_take_the_items_out_of_the_store_with_a_batch_and_its_invoice()
         dangnhap()
         dulieu()
