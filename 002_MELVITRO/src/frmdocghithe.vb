@@ -176,12 +176,12 @@ Public Class frmdocghithe
                 Cac_ham_dung_chung.thongbao("Vui lòng chọn phòng")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
     Private Sub dgv_SelectionChanged(sender As Object, e As EventArgs) Handles dgv.SelectionChanged
-        If dgv.CurrentCell.RowIndex >= 0 Then
+        If dgv.CurrentCell IsNot Nothing AndAlso dgv.CurrentCell.RowIndex >= 0 Then
             If Cac_ham_dung_chung.phanquyen2(50) And dgv.CurrentRow.Cells(4).Value.ToString <> "" Then
                 btnbaomat.Enabled = True
             Else
@@ -195,6 +195,7 @@ Public Class frmdocghithe
     Private Sub btnghinhieuthe_Click(sender As Object, e As EventArgs) Handles btnghinhieuthe.Click
         ' Ghi thêm thẻ
         Dim mathe As String = ""
+        If dgv.CurrentRow Is Nothing Then Exit Sub
         If khoathetu.ghithemoi(dgv.CurrentRow.Cells(2).Value.ToString(), dgv.CurrentRow.Cells(3).Value.ToString(), CDate(dgv.CurrentRow.Cells(5).Value), mathe) Then
             Cac_ham_dung_chung.thongbao("Ghi thêm thẻ mới thành công.")
             thuephong.Update_dukientra(dgv.CurrentRow.Cells(2).Value.ToString, CDate(dgv.CurrentRow.Cells(5).Value))
