@@ -41,7 +41,7 @@ Public Class frmdoigia
             txttenmathang.ReadOnly = True
 
         End If
-        txtsoluong.Focus()
+        Me.ActiveControl = txtsoluong
         dich(Me)
 
     End Sub
