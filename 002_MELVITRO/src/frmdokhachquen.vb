@@ -2,7 +2,7 @@ Option Compare Text
 
 Public Class frmdokhachquen
     ''' <summary>
-    ''' The three status lists share one table whose codes 0, 1 and 2 equal their row positions; the
+    ''' The three status lists use copies of one table whose codes 0, 1 and 2 equal their row positions; the
     ''' add button and the room filter read SelectedIndex as the code, so keep the rows in this
     ''' order.
     ''' </summary>
@@ -13,13 +13,13 @@ Public Class frmdokhachquen
         dt.Rows.Add(0, dich("Khách chưa liên hệ"))
         dt.Rows.Add(1, dich("Đã liên hệ với khách"))
         dt.Rows.Add(2, dich("Đã trả"))
-        cbbtinhtrang.DataSource = dt
+        cbbtinhtrang.DataSource = dt.Copy()
         cbbtinhtrang.ValueMember = "matinhtrang"
         cbbtinhtrang.DisplayMember = "tentinhtrang"
         cbtinhtrang.DataSource = dt
         cbtinhtrang.ValueMember = "matinhtrang"
         cbtinhtrang.DisplayMember = "tentinhtrang"
-        cbtimtinhtrang.DataSource = dt
+        cbtimtinhtrang.DataSource = dt.Copy()
         cbtimtinhtrang.ValueMember = "matinhtrang"
         cbtimtinhtrang.DisplayMember = "tentinhtrang"
         Dim dtphong As DataTable = phong.filltb

@@ -251,4 +251,22 @@ Public Class SlipsTests
         Assert.Equal(0L, CLng(Gt("select count(*) from docuakhach where tinhtrang <> 0")))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub Lost_property_saved_while_another_status_is_searched_keeps_the_status_picked()
+        Dim f As New frmdokhachquen
+        f.Show()
+        f.cbbtinhtrang.SelectedIndex = 1
+        ' The search filter is then moved to the returned items.
+        f.cbtimtinhtrang.SelectedIndex = 2
+        f.txttendo.Text = "Ao mua"
+        f.btnluu.PerformClick()
+        f.Close()
+        Try
+            Assert.Equal(1L, CLng(Gt("select tinhtrang from docuakhach where tendo = 'Ao mua'")))
+        Finally
+            ' The case above counts the items not yet contacted.
+            db.runquery("delete from docuakhach where tendo = 'Ao mua'")
+        End Try
+    End Sub
 End Class
