@@ -326,7 +326,7 @@ Partial Class frmgiaoca
         '
         Me.GroupPanel1.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.GroupPanel1.TabIndex = 162
-        Me.GroupPanel1.Text = "Nhân viên giao ca"
+        Me.GroupPanel1.Text = "Nhân viên nhận ca"
         '
         'cbbnvnhan
         '
