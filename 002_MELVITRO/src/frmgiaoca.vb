@@ -1,6 +1,8 @@
 Option Compare Text
 Public Class frmgiaoca
     Dim run = False
+    Dim ftonkho As frmbaocaotonkho
+    Dim ftinhtrang As frmbaocaotinhtrangphong
     Private Sub btnthoat_Click(sender As Object, e As EventArgs) Handles btnthoat.Click
         Me.Close()
     End Sub
@@ -91,14 +93,18 @@ Public Class frmgiaoca
 
     Private Sub SuperTabControl1_SelectedTabChanged(sender As Object, e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs) Handles SuperTabControl1.SelectedTabChanged
         If SuperTabControl1.SelectedTab Is (bctonkho) Then
+            If ftonkho IsNot Nothing Then ftonkho.Dispose()
             Dim f As New frmbaocaotonkho
+            ftonkho = f
             f.TopLevel = False
             f.FormBorderStyle = FormBorderStyle.None
             f.Parent = SuperTabControlPanel1
             f.WindowState = FormWindowState.Maximized
             f.Show()
         Else
+            If ftinhtrang IsNot Nothing Then ftinhtrang.Dispose()
             Dim f As New frmbaocaotinhtrangphong
+            ftinhtrang = f
             f.TopLevel = False
             f.FormBorderStyle = FormBorderStyle.None
             f.Parent = SuperTabControlPanel2
