@@ -58,8 +58,12 @@ Public Class frmgiatheokhach
             End If
             loaddgv()
         Catch ex As Exception
-            ' Any failure lands here with the fill-in message and skips the grid reload.
-            MsgBox(dich("Vui lòng nhập đầy đủ thông tin"))
+            ' A missing selection gets the fill-in message; any other failure shows its own message.
+            If cbbmaloaiphong1.SelectedValue Is Nothing OrElse cbbmagia.SelectedValue Is Nothing OrElse cbbmaloaiphong2.SelectedValue Is Nothing Then
+                MsgBox(dich("Vui lòng nhập đầy đủ thông tin"))
+            Else
+                MsgBox(ex.Message)
+            End If
             Exit Sub
         End Try
     End Sub
