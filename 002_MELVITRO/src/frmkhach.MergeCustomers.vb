@@ -185,7 +185,7 @@ Partial Public Class frmkhach
                     End If
                 Next
             End If
-            Dim kh As New khach(txtcmnd.Text, txttenkh.Text, txtdiachi.Text, txtemail.Text, txtdienthoai.Text, cbgioitinh.SelectedItem.ToString, cbquoctich.Text,
+            Dim kh As New khach(txtcmnd.Text, txttenkh.Text, txtdiachi.Text, txtemail.Text, txtdienthoai.Text, cbgioitinh.Text, cbquoctich.Text,
                                txtghichu.Text, txtsovisa.Text, txtnguoinhan.Text, txtnghenghiep.Text, txtmakhach.Value, dtngaycap.Value, dtngaysinh.Value,
                                dtthoihanvisa.Value, dttamtrutu.Value, dttamtruden.Value, cbdaily.Checked, cbncc.Checked, cbkhachhang.Checked, customs, CInt(cbbnhomkhach.SelectedValue))
             kh.Update()
@@ -321,6 +321,7 @@ Partial Public Class frmkhach
             ' Example: id 15 gives the folder "kh\15".
             fr.fordel = "kh\" & txtmakhach.Value
             fr.ShowDialog()
+            fr.Dispose()
 
         Else
             MsgBox("Vui lòng chọn kh")

@@ -146,6 +146,31 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Merging_two_customers_saved_without_a_gender_keeps_only_the_first()
+        Dim k1 = khachmoi("Gộp Một", "GOP201"), k2 = khachmoi("Gộp Hai", "GOP202")
+        Dim f As New MELVITRO.frmkhach
+        Dim giu As Integer
+        Using t As New Timer With {.Interval = 300}
+            ' OK to the notices (modal) once they show.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+            t.Start()
+            goi(f, "frmkhach_Load", f, EventArgs.Empty)
+            f.cbtimkiem.SelectedIndex = 0
+            f.txttimkiem.Text = "GOP20"
+            Assert.Equal(2, f.dgvdskhach.Rows.Count)
+            For Each r As DataGridViewRow In f.dgvdskhach.Rows
+                r.Cells(1).Value = True
+            Next
+            goi(f, "btndienthongtin_Click", f.btndienthongtin, EventArgs.Empty)
+            giu = f.txtmakhach.Value
+            goi(f, "btngopkhach_Click", f.btngopkhach, EventArgs.Empty)
+        End Using
+        f.Dispose()
+        Assert.True(MELVITRO.khach.kiemtra(giu))
+        Assert.False(MELVITRO.khach.kiemtra(If(giu = k1.makhach, k2.makhach, k1.makhach)))
+    End Sub
+
+    <Fact>
     Public Sub Room_move_frees_the_old_room_and_fills_the_new_one_with_the_same_stay()
         Dim k1 = khachmoi("Khách Bảy", "C107"), k2 = khachmoi("Khách Tám", "C108")
         Dim ma = nhanphong(24, k1, k2, 0)
