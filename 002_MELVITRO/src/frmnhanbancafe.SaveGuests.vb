@@ -137,6 +137,10 @@ Partial Public Class frmnhanbancafe
                 p.trangthai = 1
                 p.mathuephong = tp.mathuephong
                 p.Update()
+            Else
+                thongbao("Thuê bàn thất bại.Vui lòng Thử lại")
+                btnluu.Enabled = True
+                Exit Sub
             End If
             nhatky.Insert(asset.taikhoan.taikhoan, "Khách thuê  " & p.tenphong, frmMAIN.ngaygio, p.maphong, p.mathuephong, p.trangthai)
             If thoigiannhanphong <> dtp1.Value Then
@@ -279,7 +283,7 @@ Partial Public Class frmnhanbancafe
                 For i As Integer = 0 To dgvkhach.Rows.Count - 2
                     ' A customer already in the grid, hidden or not, is shown again and selected
                     ' instead of added twice.
-                    If new_khach.makhach = dgvkhach.Rows(i).Cells(6).Value Then
+                    If new_khach.makhach = strtoint(Convert.ToString(dgvkhach.Rows(i).Cells(1).Value)) Then
                         index_kh = i
                         Exit For
                     End If
