@@ -131,18 +131,19 @@ Public Class frmcafenhanh
 
                         ' Column 6 starts at 0 because nothing of this row is saved yet. The whole
                         ' quantity therefore counts as a change.
-                        dgv_ban_hang.Rows.Add(ma_dich_vu, dg.txttenmathang.Text, dg.txtsoluong.Value, donvi, tonkho, tonkho * dg.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", quicach, sanpham, thanhtien, frmMAIN.ngaygio, chungloai)
+                        dgv_ban_hang.Rows.Add(ma_dich_vu, dg.txttenmathang.Text, 0, donvi, tonkho, tonkho * dg.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", quicach, sanpham, thanhtien, frmMAIN.ngaygio, chungloai)
 
 
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2)
+                        dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Value = dg.txtsoluong.Value
                     Else
                         dgv_ban_hang.Rows(index).Visible = True
                         dgv_ban_hang.Rows(index).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(index).Cells(2)
-                        dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + dg.txtsoluong.Value
                         dgv_ban_hang.Rows(index).Cells(9).Value = quicach
                         dgv_ban_hang.Rows(index).Cells(10).Value = sanpham
+                        dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + dg.txtsoluong.Value
 
                     End If
                 End If
@@ -159,9 +160,9 @@ Public Class frmcafenhanh
                     dgv_ban_hang.Rows(index).Visible = True
                     dgv_ban_hang.Rows(index).Selected = True
                     dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(index).Cells(2)
-                    dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + 1
                     dgv_ban_hang.Rows(index).Cells(9).Value = quicach
                     dgv_ban_hang.Rows(index).Cells(10).Value = sanpham
+                    dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + 1
 
                 End If
             End If

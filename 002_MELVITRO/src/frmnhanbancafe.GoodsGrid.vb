@@ -28,9 +28,10 @@ Partial Public Class frmnhanbancafe
                     ' all match. The same item at a different price gets a separate line.
                     Dim k As Integer = dgv_find_str(dgvkho.CurrentRow.Cells(0).Value.ToString, frm.txttenmathang.Text, frm.txtgia.Value, cbloaikho.SelectedValue)
                     If k = -1 Then
-                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, frm.txttenmathang.Text, frm.txtsoluong.Value, dgvkho.CurrentRow.Cells(3).Value, frm.txtgia.Value, frm.txtgia.Value * frm.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
+                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, frm.txttenmathang.Text, 0, dgvkho.CurrentRow.Cells(3).Value, frm.txtgia.Value, frm.txtgia.Value * frm.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value, dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(3)
+                        dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Value = frm.txtsoluong.Value
 
                     Else
                         ' A matched row may be hidden, so it is shown again before its quantity is
@@ -38,11 +39,11 @@ Partial Public Class frmnhanbancafe
                         dgv_ban_hang.Rows(k).Visible = True
                         dgv_ban_hang.Rows(k).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(k).Cells(3)
-                        dgv_ban_hang.Rows(k).Cells(2).Value = dgv_ban_hang.Rows(k).Cells(2).Value + frm.txtsoluong.Value
                         ' Cells 9 and 10 are refreshed from the stock row so the stock check uses
                         ' current figures.
                         dgv_ban_hang.Rows(k).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                         dgv_ban_hang.Rows(k).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                        dgv_ban_hang.Rows(k).Cells(2).Value = dgv_ban_hang.Rows(k).Cells(2).Value + frm.txtsoluong.Value
                     End If
 
                 End If
@@ -57,9 +58,9 @@ Partial Public Class frmnhanbancafe
                     dgv_ban_hang.Rows(k).Visible = True
                     dgv_ban_hang.Rows(k).Selected = True
                     dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(k).Cells(3)
-                    dgv_ban_hang.Rows(k).Cells(2).Value = dgv_ban_hang.Rows(k).Cells(2).Value + 1
                     dgv_ban_hang.Rows(k).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                     dgv_ban_hang.Rows(k).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                    dgv_ban_hang.Rows(k).Cells(2).Value = dgv_ban_hang.Rows(k).Cells(2).Value + 1
                 End If
             End If
         End If

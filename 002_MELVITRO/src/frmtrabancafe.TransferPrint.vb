@@ -165,24 +165,25 @@ Partial Public Class frmtrabancafe
                     rowindex = dgv_find_str(dgvkho.CurrentRow.Cells(0).Value.ToString, f.txttenmathang.Text,
                                             f.txtgia.Value, cbloaikho.SelectedValue)
                     If rowindex = -1 Then
-                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, f.txttenmathang.Text, f.txtsoluong.Value,
+                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, f.txttenmathang.Text, 0,
                                               dgvkho.CurrentRow.Cells(3).Value, f.txtgia.Value,
                                               f.txtgia.Value * f.txtsoluong.Value, 0, cbloaikho.SelectedValue,
                                               "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value,
                                               dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(3)
+                        dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Value = f.txtsoluong.Value
                     Else
                         ' A matching row that was hidden is shown again and its quantity raised
                         ' rather than added as a duplicate.
                         dgv_ban_hang.Rows(rowindex).Visible = True
                         dgv_ban_hang.Rows(rowindex).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(rowindex).Cells(3)
-                        dgv_ban_hang.Rows(rowindex).Cells(2).Value += f.txtsoluong.Value
                         ' The stock columns are refreshed from the current stock row on every
                         ' merge.
                         dgv_ban_hang.Rows(rowindex).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                         dgv_ban_hang.Rows(rowindex).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                        dgv_ban_hang.Rows(rowindex).Cells(2).Value += f.txtsoluong.Value
                     End If
                 End If
                 f.Dispose()
@@ -202,9 +203,9 @@ Partial Public Class frmtrabancafe
                     dgv_ban_hang.Rows(rowindex).Visible = True
                     dgv_ban_hang.Rows(rowindex).Selected = True
                     dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(rowindex).Cells(3)
-                    dgv_ban_hang.Rows(rowindex).Cells(2).Value += 1
                     dgv_ban_hang.Rows(rowindex).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                     dgv_ban_hang.Rows(rowindex).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                    dgv_ban_hang.Rows(rowindex).Cells(2).Value += 1
 
 
                 End If
