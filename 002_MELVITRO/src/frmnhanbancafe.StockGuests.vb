@@ -216,6 +216,7 @@ Partial Public Class frmnhanbancafe
         Dim frm As New frmBangGia
         frm.maloaiphong = mLoaiphong
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub txtdathanhtoan_DoubleClick(sender As Object, e As System.EventArgs) Handles txtdathanhtoan.DoubleClick
