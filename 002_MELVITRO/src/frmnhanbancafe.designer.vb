@@ -1463,7 +1463,7 @@ Partial Class frmnhanbancafe
         Me.DoubleBuffered = True
         Me.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MaximizeBox = True
+        Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(810, 600)
         Me.MinimizeBox = False
         Me.MinimumSize = New System.Drawing.Size(810, 600)
