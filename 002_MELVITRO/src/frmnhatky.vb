@@ -4,6 +4,7 @@ Imports DevComponents.Editors
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.Math
+Imports System.Linq
 Public Class frmnhatky
     Private Sub frmnhatky_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This moves selection off SuperTabItem1 (index 0) before it is hidden, which raises
@@ -54,6 +55,10 @@ Public Class frmnhatky
         End If
     End Sub
     Private Sub showfrmintab(frm As Form, tab As SuperTabControlPanel)
+        For Each old As Form In tab.Controls.OfType(Of Form)().ToList()
+            old.Close()
+            old.Dispose()
+        Next
         With frm
             .FormBorderStyle = FormBorderStyle.None
             .WindowState = FormWindowState.Maximized
