@@ -80,10 +80,10 @@ Public Class frmnhatkyghithe
                 dtp1.Value = dtp2.Value - New TimeSpan(7, 0, 0, 0)
             Case 9
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
 
-                ' Both ends walk from the same day a week ago. The start moves back to a Sunday
-                ' and the end moves forward to a Sunday at 00:00.
+                ' The start walks from the day a week ago and the end from the day after it. The
+                ' start moves back to a Sunday and the end moves forward to a Sunday at 00:00.
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Sunday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 End While
@@ -93,7 +93,7 @@ Public Class frmnhatkyghithe
                 End While
             Case 10
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
+                dtp2.Value = dtp1.Value + New TimeSpan(1, 0, 0, 0)
 
                 While dtp1.Value.DayOfWeek <> DayOfWeek.Monday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)

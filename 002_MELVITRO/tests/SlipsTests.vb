@@ -122,6 +122,30 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Log_last_week_presets_and_the_last_working_week_preset_span_one_week()
+        ' A week before Sunday 22/03/2026 is a Sunday, a week before Monday 23/03 a Monday.
+        Dim chunhat As New Date(2026, 3, 22, 10, 30, 0)
+        Dim thuhai As New Date(2026, 3, 23, 10, 30, 0)
+        Dim giu = frmMAIN.ngaygio
+        Try
+            Using ghithe As New frmnhatkyghithe, hethong As New frmnhatkyhethong, phantich As New frmphantichdoanhthu
+                ghithe.Show() : hethong.Show() : phantich.Show()
+                ' 9: last week, Sunday to Sunday; 10: last week, Monday to Monday.
+                Assert.Equal(Tuple.Create(New Date(2026, 3, 15), New Date(2026, 3, 22)), Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, chunhat, 9))
+                Assert.Equal(Tuple.Create(New Date(2026, 3, 16), New Date(2026, 3, 23)), Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, thuhai, 10))
+                ' 11: last working week, Monday to Saturday 00:00.
+                For Each f In {Function(ng As Date, so As Integer) Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(hethong.cbbchonthoigian, hethong.dtp1, hethong.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(phantich.cbbchonthoigian, phantich.dtp1, phantich.dtp2, ng, so)}
+                    Assert.Equal(Tuple.Create(New Date(2026, 3, 9), New Date(2026, 3, 14)), f(chunhat, 11))
+                Next
+            End Using
+        Finally
+            frmMAIN.ngaygio = giu
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Revenue_analysis_for_yesterday_lists_yesterday_only()
         Dim giu = frmMAIN.ngaygio
         Try
