@@ -101,10 +101,10 @@ Public Class frmnhatkyhethong
             Case 11
                 ' The end is Saturday 00:00, so Friday is the last full day included.
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
                 While (dtp1.Value.DayOfWeek <> DayOfWeek.Monday)
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 End While
+                dtp2.Value = dtp1.Value
                 While (dtp2.Value.DayOfWeek <> DayOfWeek.Saturday)
                     dtp2.Value += New TimeSpan(1, 0, 0, 0)
                 End While

@@ -294,10 +294,10 @@ Public Class frmphantichdoanhthu
                 Loop
             Case 11
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
                 Do Until dtp1.Value.DayOfWeek = DayOfWeek.Monday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 Loop
+                dtp2.Value = dtp1.Value
                 Do Until dtp2.Value.DayOfWeek = DayOfWeek.Saturday
                     dtp2.Value += New TimeSpan(1, 0, 0, 0)
                 Loop
