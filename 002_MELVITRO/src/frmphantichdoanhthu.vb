@@ -632,7 +632,9 @@ Public Class frmphantichdoanhthu
 
             'Đổ màu nền cho cột tiêu đề
             Dim rowHeaderRect As New Rectangle(2, 2, rowHeaderWidth, rowTemplateHeight)
-            g.FillRectangle(New SolidBrush(dgv.DefaultCellStyle.BackColor), rowHeaderRect)
+            Using headerBrush As New SolidBrush(dgv.DefaultCellStyle.BackColor)
+                g.FillRectangle(headerBrush, rowHeaderRect)
+            End Using
 
             'Vẽ đường biên của ô rỗng nhóm 
             Dim columnX As Integer = rowHeaderWidth
@@ -651,6 +653,8 @@ Public Class frmphantichdoanhthu
             For i As Integer = 0 To rowsCount
                 e.Graphics.DrawImage(rowTemplateBitmap, 0, rowsTotalHeight + i * rowTemplateHeight)
             Next
+            g.Dispose()
+            rowTemplateBitmap.Dispose()
 
         End If
     End Sub
