@@ -319,8 +319,10 @@ Partial Public Class frmphongao
             End If
             dgvchothue.Rows.Clear()
             dgv_ban_hang.Rows.Clear()
+            dgvkhach.Rows.Clear()
+            txtmathuephong.Text = phong.mathuephong
             loaddv()
-            Dim khach As DataTable = db.filltb("SELECT makhach,cmnd_passport,dienthoai,diachi from khach left join nhom_khach on khach.makhach = nhom_khach.makh  where ma_thue_phong = '" & txtmathuephong.Text.Replace("'", "''") & "'")
+            Dim khach As DataTable = db.filltb("SELECT makhach,cmnd_passport,dienthoai,diachi from khach left join nhom_khach on khach.makhach = nhom_khach.makh  where ma_thue_phong = '" & thuephog.mathuephong.Replace("'", "''") & "'")
             If khach.Rows.Count > 0 Then
                 For i As Integer = 0 To khach.Rows.Count - 1
                     ' Ticks the guest whose id matches the rental's makhach.
@@ -347,6 +349,7 @@ Partial Public Class frmphongao
             grpcongno.Visible = True
 
         Else
+            ckbcongno.Checked = False
             grpcongno.Visible = False
             txtthanhtoan.Enabled = True
 
@@ -365,6 +368,7 @@ Partial Public Class frmphongao
         txtdichvu.Value = lohang.gettiendichvu(thuephog.mathuephong)
         txtdattruoc.Value = hoadontraphong.gettiendattruoc(thuephog.mathuephong)
         If txtdattruoc.Value <> 0 Then
+            grpdattruoc.Visible = True
             txtdattruoc.Cursor = Cursors.Hand
             txtdattruoc.ForeColor = Color.Blue
         Else
@@ -373,10 +377,12 @@ Partial Public Class frmphongao
         txtchuyenphong.Value = thuephog.chuyenphong
         If txtchuyenphong.Value = 0 Then
             grpchuyenphong.Visible = False
+        Else
+            grpchuyenphong.Visible = True
         End If
         txtphuthu.Value = thuephog.phuthu
         txtgiamtru.Value = thuephog.giamtru
-        txtghichu.Text &= thuephog.ghichu
+        txtghichu.Text = thuephog.ghichu
         If lp.theloai Mod 10 = 0 Then
             tp.set(chuoigiatinh, thuephog.nhanphong, frmMAIN.ngaygio, setting.thoigiantrongio, setting.thoigiantre)
             Dim str As String = "where hinhthuc <> 0 and hinhthuc <> 6 "

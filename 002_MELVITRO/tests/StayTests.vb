@@ -253,6 +253,25 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Virtual_room_moved_from_one_stay_to_another_shows_only_the_second_stays_guests_and_services()
+        For Each ma In {29, 30}
+            MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (" & ma & ", '" & (ma + 180) & "', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Next
+        nhanphong(29, khachmoi("Khach Phong A", "C116"), khachmoi("Khach Di Cung A", "C117"), 0)
+        nhanphong(30, khachmoi("Khach Phong B", "C118"), khachmoi("Khach Di Cung B", "C119"), 0)
+        Dim f As New MELVITRO.frmphongao
+        f.Show()
+        f.cbbtenphong.SelectedValue = 29
+        Assert.Equal("Nước suối", CStr(f.dgv_ban_hang.Rows(0).Cells(1).Value))
+        f.cbbtenphong.SelectedValue = 30
+        Dim ten = f.dgvkhach.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) New MELVITRO.khach(CInt(r.Cells(1).Value)).hoten).ToList()
+        Assert.Equal(2, ten.Count)
+        Assert.Contains("Khach Phong B", ten)
+        Assert.Contains("Khach Di Cung B", ten)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Booking_grid_shows_the_guest_of_a_booking_and_of_a_stay()
         Dim k = khachmoi("Khach Dat Truoc", "C112")
         Dim madp As Integer = MELVITRO.datphong.taoma()

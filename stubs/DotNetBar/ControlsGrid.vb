@@ -158,7 +158,8 @@ Namespace DotNetBar.Controls
         ''' <summary>Rows.Add(values): SelectionChanged raised while the row is added is held until its
         ''' values are in, so that handlers see them as on .NET (Mono adds the row first and fills it
         ''' afterwards); the values put into the new row raise no CellValueChanged, as on .NET, where
-        ''' the row is filled before it is added (Mono raises it for each cell of the half-filled row).</summary>
+        ''' the row is filled before it is added (Mono raises it for each cell of the half-filled row).
+        ''' Values past the last column are dropped, as on .NET (Mono adds cells for them and throws).</summary>
         Private Class RowCollection
             Inherits DataGridViewRowCollection
 
@@ -173,6 +174,7 @@ Namespace DotNetBar.Controls
                 Try
                     Dim i = MyBase.Add()
                     grid._dongdangthem = i
+                    If values.Length > grid.Columns.Count Then ReDim Preserve values(grid.Columns.Count - 1)
                     Me(i).SetValues(values)
                     Return i
                 Finally
