@@ -1966,6 +1966,9 @@ Module Cac_ham_dung_chung
     End Sub
 
     Public Sub showfrmintab(ByVal frm As Form, ByVal tab As SuperTabControlPanel)
+        For i As Integer = tab.Controls.Count - 1 To 0 Step -1
+            If TypeOf tab.Controls(i) Is Form Then tab.Controls(i).Dispose()
+        Next
         tab.Controls.Clear()
         frm.FormBorderStyle = FormBorderStyle.None
         frm.TopLevel = False

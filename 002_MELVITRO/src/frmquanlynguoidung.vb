@@ -27,7 +27,10 @@ Public Class frmquanlynguoidung
         End If
     End Sub
     Private Sub showfrmintab(frm As Form, tab As DevComponents.DotNetBar.SuperTabControlPanel)
-        ' Clear removes the form from the last visit so only one instance shows per panel.
+        ' Dispose and Clear remove the form from the last visit so only one instance shows per panel.
+        For i As Integer = tab.Controls.Count - 1 To 0 Step -1
+            If TypeOf tab.Controls(i) Is Form Then tab.Controls(i).Dispose()
+        Next
         tab.Controls.Clear()
         'Thay đổi form
         frm.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
