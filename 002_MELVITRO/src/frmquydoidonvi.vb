@@ -46,7 +46,9 @@ Public Class frmquydoidonvi
         If Not endload Then Return
         If e.ColumnIndex = 3 And strtoint(dgvnguyenlieu.Rows(e.RowIndex).Cells(3).Value.ToString()) = 0 Then
             thongbao("Vui lòng nhập số lần chính xác")
+            endload = False
             dgvnguyenlieu.Rows(e.RowIndex).Cells(3).Value = dgvnguyenlieu.Rows(e.RowIndex).Cells(6).Value
+            endload = True
         End If
     End Sub
 End Class
