@@ -58,7 +58,7 @@ Public Class frmquydoingoaite
                 hinhthucthanhtoan.Delete(dgvloaiphong.Rows(e.RowIndex).Cells(1).Value.ToString)
             End If
             frmquydoingoaite_Load(sender, e)
-        Else
+        ElseIf e.RowIndex >= 0 Then
             cbmangoaite.Text = dgvloaiphong.CurrentRow.Cells(1).Value.ToString
             txttygia.Value = dgvloaiphong.CurrentRow.Cells(2).Value
             cbloaitien.SelectedIndex = dgvloaiphong.CurrentRow.Cells(4).Value

@@ -206,6 +206,17 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Currency_list_of_a_fresh_install_takes_a_click_on_its_column_header()
+        Using f As New frmquydoingoaite
+            f.Show()
+            Assert.Equal(0, f.dgvloaiphong.Rows.Count)
+            ' A click on a header's text arrives as a content click of row -1.
+            f.GetType().GetMethod("dgvloaiphong_CellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvloaiphong, New DataGridViewCellEventArgs(1, -1)})
+            Assert.Equal(0, f.dgvloaiphong.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Room_prices_set_by_code_are_not_scaled_like_typed_ones()
         ' A booking in the window, so the form loads it as it opens.
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan, batdau, ketthuc, time) values (8201, 'Doan X', @datetime1, @datetime2, @datetime1)", frmMAIN.ngaygio.AddDays(-1), frmMAIN.ngaygio.AddDays(1))
