@@ -39,6 +39,12 @@ Public Class frmsuathuchi
             cbbloai.SelectedIndex = tb.Rows(0)(0)
             dtptu.Value = tb.Rows(0)(1)
             dtpden.Value = tb.Rows(0)(2)
+            If thuchi.tt = True Then
+                ckbphanbo.Enabled = False
+                cbbloai.Enabled = False
+                dtptu.Enabled = False
+                dtpden.Enabled = False
+            End If
         Else
             ckbphanbo.Checked = False
         End If
