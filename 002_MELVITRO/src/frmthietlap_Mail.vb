@@ -141,11 +141,12 @@ Public Class frmthietlap_Mail
         If cbbchonmail.SelectedValue = "" Then
             If MsgBox("Vui lòng đăng nhập vào tài khoản mới để xác nhận.", vbQuestion + vbYesNo, "Chọn tài khoản") = vbYes Then
                 Try
-                    mailguimoi = InputBox("Nhập tài khoản ở đây", "Tài khoản của bạn", "")
+                    Dim tenmoi As String = InputBox("Nhập tài khoản ở đây", "Tài khoản của bạn", "")
                     ' The token folder under the start-up path is removed both before and after
                     ' the login call.
                     If IO.Directory.Exists(Application.StartupPath & "/token") Then IO.Directory.Delete(Application.StartupPath & "/token", True)
                     matokenmoi = gmail.get_token_refresh()
+                    mailguimoi = tenmoi
                     If IO.Directory.Exists(Application.StartupPath & "/token") Then IO.Directory.Delete(Application.StartupPath & "/token", True)
                 Catch ex As Exception
                     MsgBox("Lỗi. Vui lòng thử lại")
