@@ -34,7 +34,7 @@ Public Class frmTaiKhoan
         End If
     End Sub
     Private Sub btnedt_Click(sender As Object, e As EventArgs) Handles btnedt.Click
-        If txtpass1.Text <> txtpass2.Text Then
+        If Not String.Equals(txtpass1.Text, txtpass2.Text, StringComparison.Ordinal) Then
             thongbao("Mật khẩu không khớp")
         Else
             If txtpass1.Text = "" Or txttk.Text = "" Or txthoten.Text = "" Then
@@ -53,7 +53,7 @@ Public Class frmTaiKhoan
     End Sub
 
     Private Sub btnsua_Click(sender As Object, e As EventArgs) Handles btnsua.Click
-        If txtpass1.Text <> txtpass2.Text Then
+        If Not String.Equals(txtpass1.Text, txtpass2.Text, StringComparison.Ordinal) Then
             thongbao("Mật khẩu không khớp")
         Else
             If txttk.Text = "" Or txthoten.Text = "" Or cbtennhom.Text = "" Then

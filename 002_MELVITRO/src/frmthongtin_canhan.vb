@@ -8,7 +8,7 @@ Public Class frmthongtin_canhan
     End Sub
     Private Sub btnluu_Click(sender As Object, e As EventArgs) Handles btnluu.Click
         If ckdoimatkhau.Checked = True Then
-            If txtPass_moi.Text <> txtNhac_lai_pass.Text Then
+            If Not String.Equals(txtPass_moi.Text, txtNhac_lai_pass.Text, StringComparison.Ordinal) Then
                 Cac_ham_dung_chung.thongbao("Mật khẩu nhắc lại không khớp")
                 Exit Sub
             ElseIf txtPass_moi.Text.Trim = "" Then

@@ -376,6 +376,31 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub A_new_password_retyped_in_another_case_is_not_saved()
+        dangnhap()
+        MELVITRO.asset.nhomtaikhoan = New MELVITRO.nhomnguoidung(MELVITRO.asset.taikhoan.manhomnguoidung)
+        Using f As New MELVITRO.frmthongtin_canhan
+            f.Show()
+            f.ckdoimatkhau.Checked = True
+            f.txtPass_cu.Text = "admin"
+            f.txtPass_moi.Text = "Secret1"
+            f.txtNhac_lai_pass.Text = "secret1"
+            f.btnluu.PerformClick()
+        End Using
+        Assert.Equal(Raltavik.mahoa.md5("admin"), MELVITRO.db.filltb("select mat_khau from nguoi_dung where tai_khoan = 'admin'").Rows(0)(0).ToString)
+        ' The account form's add button checks the retyped password the same way.
+        Using f As New MELVITRO.frmTaiKhoan
+            f.Show()
+            f.txttk.Text = "letan"
+            f.txthoten.Text = "Le tan"
+            f.txtpass1.Text = "Secret1"
+            f.txtpass2.Text = "secret1"
+            f.btnedt.PerformClick()
+        End Using
+        Assert.False(MELVITRO.nguoidung.kiemtra("letan"))
+    End Sub
+
+    <Fact>
     Public Sub Deleting_a_customer_lists_exactly_the_remaining_ones()
         dangnhap()
         For Each ten In {"Xoa Mot", "Xoa Hai", "Xoa Ba"}
