@@ -24,6 +24,14 @@ Public Class frmthongtinks
         Me.Close()
     End Sub
 
+    Private Sub frmthongtinks_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim img As Image = piclogo.Image
+        If img IsNot Nothing Then
+            piclogo.Image = Nothing
+            img.Dispose()
+        End If
+    End Sub
+
     Private Sub btnluu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnluu.Click
         Update_value1(10, TextBox1.Text)
         Update_value1(11, TextBox2.Text)
