@@ -100,7 +100,7 @@ Partial Public Class frmthuephong
     ''' </summary>
     Private Sub dgvkhach_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvkhach.CellEndEdit
         If e.ColumnIndex = 1 And e.RowIndex >= 0 Then
-            Dim value As String = dgvkhach.CurrentCell.Value.ToString
+            Dim value As String = Convert.ToString(dgvkhach.CurrentCell.Value)
             Dim mang As String() = value.Split({"|"c})
             If mang.Length = 7 Then
                 ' If field 0 matches an existing guest, that guest's code replaces the raw scan.

@@ -210,6 +210,16 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Guest_cell_left_empty_in_the_check_in_grid_ends_its_edit_without_an_error()
+        Dim f As New MELVITRO.frmthuephong
+        Dim r = f.dgvkhach.Rows.Add("", Nothing, "", Nothing, Nothing, True, 0, 0)
+        f.dgvkhach.CurrentCell = f.dgvkhach.Rows(r).Cells(1)
+        goi(f, "dgvkhach_CellEndEdit", f.dgvkhach, New DataGridViewCellEventArgs(1, r))
+        Assert.Null(f.dgvkhach.Rows(r).Cells(1).Value)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Virtual_room_invoice_takes_a_service_line_from_the_stock_grid_and_prints_its_fractional_quantity()
         ' In the culture frmMAIN_Load sets, the bill line holds half a unit as the text "0,5".
         Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
