@@ -200,9 +200,9 @@ Partial Public Class frmtrabancafe
         Dim d1 As hoadontraphong
         If grpcongno.Visible = True And ckbcongno.Checked = True Then
             ' With debts being settled, this invoice records only the bill minus the deposit. The
-            ' \ is integer division, so the converted amount drops any fraction: 1,000,000 at rate
-            ' 3 gives 333,333.
-            d1 = New hoadontraphong(hoadontraphong.sinhmahoadon, thuephog.mathuephong, "Thanh toán " & phong.tenphong, asset.taikhoan.taikhoan, cbbngoaite.Text, "", txttongtien.Value - txtdattruoc.Value, 0, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtkhachno.Value, 0, txtvat.Value, (txttongtien.Value - txtdattruoc.Value) \ cbbngoaite.SelectedValue, thuephog.makhach, 0, frmMAIN.ngaygio, False, 1) : d1.Insert()
+            ' converted amount is that sum divided by the rate with any fraction dropped: 1,000,000
+            ' at rate 3 gives 333,333.
+            d1 = New hoadontraphong(hoadontraphong.sinhmahoadon, thuephog.mathuephong, "Thanh toán " & phong.tenphong, asset.taikhoan.taikhoan, cbbngoaite.Text, "", txttongtien.Value - txtdattruoc.Value, 0, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtkhachno.Value, 0, txtvat.Value, Fix((txttongtien.Value - txtdattruoc.Value) / cbbngoaite.SelectedValue), thuephog.makhach, 0, frmMAIN.ngaygio, False, 1) : d1.Insert()
 
             ' This is the part of the payment left for old debts after this table's bill. It is in
             ' the chosen currency, because quydoi is the bill divided by the rate.
@@ -219,7 +219,7 @@ Partial Public Class frmtrabancafe
                     Dim d2 As New hoadontraphong(hoadontraphong.sinhmahoadon(), tb.Rows(i)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, thuephog.mathuephong, tb.Rows(i)(1), 0, 0, 0, 0, 0, 0, 0, tienconlai, 0, 0, frmMAIN.ngaygio, False, 2)
                     d2.Insert()
                 Else
-                    Dim d2 As New hoadontraphong(hoadontraphong.sinhmahoadon(), tb.Rows(i)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, thuephog.mathuephong, tb.Rows(i)(1), 0, 0, 0, 0, 0, 0, 0, tb.Rows(i)(1) \ cbbngoaite.SelectedValue, 0, 0, frmMAIN.ngaygio, False, 2)
+                    Dim d2 As New hoadontraphong(hoadontraphong.sinhmahoadon(), tb.Rows(i)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, thuephog.mathuephong, tb.Rows(i)(1), 0, 0, 0, 0, 0, 0, 0, Fix(tb.Rows(i)(1) / cbbngoaite.SelectedValue), 0, 0, frmMAIN.ngaygio, False, 2)
                     d2.Insert()
                     tienconlai -= d2.quydoi
                 End If
@@ -327,9 +327,9 @@ Partial Public Class frmtrabancafe
     End Sub
 
     Private Sub txtthanhtoan_ValueChanged(sender As Object, e As EventArgs)
-        ' Debt equals total minus deposit minus payment. Example: 500 − 100 − 300 = 200.
-        ' Overpaying gives a negative value.
-        txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - txtthanhtoan.Value
+        ' Debt equals total minus deposit minus payment converted at the chosen rate. Example at
+        ' rate 1: 500 − 100 − 300 = 200. Overpaying gives a negative value.
+        txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - txtthanhtoan.Value * cbbngoaite.SelectedValue
         If tichhopLED = True And run Then LED.viewLED(txtthanhtoan.Value)
     End Sub
 End Class

@@ -13,9 +13,9 @@ Partial Public Class frmtradoan
             ' Single quotes are doubled so a quote in the code cannot close the SQL literal.
             dt = db.filltb("select hd_thue , cong_no from thue_phong where cong_no <> 0 and mathuephong2 = '" + tp.mathuephong.Replace("'", "''") + "'")
             For i As Integer = 0 To dt.Rows.Count - 1
-                ' Backslash is integer division, so the conversion truncates. For example, 250,000
-                ' at a rate of 23,000 records 10.
-                Dim hdcn As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(i).Item(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(i).Item(1), 0, 0, 0, 0, 0, 0, 0, dt.Rows(i).Item(1) \ cbbngoaite.SelectedValue, 0, 0, frmMAIN.ngaygio, 0, 2)
+                ' The conversion drops any fraction. For example, 250,000 at a rate of 23,000
+                ' records 10.
+                Dim hdcn As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(i).Item(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(i).Item(1), 0, 0, 0, 0, 0, 0, 0, Fix(dt.Rows(i).Item(1) / cbbngoaite.SelectedValue), 0, 0, frmMAIN.ngaygio, 0, 2)
                 hdcn.Insert()
                 thanhtoanngoaite = thanhtoanngoaite - hdcn.quydoi
                 thuephong.Update_congno(tp.mathuephong)
@@ -375,18 +375,18 @@ Partial Public Class frmtradoan
 
     ''' <summary>
     ''' Payment in the chosen currency is rounded up so it never falls short. For example, 1,000,000
-    ''' owed at a tygia of 23,000 gives 43 by integer division. 43 × 23,000 = 989,000 is short, so
-    ''' the result becomes 44.
+    ''' owed at a tygia of 23,000 gives 43 with the fraction dropped. 43 × 23,000 = 989,000 is
+    ''' short, so the result becomes 44.
     ''' </summary>
     Private Sub txttongtien_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttongtien.ValueChanged
         ' With ckbcongno checked, the outstanding debt joins the amount before conversion.
         If ckbcongno.Checked Then
-            Me.txtthanhtoan.Value = (Me.txttongtien.Value + txtcongno.Value - txtdattruoc.Value) \ tygia
+            Me.txtthanhtoan.Value = Fix((Me.txttongtien.Value + txtcongno.Value - txtdattruoc.Value) / tygia)
             If tygia * Me.txtthanhtoan.Value < Me.txttongtien.Value + txtcongno.Value - txtdattruoc.Value Then
                 Me.txtthanhtoan.Value += 1
             End If
         Else
-            Me.txtthanhtoan.Value = (Me.txttongtien.Value - txtdattruoc.Value) \ tygia
+            Me.txtthanhtoan.Value = Fix((Me.txttongtien.Value - txtdattruoc.Value) / tygia)
             If tygia * Me.txtthanhtoan.Value < Me.txttongtien.Value - txtdattruoc.Value Then
                 Me.txtthanhtoan.Value += 1
             End If

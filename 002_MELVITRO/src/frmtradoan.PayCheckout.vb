@@ -163,8 +163,8 @@ Partial Public Class frmtradoan
             Dim dt As DataTable = db.filltb("select hd_thue , cong_no from thue_phong where cong_no <> 0 and mathuephong2 = '" & Replace(tp.mathuephong, "'", "''") & "'")
             For j As Integer = 0 To dt.Rows.Count - 1
                 ' Each open debt linked to this rent becomes its own payment invoice of kind 2.
-                ' Its converted amount uses integer division by the rate, e.g. 100000 \ 3 = 33333.
-                Dim hdcongno As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(j)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(j)(1), 0, 0, 0, 0, 0, 0, 0, dt.Rows(j)(1) \ cbbngoaite.SelectedValue, 0, 0, ngaygio, False, 2)
+                ' Its converted amount drops any fraction, e.g. 100000 at rate 3 gives 33333.
+                Dim hdcongno As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(j)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(j)(1), 0, 0, 0, 0, 0, 0, 0, Fix(dt.Rows(j)(1) / cbbngoaite.SelectedValue), 0, 0, ngaygio, False, 2)
                 hdcongno.Insert()
                 thanhtoanngoaite -= hdcongno.quydoi
                 thuephong.Update_congno(tp.mathuephong)
@@ -198,7 +198,7 @@ Partial Public Class frmtradoan
             hd.tienthanhtoan = hd.tongtien - hd.dattruoc
             hd.no = 0
         End If
-        hd.quydoi = hd.tienthanhtoan \ cbbngoaite.SelectedValue
+        hd.quydoi = Fix(hd.tienthanhtoan / cbbngoaite.SelectedValue)
         hd.Insert()
 
 

@@ -154,10 +154,10 @@ Partial Public Class frmtraphong
             Dim hdtp As hoadontraphong
 
             If congno And ckbcongno.Checked Then
-                ' Integer division drops the remainder. For example, (1,000,000 - 200,000) \
-                ' 23,000 = 34. A rate of 0 throws DivideByZeroException. Unlike the amount
-                ' argument, this value does not subtract txtkhachno.
-                Dim songoaite As Integer = (txttongtien.Value - txtdattruoc.Value) \ cbbngoaite.SelectedValue
+                ' The fraction is dropped. For example, (1,000,000 - 200,000) at 23,000 gives
+                ' 34. A rate of 0 throws. Unlike the amount argument, this value does not subtract
+                ' txtkhachno.
+                Dim songoaite As Integer = Fix((txttongtien.Value - txtdattruoc.Value) / cbbngoaite.SelectedValue)
                 hdtp = New hoadontraphong(sohoadon, thuephog.mathuephong, "Trả " & phong.tenphong, asset.taikhoan.taikhoan, cbbngoaite.Text, "", txttongtien.Value - txtdattruoc.Value - txtkhachno.Value, txttienphong.Value, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtkhachno.Value, 0, txtvat.Value, songoaite, thuephog.makhach, 0, frmMAIN.ngaygio, False, 1)
                 hdtp.Insert()
 
@@ -179,7 +179,7 @@ Partial Public Class frmtraphong
                         hdtragiongnhan.Insert()
                     Else
 
-                        Dim hdtragiongnhan As New hoadontraphong(hoadontraphong.sinhmahoadon, thanhtoancongno.Rows(stt2)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, thuephog.mathuephong, thanhtoancongno.Rows(stt2)(1), 0, 0, 0, 0, 0, 0, 0, thanhtoancongno.Rows(stt2)(1) \ cbbngoaite.SelectedValue, thuephog.makhach, 0, frmMAIN.ngaygio, False, 2)
+                        Dim hdtragiongnhan As New hoadontraphong(hoadontraphong.sinhmahoadon, thanhtoancongno.Rows(stt2)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, thuephog.mathuephong, thanhtoancongno.Rows(stt2)(1), 0, 0, 0, 0, 0, 0, 0, Fix(thanhtoancongno.Rows(stt2)(1) / cbbngoaite.SelectedValue), thuephog.makhach, 0, frmMAIN.ngaygio, False, 2)
                         hdtragiongnhan.Insert()
                         quydoi = quydoi - hdtragiongnhan.quydoi
                     End If
