@@ -188,7 +188,7 @@ Public Class frmcafenhanh
     End Function
 
     Private Sub dgv_ban_hang_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_ban_hang.CellContentClick
-        If (e.ColumnIndex = 8 And e.RowIndex >= 0) Then
+        If (e.ColumnIndex = 8 And e.RowIndex >= 0) AndAlso dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value > 0 Then
             ' This removes one unit. A row is deleted only when it was never saved (column 6 is 0)
             ' and its quantity reaches 0. Saved rows stay so the reduction can be stored.
             dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(2).Value - 1

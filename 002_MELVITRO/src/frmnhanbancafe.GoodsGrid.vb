@@ -99,7 +99,7 @@ Partial Public Class frmnhanbancafe
     End Sub
 
     Private Sub dgv_ban_hang_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_ban_hang.CellContentClick
-        If e.ColumnIndex = 8 And e.RowIndex >= 0 Then
+        If e.ColumnIndex = 8 And e.RowIndex >= 0 AndAlso dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value > 0 Then
             ' The quantity drops by one. The row is removed only when it reaches 0 and cell 6 is
             ' also 0.
             dgv_ban_hang.CurrentRow.Cells(2).Value -= 1

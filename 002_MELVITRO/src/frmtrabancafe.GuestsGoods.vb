@@ -74,7 +74,7 @@ Partial Public Class frmtrabancafe
     End Sub
 
     Private Sub tong_tien()
-        Dim tong = 0
+        Dim tong As Double = 0
         If dgv_ban_hang.Rows.Count > 0 Then
             For i = 0 To dgv_ban_hang.Rows.Count - 1
                 tong += dgv_ban_hang.Rows(i).Cells(5).Value
@@ -162,7 +162,7 @@ Partial Public Class frmtrabancafe
 
 
     Private Sub dgv_ban_hang_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_ban_hang.CellContentClick
-        If e.ColumnIndex = 8 And e.RowIndex >= 0 Then
+        If e.ColumnIndex = 8 And e.RowIndex >= 0 AndAlso dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value > 0 Then
             dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(2).Value - 1
             ' Only a row that was not loaded with the stay is removed when it reaches zero. Loaded
             ' rows stay at zero.

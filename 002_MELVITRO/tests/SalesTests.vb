@@ -328,6 +328,25 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Cafe_checkout_return_button_stops_an_ordered_line_at_zero()
+        Const BAN6 As Integer = 76
+        NhapHang(CAPHE, 1)
+        Call New phong(BAN6, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN6, Now, "", "").Insert()
+        Dim p = MoBan(BAN6)
+        BanLenBill(p.mathuephong, CAPHE, 1)
+        Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.True(phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi))
+        f.dgv_ban_hang.CurrentCell = f.dgv_ban_hang.Rows(0).Cells(1)
+        For k = 1 To 2
+            Goi(f, "dgv_ban_hang_CellContentClick", f.dgv_ban_hang, New DataGridViewCellEventArgs(8, 0))
+        Next
+        Assert.Equal(0.0, CDbl(f.dgv_ban_hang.Rows(0).Cells(2).Value))
+        Assert.Equal(0, f.txtdichvu.Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Sale_onto_a_bill_reloads_the_product_flag_of_items_already_on_it()
         Dim p = MoBan(BAN3)
         BanLenBill(p.mathuephong, SINHTO, 1)
