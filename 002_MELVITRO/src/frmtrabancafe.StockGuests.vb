@@ -140,7 +140,7 @@ Partial Public Class frmtrabancafe
             If dgvkhach.Rows.Count > 1 Then
                 ' The last grid row is the new-row placeholder, so the search stops at Count - 2.
                 For i As Integer = 0 To dgvkhach.Rows.Count - 2
-                    If k.makhach = dgvkhach.Rows(i).Cells(6).Value Then
+                    If k.makhach = strtoint(Convert.ToString(dgvkhach.Rows(i).Cells(1).Value)) Then
                         index = i
                         Exit For
                     End If
@@ -163,6 +163,8 @@ Partial Public Class frmtrabancafe
                 dgvkhach.CurrentCell = dgvkhach.Rows(index).Cells(1)
             End If
 
+        Else
+            f.Dispose()
         End If
     End Sub
 

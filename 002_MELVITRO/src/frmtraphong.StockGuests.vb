@@ -119,7 +119,7 @@ Partial Public Class frmtraphong
             If dgvkhach.Rows.Count > 1 Then
                 ' The last grid row is the new-row placeholder, so it is skipped.
                 For i As Integer = 0 To dgvkhach.Rows.Count - 2
-                    If k.makhach = dgvkhach.Rows(i).Cells(6).Value Then
+                    If k.makhach = strtoint(Convert.ToString(dgvkhach.Rows(i).Cells(1).Value)) Then
                         index = i
                         GoTo ketthuc
                     End If
