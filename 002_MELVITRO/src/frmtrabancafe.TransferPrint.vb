@@ -313,6 +313,8 @@ Partial Public Class frmtrabancafe
             End If
         End If
         Dim tdp_temp As thuephong = thuephog
+        Dim phuthu_cu = thuephog.phuthu
+        Dim giamtru_cu = thuephog.giamtru
 
         ' The screen discount and surcharge are set only on the in-memory rental for printing. No
         ' Update is called here.
@@ -321,6 +323,8 @@ Partial Public Class frmtrabancafe
         nhatky.Insert(asset.taikhoan.taikhoan, "In tạm tính  " & phong.tenphong, frmMAIN.ngaygio, phong.maphong, thuephog.mathuephong, -1)
         taohoadon.InHoaDontamtinh_TraPhong("hoadon1.html", New hoadontraphong(Cac_ham_dung_chung.dich("in tạm tính"), thuephog.mathuephong, "", "", cbbngoaite.Text, "", txtthanhtoan.Value, 0, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtcongno.Value, 0, txtvat.Value, 0, 0, 0, frmMAIN.ngaygio, False, 4) _
                                            , phong, makhach, thuephog, temp, ckxemtruoc.Checked, txtsoban.Value, lp, {cbngonngu.SelectedValue, lp.theloai, lp.maloaiphong}, temp2)
+        thuephog.phuthu = phuthu_cu
+        thuephog.giamtru = giamtru_cu
         ' When this setting is on, the order grid is locked after a provisional print.
         If setting.khoahangcafesauintamtinh Then
             dgv_ban_hang.Enabled = False
