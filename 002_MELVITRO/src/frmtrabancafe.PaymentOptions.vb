@@ -82,7 +82,9 @@ Partial Public Class frmtrabancafe
     End Sub
     Private Sub txtthanhtoan_ValueChanged_1(sender As Object, e As EventArgs) Handles txtthanhtoan.ValueChanged
         If run Then
-            txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - txtthanhtoan.Value * tygia
+            Dim ck As Integer = 0
+            If ckbsudungdiem.Checked Then ck = txtsudungdiem.Value * txtsudungdiem.Tag
+            txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - ck - txtthanhtoan.Value * tygia
             If setting.tichhopLED And run Then LED.viewLED(txtthanhtoan.Value, cbbngoaite.Text)
         End If
     End Sub

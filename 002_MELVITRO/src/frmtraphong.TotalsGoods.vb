@@ -30,14 +30,16 @@ Partial Public Class frmtraphong
     End Sub
     Private Sub txtthantoan_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtthanhtoan.ValueChanged
         If run Then
+            Dim tam As Integer = 0
+            If ckbsudungdiem.Checked = True Then tam = (txtsudungdiem.Value * txtsudungdiem.Tag)
             If ckbcongno.Checked = True Then
-                ' Amount owed is total minus prepaid plus the earlier debt, minus the payment
-                ' times tygia. For example, 1000 - 200 + 50 - 300 × 2 gives 250.
-                txtkhachno.Value = txttongtien.Value - txtdattruoc.Value + txtcongno.Value - txtthanhtoan.Value * tygia
+                ' Amount owed is total minus prepaid plus the earlier debt, minus the points used
+                ' and the payment times tygia. For example, 1000 - 200 + 50 - 300 × 2 gives 250.
+                txtkhachno.Value = txttongtien.Value - txtdattruoc.Value + txtcongno.Value - tam - txtthanhtoan.Value * tygia
             Else
                 ' Without ckbcongno the earlier debt is left out. The same inputs give 1000 - 200
                 ' - 600 = 200.
-                txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - txtthanhtoan.Value * tygia
+                txtkhachno.Value = txttongtien.Value - txtdattruoc.Value - tam - txtthanhtoan.Value * tygia
             End If
 
         End If

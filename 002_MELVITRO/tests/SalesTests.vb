@@ -328,6 +328,25 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Cafe_checkout_debt_of_a_typed_payment_leaves_out_the_points_used()
+        Const BAN7 As Integer = 77
+        NhapHang(CAPHE, 2)
+        Call New phong(BAN7, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN7, Now, "", "").Insert()
+        Dim p = MoBan(BAN7)
+        BanLenBill(p.mathuephong, CAPHE, 2)
+        Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.Equal(40000, f.txttongtien.Value)
+        ' Five points of 1,000 each, as Load sets them up when points are on.
+        f.txtsudungdiem.Tag = "1000" : f.txtsudungdiem.MaxValue = 5 : f.txtsudungdiem.Value = 5
+        f.ckbsudungdiem.Checked = True
+        Assert.Equal(35000, f.txtthanhtoan.Value)
+        f.txtthanhtoan.Value = 30000
+        Assert.Equal(5000, f.txtkhachno.Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Cafe_checkout_return_button_stops_an_ordered_line_at_zero()
         Const BAN6 As Integer = 76
         NhapHang(CAPHE, 1)
