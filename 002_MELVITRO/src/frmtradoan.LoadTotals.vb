@@ -254,7 +254,7 @@ Partial Public Class frmtradoan
             ' Amounts that are not a multiple of 1000 and lie within ±2,147,483 are multiplied by
             ' nhantien. Multiples of 1000 and larger amounts are kept as typed.
             If Not (dgvphong.CurrentRow.Cells(e.ColumnIndex).Value Mod 1000 = 0) And dgvphong.CurrentRow.Cells(e.ColumnIndex).Value > -2147483 And dgvphong.CurrentRow.Cells(e.ColumnIndex).Value < 2147483 Then dgvphong.CurrentRow.Cells(e.ColumnIndex).Value *= setting.nhantien
-            dgvphong.CurrentRow.Cells(10).Value = dgvphong.CurrentRow.Cells(5).Value + dgvphong.CurrentRow.Cells(6).Value + dgvphong.CurrentRow.Cells(7).Value - dgvphong.CurrentRow.Cells(8).Value - dgvphong.CurrentRow.Cells(9).Value
+            dgvphong.CurrentRow.Cells(10).Value = dgvphong.CurrentRow.Cells(4).Value + dgvphong.CurrentRow.Cells(5).Value + thuedo.tinhtienthuedo(dgvphong.CurrentRow.Cells(0).Value) + dgvphong.CurrentRow.Cells(6).Value + dgvphong.CurrentRow.Cells(7).Value - dgvphong.CurrentRow.Cells(8).Value - dgvphong.CurrentRow.Cells(9).Value
         End If
 
         tongtien()

@@ -121,6 +121,25 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Group_checkout_row_keeps_its_room_charge_when_its_surcharge_is_edited()
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (31, '211', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Dim madp As Integer = MELVITRO.datphong.taoma()
+        Call New MELVITRO.datphong(madp, 0, Now, "", "Doan Tra", Now, Now.AddDays(2), "", "", "", "", "", 1, 0, 0, 0).Insert()
+        Dim ma = nhanphong(31, khachmoi("Khach Doan", "C120"), khachmoi("Khach Doan Hai", "C121"), 0)
+        MELVITRO.db.runquery("update thue_phong set madatphong = " & madp & ", nhan_phong = date_sub(now(), interval 1 day) where hd_thue = @str", ma)
+        Dim f As New MELVITRO.frmtradoan With {.madatphong = madp}
+        f.Show()
+        Dim r = f.dgvphong.Rows(0)
+        Assert.True(CLng(r.Cells(4).Value) > 0)
+        Dim truoc = CLng(r.Cells(10).Value)
+        ' The surcharge typed into the row's column 7; column 10 is the balance the invoice takes.
+        f.dgvphong.CurrentCell = r.Cells(7)
+        r.Cells(7).Value = 50000
+        Assert.Equal(truoc + 50000, CLng(r.Cells(10).Value))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Customer_directory_adds_and_finds_a_customer_and_refuses_to_delete_one_with_stays()
         Dim f As New MELVITRO.frmkhach
         goi(f, "frmkhach_Load", f, EventArgs.Empty)
