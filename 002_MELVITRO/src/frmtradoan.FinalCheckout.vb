@@ -24,15 +24,15 @@ Partial Public Class frmtradoan
         End If
         Dim hd As New hoadontraphong(hoadontraphong.sinhmahoadon, phong.mathuephong, "Trả " + phong.tenphong, asset.taikhoan.taikhoan, cbbngoaite.Text, "", dgvphong.Rows(hang).Cells.Item(10).Value, dgvphong.Rows(hang).Cells.Item(4).Value, lohang.gettiendichvu(tp.mathuephong), dgvphong.Rows(hang).Cells.Item(9).Value, dgvphong.Rows(hang).Cells.Item(4).Value + dgvphong.Rows(hang).Cells.Item(5).Value + dgvphong.Rows(hang).Cells.Item(6).Value + dgvphong.Rows(hang).Cells.Item(7).Value - dgvphong.Rows(hang).Cells.Item(8).Value, 0, 0, 0, thanhtoanngoaite, 0, 0, frmMAIN.ngaygio, 0, 1)
         If ckbvattongtien.Checked Then
-            ' This VAT is 10%. Room 500,000 and services 100,000 with no other terms give 60,000.
+            ' This VAT is 8%. Room 500,000 and services 100,000 with no other terms give 48,000.
             ' Both the stored discount and the giamtru argument reduce the base.
-            hd.vat = ((hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.1)
+            hd.vat = ((hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.08)
         Else
             If ckbvatdichvu.Checked Then
-                hd.vat += (hd.tiendichvu * 0.1)
+                hd.vat += (hd.tiendichvu * 0.08)
             End If
             If ckbvattienphong.Checked Then
-                hd.vat += (hd.tienphong * 0.1)
+                hd.vat += (hd.tienphong * 0.08)
             End If
         End If
         hd.tongtien = hd.tienphong + hd.tiendichvu + hd.vat + tp.phuthu - tp.giamtru - giamtru + tp.chuyenphong

@@ -176,16 +176,16 @@ Partial Public Class frmtradoan
                                , dgvphong.Rows(hang).Cells(4).Value + dgvphong.Rows(hang).Cells(5).Value + dgvphong.Rows(hang).Cells(6).Value + dgvphong.Rows(hang).Cells(7).Value - dgvphong.Rows(hang).Cells(8).Value, 0, 0, 0, 0, 0, 0, ngaygio, False, 1)
         ' tính thuế
         If ckbvattongtien.Checked Then
-            ' VAT on the total is 10% of room plus services plus transfer and surcharge, less both
-            ' discounts. For example, 1000000 + 200000 with no extras gives 120000. The separate
+            ' VAT on the total is 8% of room plus services plus transfer and surcharge, less both
+            ' discounts. For example, 1000000 + 200000 with no extras gives 96000. The separate
             ' options below count only services and room.
-            hd.vat = (hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.1
+            hd.vat = (hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.08
         Else
             If ckbvatdichvu.Checked Then
-                hd.vat += hd.tiendichvu * 0.1
+                hd.vat += hd.tiendichvu * 0.08
             End If
             If ckbvattienphong.Checked Then
-                hd.vat += hd.tienphong * 0.1
+                hd.vat += hd.tienphong * 0.08
             End If
         End If
         hd.tongtien = hd.tienphong + hd.tiendichvu + hd.vat + tp.phuthu - tp.giamtru - giamtru + tp.chuyenphong
