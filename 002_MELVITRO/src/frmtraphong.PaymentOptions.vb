@@ -377,7 +377,7 @@ Partial Public Class frmtraphong
 
     Private Sub dgvkhach_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvkhach.CellEndEdit
         If e.ColumnIndex = 1 And e.RowIndex >= 0 Then
-            Dim cellValue As String = dgvkhach.CurrentCell.Value.ToString()
+            Dim cellValue As String = Convert.ToString(dgvkhach.CurrentCell.Value)
             Dim parts As String() = cellValue.Split("|"c)
             If parts.Length = 7 Then
                 ' Text with exactly seven |-separated fields is read as ID card data. Any other
