@@ -220,7 +220,7 @@ Partial Public Class frmtraphong
                 End If
                 f.Dispose()
             End If
-            dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(2).Value - soluong
+            dgv_ban_hang.CurrentRow.Cells(2).Value = Math.Max(0.0, CDbl(dgv_ban_hang.CurrentRow.Cells(2).Value) - soluong)
             ' A row loaded with zero and reduced to zero is removed. A row that had a loaded
             ' quantity is hidden instead, so column 6 keeps it.
             If dgv_ban_hang.CurrentRow.Cells(2).Value = 0 And dgv_ban_hang.CurrentRow.Cells(6).Value = 0 Then
