@@ -152,7 +152,7 @@ Partial Public Class frmnhanbancafe
         If Not ghichuchange And txtlydo.Focused Then
             ghichuchange = True
             If txtlydo.Text.Length > 0 Then
-                txtlydo.Text = txtlydo.Text.Substring(txtlydo.Text.Length - 1, 1)
+                txtlydo.Text = txtlydo.Text.Substring(Math.Max(txtlydo.SelectionStart - 1, 0), 1)
                 txtlydo.SelectionLength = 0
                 txtlydo.SelectionStart = txtlydo.Text.Length
 

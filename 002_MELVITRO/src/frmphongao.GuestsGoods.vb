@@ -87,13 +87,13 @@ Partial Public Class frmphongao
     End Sub
 
     Private Sub txtghichu_TextChanged(sender As Object, e As EventArgs) Handles txtghichu.TextChanged
-        ' On the first keyboard edit, the loaded note is replaced by only its last character. The
+        ' On the first keyboard edit, the loaded note is replaced by the typed character. The
         ' flag is set before Text is assigned, so the re-entrant TextChanged does nothing. Loads
         ' done in code do not trigger this because the box is not focused.
         If Not ghichuchange And txtghichu.Focused Then
             ghichuchange = True
             If txtghichu.Text.Length > 0 Then
-                txtghichu.Text = txtghichu.Text.Substring(txtghichu.Text.Length - 1, 1)
+                txtghichu.Text = txtghichu.Text.Substring(Math.Max(txtghichu.SelectionStart - 1, 0), 1)
                 txtghichu.SelectionLength = 0
                 txtghichu.SelectionStart = txtghichu.Text.Length
 

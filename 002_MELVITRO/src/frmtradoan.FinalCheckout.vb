@@ -419,7 +419,7 @@ Partial Public Class frmtradoan
         If Not ghichuchange And txtghichu.Focused Then
             ghichuchange = True
             If txtghichu.Text.Length > 0 Then
-                txtghichu.Text = txtghichu.Text.Substring(txtghichu.Text.Length - 1, 1)
+                txtghichu.Text = txtghichu.Text.Substring(Math.Max(txtghichu.SelectionStart - 1, 0), 1)
                 txtghichu.SelectionLength = 0
                 txtghichu.SelectionStart = txtghichu.Text.Length
             Else

@@ -140,6 +140,8 @@ ketthuc:
                 dgvkhach.Rows(index).Cells(1).Selected = True
                 dgvkhach.CurrentCell = dgvkhach.Rows(index).Cells(1)
             End If
+        Else
+            fk.Dispose()
         End If
         ' This runs even when no guest was picked. By default all of the main guest's points are
         ' used.
@@ -161,7 +163,7 @@ ketthuc:
                 If txtghichu.Text.Length > 0 Then
                     ' With note editing off, the first typed key replaces the old note with that
                     ' character. Later edits are not trimmed, and the text is appended on save.
-                    txtghichu.Text = txtghichu.Text.Substring(txtghichu.Text.Length - 1, 1)
+                    txtghichu.Text = txtghichu.Text.Substring(Math.Max(txtghichu.SelectionStart - 1, 0), 1)
                     txtghichu.SelectionLength = 0
                     txtghichu.SelectionStart = txtghichu.Text.Length
                 Else
