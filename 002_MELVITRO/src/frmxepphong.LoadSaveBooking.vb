@@ -156,7 +156,7 @@ Partial Public Class frmxepphong
         Me.GroupPanel7.Enabled = False
         Me.GroupPanel8.Enabled = False
         Me.pbdatvaxephong.Visible = True
-        Dim tien As Integer = 1
+        Dim tien As Integer = 0
         ' tong counts the rows of both grids. When both are empty, neither loop runs and nothing
         ' is divided by it.
         Dim tong As Integer = dgvloaiphong.Rows.Count + dgvphong.Rows.Count
