@@ -198,7 +198,7 @@ Partial Public Class frmxepphong
                         dgvphong.Rows(e.RowIndex).Cells(6).Value = dgvloaiphong.Rows(tamp).Cells(5).Value
                     End If
                 End If
-            Else
+            ElseIf dgvphong.Rows(e.RowIndex).Cells(9).Value = 0 Then
                 dgvphong.Rows(e.RowIndex).Cells(3).Value = dich("Chọn")
                 dgvphong.Rows(e.RowIndex).Cells(2).Value = False
                 Dim tamp As Integer = 0

@@ -235,6 +235,33 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Room_already_received_stays_ticked_when_its_select_cell_is_clicked()
+        ' A booking two years ahead holding room 8301, its guest already received (kq 1), and one
+        ' more room of the type still to assign.
+        Call New loaiphong(83, 0, "Phong xep", "0,0,0,0,22,6,200000,0,12,250000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Dim ma = thuephong.taoma()
+        db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (8301, 'X1', 83, 1, now(), 0, 0, '" & ma & "', 0, 0, 0, '', '')")
+        Dim bd = Now.Date.AddYears(2), kt = bd.AddDays(2)
+        db.runquery("insert into dat_phong (ma_dat_phong, tendoan, batdau, ketthuc, time) values (8301, 'Doan Y', @datetime1, @datetime2, @datetime1)", bd, kt)
+        db.runquery("insert into datloaiphong (madatphong, maloaiphong, soluong, batdau, ketthuc) values (8301, 83, 1, @datetime1, @datetime2)", bd, kt)
+        db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, kq, timekiemtoan) values ('" & ma & "', 8301, @datetime1, @datetime2, 8301, 1, @datetime1)", bd, kt)
+        ' Not disposed, as above.
+        Dim f As New frmxepphong
+        f.data = True
+        f.dtp1.Value = bd
+        f.dtp2.Value = kt
+        f.Show()
+        Dim phong = f.dgvphong.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(1).Value) = 8301)
+        Dim loai = f.dgvloaiphong.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(0).Value) = 83)
+        f.dgvphong.Focus()
+        Assert.True(f.dgvphong.Focused)
+        f.GetType().GetMethod("dgvphong_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvphong, New DataGridViewCellEventArgs(2, phong.Index)})
+        Assert.True(CBool(phong.Cells(2).Value))
+        Assert.Equal(1, CInt(loai.Cells(1).Value))
+        f.Hide()
+    End Sub
+
+    <Fact>
     Public Sub Price_table_follows_a_room_type_picked_with_the_list_closed()
         Call New loaiphong(8301, 0, "Don", "0,0,0,0,22,6,200000,0,12,250000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
         Call New loaiphong(8302, 0, "Doi", "0,0,0,0,22,6,300000,0,12,350000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
