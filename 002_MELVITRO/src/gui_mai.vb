@@ -33,8 +33,9 @@ Module gui_mai
 
             Dim tieudebaocao As String() = {"Báo cáo doanh thu", "Từ " & datetime1.ToString("HH:mm dd/MM/yy") & " => " & datetime2.ToString("HH:mm dd/MM/yy"), setting.tennhanghi, setting.diachinn, setting.sdt}
             ' Columns are referred to by position, so changing the SELECT order shifts them.
-            ' Counted from 0, positions 7 to 16 are Tiền phòng through Nợ.
-            baocaodoanhthu = exportxls.export("baocaodoanhthu.xls", dttongdoanhthu, tieudebaocao, {7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 18}, True, False, datetime2.ToString("_yyyy_MM_dd_"))
+            ' The first entry ends the "TỔNG CỘNG" label; the others count from 1, so 8 to 18 are
+            ' Tiền phòng through Nợ hiện tại.
+            baocaodoanhthu = exportxls.export("baocaodoanhthu.xls", dttongdoanhthu, tieudebaocao, {7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18}, True, False, datetime2.ToString("_yyyy_MM_dd_"))
         Catch ex As Exception
             Cac_ham_dung_chung.thongbaoloi("loi bao cao doanh thu gui mail")
         End Try
@@ -62,7 +63,7 @@ Module gui_mai
         If setting.kiemtoandem Then
             Try
                 ' Both ends of the window are inclusive here, unlike the revenue query.
-                dttongdoanhthu = db.filltb("select phong.ten_phong as [Tên phòng], mathuephong as [Mã thuê phòng], khach.hoten as [Tên khách], date1 as [Từ] , date2 as [Đến], thanhtien as [Tiền phòng], sum( lo_hang.so_tien ) as [Tiền DV] from ( ( ( (  select * from chitietthuephong where date1 >= @datetime1 and date1 <= @datetime2 ) as A inner join phong on phong.ma_phong = A.maphong  ) left join lo_hang on ( lo_hang.ten_lo_hang = A.mathuephong and lo_hang.date >= A.date1 and lo_hang.date <= A.date1 )) left join thue_phong on A.mathuephong = thue_phong.hd_thue ) left join khach on thue_phong.makhach = khach.makhach  group by phong.ten_phong , mathuephong , date1, date2 ,  thanhtien, khach.hoten", datetime1, datetime2)
+                dttongdoanhthu = db.filltb("select phong.ten_phong as [Tên phòng], mathuephong as [Mã thuê phòng], khach.hoten as [Tên khách], date1 as [Từ] , date2 as [Đến], thanhtien as [Tiền phòng], sum( lo_hang.so_tien ) as [Tiền DV] from ( ( ( (  select * from chitietthuephong where date1 >= @datetime1 and date1 <= @datetime2 ) as A inner join phong on phong.ma_phong = A.maphong  ) left join lo_hang on ( lo_hang.ten_lo_hang = A.mathuephong and lo_hang.date >= A.date1 and lo_hang.date <= A.date2 )) left join thue_phong on A.mathuephong = thue_phong.hd_thue ) left join khach on thue_phong.makhach = khach.makhach  group by phong.ten_phong , mathuephong , date1, date2 ,  thanhtien, khach.hoten", datetime1, datetime2)
                 Dim tieudebaocao As String() = {"Báo cáo kiểm toán", "Từ " & datetime1.ToString("HH:mm dd/MM/yy") & " => " & datetime2.ToString("HH:mm dd/MM/yy"), setting.tennhanghi, setting.diachinn, setting.sdt}
                 baocaokiemtoan = exportxls.export("baocaokiemtoan.xls", dttongdoanhthu, tieudebaocao, {5, 6, 7}, True, False)
             Catch ex As Exception

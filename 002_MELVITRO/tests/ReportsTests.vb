@@ -80,6 +80,39 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Mailed_revenue_report_totals_the_debt_and_the_current_debt()
+        Dim tep As String = gui_mai.baocaodoanhthu(NGAY, NGAY.AddDays(1))
+        Using fs As New FileStream(tep.Replace("\"c, "/"c), FileMode.Open, FileAccess.Read)
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            ' The TỔNG CỘNG row comes last; after the numbering column, Nợ and Nợ hiện tại sit in
+            ' columns R and S.
+            Dim tong = sh.GetRow(sh.LastRowNum)
+            Assert.Equal({100000.0, 100000.0}, {tong.GetCell(17).NumericCellValue, tong.GetCell(18).NumericCellValue})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Night_audit_report_counts_the_services_sold_during_each_audited_night()
+        Dim cu As Boolean = setting.kiemtoandem
+        setting.kiemtoandem = True
+        Try
+            Dim dem As Date = NGAY.AddDays(15)
+            chitietthuephong.Insert(dem.AddHours(14), dem.AddDays(1).AddHours(12), 0, 1, 500000, "BCKT", 0, P1, "")
+            Call New lohang(0, "BCKT", 0, 60000, "Dịch vụ", dem.AddHours(20), "admin", 0, 0, 2, P1).Insert()
+            Dim tep As String = gui_mai.baocaokiemtoan(dem, dem.AddDays(1))
+            Using fs As New FileStream(tep.Replace("\"c, "/"c), FileMode.Open, FileAccess.Read)
+                Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+                ' Row 9 holds the night; after the numbering column, Tiền phòng and Tiền DV sit in
+                ' columns G and H.
+                Dim dong = sh.GetRow(8)
+                Assert.Equal({500000.0, 60000.0}, {dong.GetCell(6).NumericCellValue, dong.GetCell(7).NumericCellValue})
+            End Using
+        Finally
+            setting.kiemtoandem = cu
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Revenue_report_prints_nothing_on_an_empty_period_and_takes_a_deleted_invoice_out_of_its_total()
         TraPhong("BC5", P2, NGAY.AddDays(25).AddHours(8), NGAY.AddDays(25).AddHours(10), "BCHD5", 250000, 250000, 0)
         TraPhong("BC6", P2, NGAY.AddDays(25).AddHours(11), NGAY.AddDays(25).AddHours(12), "BCHD6", 150000, 150000, 0)
