@@ -432,9 +432,9 @@ Public Class hotellink
                         datphong.ketthuc = Date.ParseExact(data1("data")("Bookings")(i)("CheckOut"), "yyyy-MM-dd", Nothing).Date + New TimeSpan(12, 0, 0)
                         datphong.nguon = data1("data")("Bookings")(i)("BookingSource")("Name")
                         ' VB strings have no escape sequences, so "\n" is stored as a backslash
-                        ' and an n, not a line break. BookingExtras(0) is read directly, so this
-                        ' line needs at least one BookingExtras entry.
-                        datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
+                        ' and an n, not a line break. The first BookingExtras amount is shown
+                        ' when there is one, and left blank otherwise.
+                        datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & If(data1("data")("Bookings")(i)("BookingExtras").Count > 0, data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString(), "") & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
                         ' A local booking number is generated before Insert. The room lines and
                         ' nightly rates below are keyed on it.
                         datphong.madatphong = MELVITRO.datphong.taoma()
@@ -494,7 +494,7 @@ Public Class hotellink
                             datphong.nguon = data1("data")("Bookings")(i)("BookingSource")("Name")
                             datphong.ghichu = data1("data")("Bookings")(i)("BookingStatus")
 
-                            datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
+                            datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & If(data1("data")("Bookings")(i)("BookingExtras").Count > 0, data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString(), "") & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
                             datphong.madatphong = MELVITRO.datphong.taoma()
                             datphong.Insert()
                             For j = 0 To data1("data")("Bookings")(i)("Rooms").Count - 1
@@ -542,7 +542,7 @@ Public Class hotellink
                             datphong.nguon = data1("data")("Bookings")(i)("BookingSource")("Name")
                             datphong.ghichu = data1("data")("Bookings")(i)("BookingStatus")
 
-                            datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
+                            datphong.ghichu = "bookingstatus :" & data1("data")("Bookings")(i)("BookingStatus").ToString() & "\n BookingExtras :" & If(data1("data")("Bookings")(i)("BookingExtras").Count > 0, data1("data")("Bookings")(i)("BookingExtras")(0)("Amount").ToString(), "") & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n TaxFee :" & data1("data")("Bookings")(i)("TaxFee").ToString() & "\n TaxFeeOnArrival :" & data1("data")("Bookings")(i)("TaxFeeOnArrival").ToString() & "\n Discount :" & data1("data")("Bookings")(i)("Discount").ToString() & "\n Amount :" & data1("data")("Bookings")(i)("Amount").ToString() & "\n AdditionalComments :" & data1("data")("Bookings")(i)("AdditionalComments").ToString() & "\n PayAtHotel :" & data1("data")("Bookings")(i)("PayAtHotel").ToString() & "\n "
 
                             ' The booking keeps its existing number, so the room lines and rates
                             ' rebuilt below reattach to it.
@@ -551,6 +551,7 @@ Public Class hotellink
                             ' Old room lines and nightly rates are deleted first, so the modified
                             ' booking is rebuilt from the channel data rather than merged with the
                             ' old one.
+                            Dim dtcu As DataTable = db.filltb("select * from datloaiphong where madatphong = @str", CStr(ma))
                             datloaiphong.Delete(ma)
                             ota_banggia.Delete(ma)
 
@@ -575,6 +576,11 @@ Public Class hotellink
                                     Next
                                 End If
                                 capnhatsophongtrong(maloaiphongota, maloaiphong, thuephong.batdau, thuephong.ketthuc, rateplan)
+                            Next
+                            For k = 0 To dtcu.Rows.Count - 1
+                                Dim maloaiphongcu As Object = dtcu.Rows(k)("maloaiphong")
+                                Dim maloaiphongotacu As String = ota_loaiphong.return_maloaiphongota(maloaiphongcu)
+                                capnhatsophongtrong(maloaiphongotacu, maloaiphongcu, CType(dtcu.Rows(k)("batdau"), Date), CType(dtcu.Rows(k)("ketthuc"), Date), ota_rateplan.return_rateplan(maloaiphongotacu))
                             Next
                         End If
                     Case "Cancelled"

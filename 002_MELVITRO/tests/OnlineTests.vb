@@ -159,6 +159,42 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub An_OTA_booking_without_extras_is_saved_and_moving_it_frees_its_old_nights_on_the_channel()
+        MELVITRO.db.runquery("insert into loai_phong values (32, 'Phòng OTA 2', '0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@', 0, 0)")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai) values (3201, 'P3201', 32, 0), (3202, 'P3202', 32, 0)")
+        MELVITRO.db.runquery("insert into ota_loaiphong (maloaiphong, maloaiphongota) values ('32', 'R32')")
+        MELVITRO.db.runquery("insert into ota_rateplan (maloaiphongota, rateplanid) values ('R32', 'RP32')")
+        MELVITRO.setting.ota_user = "hotel"
+        MELVITRO.setting.ota_pass = "secret"
+        MELVITRO.setting.ota_hotelid = "H32"
+        MELVITRO.setting.ota_hotelauthkey = "K32"
+        MELVITRO.setting.ota_hansudung = Nothing
+        Dim d = MELVITRO.frmMAIN.ngaygio.Date
+        Dim sach = Path.Combine(thumuc, "ota", "bookings", "OTA-78.json")
+        ' One room of the two for the nights of D1 and D2, with no extras; then moved to D5.
+        Dim dat = Function(loai As String, vao As Integer, ra As Integer) ("{""NotificationType"": """ & loai & """, ""BookingId"": ""OTA-78"", ""BookingDate"": ""D0 09:00:00"", ""CheckIn"": ""DV"", ""CheckOut"": ""DR"",
+            ""BookingStatus"": ""Confirmed"", ""BookingSource"": {""Name"": ""Agoda""}, ""BookingExtras"": [], ""Amount"": 500000, ""TaxFee"": 0,
+            ""TaxFeeOnArrival"": 0, ""Discount"": 0, ""AdditionalComments"": """", ""PayAtHotel"": true,
+            ""Guests"": {""Title"": ""Ms"", ""FirstName"": ""Binh"", ""LastName"": ""Le"", ""Email"": ""binh@mail.test"", ""Phone"": ""0901"", ""Address"": ""2 Le Loi"", ""City"": ""Hue"", ""State"": """", ""PostalCode"": """", ""Country"": ""VN""},
+            ""Rooms"": [{""RoomId"": ""R32"", ""RatePlanId"": ""RP32"", ""Quantity"": 1, ""Amount"": 500000, ""Adults"": 1, ""ExtraAdults"": 0, ""Children"": 0, ""ExtraChildren"": 0,
+                ""RoomRate"": {""RatePerNights"": [{""Date"": ""DV"", ""Rate"": 250000}]}}]}").Replace("D0", d.ToString("yyyy-MM-dd")).Replace("DV", d.AddDays(vao).ToString("yyyy-MM-dd")).Replace("DR", d.AddDays(ra).ToString("yyyy-MM-dd"))
+        Dim phongtrong = Function(ngay As Integer) CInt(MELVITRO.db.filltb("select phongtrong from ota_booking where rateplanid = 'RP32' and ngay = @datetime", d.AddDays(ngay)).Rows(0)(0))
+
+        File.WriteAllText(sach, dat("New", 1, 3))
+        Call New MELVITRO.hotellink().getbooking()
+        Assert.Equal(1, MELVITRO.db.filltb("select ma_dat_phong from dat_phong where mabooking = 'OTA-78'").Rows.Count)
+        Assert.False(File.Exists(sach))
+        Assert.Equal({1, 1}, {phongtrong(1), phongtrong(2)})
+
+        File.WriteAllText(sach, dat("Modified", 5, 6))
+        Call New MELVITRO.hotellink().getbooking()
+        Assert.False(File.Exists(sach))
+        Assert.Equal(1, phongtrong(5))
+        ' The nights it left are free again on the channel.
+        Assert.Equal({2, 2}, {phongtrong(1), phongtrong(2)})
+    End Sub
+
+    <Fact>
     Public Sub A_check_in_notice_reaches_the_zalo_recipient_of_the_user_id()
         Dim cu = MELVITRO.setting.zalo_user_id
         Directory.CreateDirectory(Path.Combine(thumuc, "www", "zalo"))
