@@ -3,6 +3,8 @@ Imports System.Data
 Public Class nguoidung
 
     Public Shared runonline As Object = 1
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
 
     Public taikhoan As String
     Public matkhau As String
@@ -39,12 +41,16 @@ Public Class nguoidung
 
     Public Shared Sub Settonno(ByVal datetime As Date)
         runquery("update nguoi_dung set con_lai = 0 , chot_cong_no = @datetime, online = iif(online=0,0,1)", datetime)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Shared Sub Settonno(ByVal taikhoan As String, ByVal conno As Integer, ByVal datetime As Date)
         runquery("update nguoi_dung set con_lai = " & conno & " , chot_cong_no = @datetime , online = iif(online=0,0,1) where tai_khoan = '" & chuoisql(taikhoan) & "'", datetime)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
 
@@ -79,18 +85,24 @@ Public Class nguoidung
 
     Public Sub Insert()
         runquery("insert into nguoi_dung values ('" & chuoisql(taikhoan) & "','" & chuoisql(matkhau) & "', '" & chuoisql(tennguoidung) & "', @datetime , " & conno & ",'" & chuoisql(phanquyen) & "'," & manhomnguoidung & ", 0 )", chotcongno)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
 
     Public Shared Sub Update(ByVal taikhoan As String, ByVal phanquyen As String)
         runquery("update nguoi_dung set phanquyen = @str1, online = iif(online=0,0,1) where tai_khoan = @str2", {phanquyen, taikhoan})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Sub Update()
         runquery("update nguoi_dung set mat_khau = @str1, ten_nguoi_dung = @str2, con_lai = " & conno & ", phanquyen = @str3, manhomnguoidung = " & manhomnguoidung & ", chot_cong_no = @datetime1, online = iif(online=0,0,1) where tai_khoan = '" & chuoisql(taikhoan) & "'", {matkhau, tennguoidung, phanquyen}, {chotcongno})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
 
@@ -111,10 +123,13 @@ Public Class nguoidung
 
     Public Shared Sub Update_online()
         Dim sql As String = ""
+        SyncLock khoaupload
         Try
             If runonline > 0 Then
                 Dim dtb As DataTable = db.filltb("select * from nguoi_dung where online <> 2 order by chot_cong_no desc")
-                runonline = dtb.Rows.Count
+                SyncLock khoadem
+                    runonline = dtb.Rows.Count
+                End SyncLock
                 If dtb.Rows.Count > 0 Then
                     Dim time As DateTime
                     Dim matkhau, tennguoidung, phanquyen, conno, manhomnguoidung As String
@@ -130,12 +145,16 @@ Public Class nguoidung
                         If dtb.Rows(i)("online") = 1 Then
                             If dbonline.runquery_online(("UPDATE `" & lic.idonline & "_nguoi_dung` SET `mat_khau`= @str1,`Ten_nguoi_dung`= @str2,`chot_cong_no`= @datetime1,`con_lai`=" & conno & ",`phanquyen`= @str3,`manhomnguoidung`= " & manhomnguoidung & " WHERE tai_khoan = @str4 and online = " & lic.idonline), {matkhau, tennguoidung, phanquyen, sql}, {time}) Then
                                 runquery("update nguoi_dung set online = 2 where tai_khoan = @str1", {sql})
-                                runonline -= 1
+                                SyncLock khoadem
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         Else
                             If dbonline.runquery_online("INSERT INTO `" & lic.idonline & "_nguoi_dung`(`Tai_khoan`, `mat_khau`, `Ten_nguoi_dung`, `chot_cong_no`, `con_lai`, `phanquyen`, `manhomnguoidung`, `online`) VALUES (@str1, @str2, @str3, @datetime1 ," & conno & ", @str4," & manhomnguoidung & "," & lic.idonline & ") ", {sql, matkhau, tennguoidung, phanquyen}, {time}) Then
                                 runquery("update nguoi_dung set online = 2 where tai_khoan = @str1", {sql})
-                                runonline -= 1
+                                SyncLock khoadem
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         End If
                     Next
@@ -145,6 +164,7 @@ Public Class nguoidung
         Catch ex As Exception
             ghilog(" Lỗi upload nguoi_dung tai_khoan = '" & sql & "'")
         End Try
+        End SyncLock
     End Sub
 
     Public Shared Sub Upload()
