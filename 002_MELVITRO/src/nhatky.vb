@@ -3,10 +3,14 @@ Imports System.Data
 
 Public Class nhatky
     Public Shared runonline As Object = 1
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
 
     Public Shared Sub Insert(ByVal taikhoan As String, ByVal tacdong As String, ByVal thoigian As Date, ByVal maphong As Integer, ByVal mathuephong As String, ByVal tinhtrang As Integer)
         queryinsertreturnID("insert into nhatky ([tai_khoan], [tac_dong], [mathuephong], [maphong] , [thoi_gian], [tinhtrang], online) values (@str1, @str2,@str3," & maphong & ", @datetime1, " & tinhtrang & ", 0)", {taikhoan, tacdong, mathuephong}, {thoigian})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
 
@@ -23,10 +27,13 @@ Public Class nhatky
     End Function
     Public Shared Sub Update_online()
         Dim id As Integer = 0
+        SyncLock khoaupload
         Try
             If runonline > 0 Then
                 Dim dtb As DataTable = filltb("select * from nhatky where online <> 2 order by id desc")
-                runonline = dtb.Rows.Count
+                SyncLock khoadem
+                    runonline = dtb.Rows.Count
+                End SyncLock
                 If dtb.Rows.Count > 0 Then
                     Dim maphong As Integer
                     Dim taikhoan, tacdong, mathuephong As String
@@ -48,7 +55,9 @@ Public Class nhatky
                             Dim sql As String = "insert into " & lic.idonline & "_nhatky (id ,tai_khoan, tac_dong, mathuephong, maphong , thoi_gian, tinhtrang, online) values (" & id & ", @str1, @str2,@str3," & maphong & ", @datetime1, " & tinhtrang & ", " & lic.idonline & ")"
                             If dbonline.runquery_online(sql, {taikhoan, tacdong, mathuephong}, {thoigian}) Then
                                 runquery("update nhatky set online = 2 where id = " & id)
-                                runonline -= 1
+                                SyncLock khoadem
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         End If
                     Next
@@ -58,6 +67,7 @@ Public Class nhatky
         Catch ex As Exception
             ghilog(" Lỗi upload nhatky id : " & id)
         End Try
+        End SyncLock
     End Sub
 
     Public Shared Sub Upload()
