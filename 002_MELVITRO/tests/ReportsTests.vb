@@ -80,6 +80,24 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Cash_collection_log_keeps_fractional_amounts_in_the_programs_culture()
+        ' frm_gd_noi_bo writes the collection in the culture frmMAIN_Load sets (vi-VN: "0,5"); a
+        ' failed insert ends in a message box, so a hang fails the test instead of blocking it.
+        Dim t As Date = NGAY.AddDays(5).AddHours(9)
+        Assert.True(Task.Run(Sub()
+                                 Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
+                                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+                                 Try
+                                     nhatkythutien.Insert(t, 100000.5, 0, 50000.5, "admin", 50000, "admin")
+                                 Finally
+                                     Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+                                 End Try
+                             End Sub).Wait(15000))
+        Dim r = db.filltb("select so_no_cu, tien_thu, con_no from nhat_ky_thu_tien where date = @datetime", t)
+        Assert.Equal({100000.5, 50000.5, 50000.0}, {CDbl(r.Rows(0)(0)), CDbl(r.Rows(0)(1)), CDbl(r.Rows(0)(2))})
+    End Sub
+
+    <Fact>
     Public Sub Mailed_revenue_report_totals_the_debt_and_the_current_debt()
         Dim tep As String = gui_mai.baocaodoanhthu(NGAY, NGAY.AddDays(1))
         Using fs As New FileStream(tep.Replace("\"c, "/"c), FileMode.Open, FileAccess.Read)
