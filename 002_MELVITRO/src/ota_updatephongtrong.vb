@@ -54,9 +54,9 @@ Public Class ota_updatephongtrong
                         Next
                     End If
                 End If
-                ' One accepted period is enough to drop the whole pending range. When none is
-                ' accepted, the range stays for the next run.
-                If del = True Then Delete(maloaiphong)
+                ' One accepted period is enough to drop the whole pending range, unless a later Merge
+                ' has widened it meanwhile. When none is accepted, the range stays for the next run.
+                If del = True Then db.runquery("delete from ota_updatephongtrong where maloaiphong = @str1 and date1 = @datetime1 and date2 = @datetime2", {maloaiphong.ToString}, {date1, date2})
             Next
         End If
     End Sub
