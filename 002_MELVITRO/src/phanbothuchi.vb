@@ -2,6 +2,8 @@ Option Compare Text
 Imports System.Data
 Public Class phanbothuchi
     Public Shared runonline = 1
+    Private Shared ReadOnly uploadLock As New Object
+    Private Shared ReadOnly countLock As New Object
     ''' <summary>
     ''' Splits tongtien into rows. loaithuchi 0 writes one row per day from tu to den inclusive. 1
     ''' writes one row per month, dated on its last day. Any other value writes a single row on den
@@ -47,7 +49,9 @@ Public Class phanbothuchi
         End While
         ' The last row is always written on den, so the loop writes only the first i - 1 rows.
         db.runquery("insert into phanbothuchi values (" & mathuchi & "," & loaithuchi & ", @datetime, " & tienbinhquan & ",  0 )", den.Date)
-        runonline += 1
+        SyncLock countLock
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Shared Sub Update(mathuchi As Integer, loaithuchi As Integer, tu As DateTime, den As DateTime, tongtien As Integer)
@@ -55,13 +59,17 @@ Public Class phanbothuchi
         ' online = 0.
         Delete(mathuchi)
         Insert(mathuchi, loaithuchi, tu, den, tongtien)
-        runonline += 1
+        SyncLock countLock
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Shared Sub Delete(mathuchi As Integer)
         db.runquery("delete from phanbothuchi where mathuchi = " & mathuchi)
         xoa.Insert(" phanbothuchi ", " where mathuchi = " & mathuchi)
-        runonline += 1
+        SyncLock countLock
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Shared Sub Update_online()
@@ -70,10 +78,13 @@ Public Class phanbothuchi
         Dim mathuchi As Integer = 0
         Dim loaithuchi As String
         Dim thoigian, binhquan As Object
+        SyncLock uploadLock
         Try
             If runonline > 0 Then
                 dt = db.filltb("select * from phanbothuchi where online <> 2 order by thoigian desc")
-                runonline = dt.Rows.Count
+                SyncLock countLock
+                    runonline = dt.Rows.Count
+                End SyncLock
                 If dt.Rows.Count > 0 Then
                     For i = 0 To dt.Rows.Count - 1
                         ' Columns are read by position: mathuchi, loaithuchi, thoigian, binhquan.
@@ -85,14 +96,18 @@ Public Class phanbothuchi
                         If dt.Rows(i)("online") = 1 Then
                             If dbonline.runquery_online("update " & license.lic.idonline & "_phanbothuchi set  loaithuchi = " & loaithuchi & " , binhquan = " & binhquan & " where mathuchi = " & mathuchi & " and thoigian = @datetime ", thoigian) Then
                                 db.runquery("update phanbothuchi set online = 2 where mathuchi = " & mathuchi & " and  thoigian = @datetime ", thoigian)
-                                runonline -= 1
+                                SyncLock countLock
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         Else
                             ' Remote rows are identified by mathuchi and thoigian. The last value
                             ' puts license.lic.idonline in the online column.
                             If dbonline.runquery_online("insert into " & license.lic.idonline & "_phanbothuchi values (" & mathuchi & "," & loaithuchi & ", @datetime, " & binhquan & ", " & license.lic.idonline & " )", thoigian) Then
                                 db.runquery("update phanbothuchi set online = 2 where mathuchi = " & mathuchi & " and  thoigian = @datetime ", thoigian)
-                                runonline -= 1
+                                SyncLock countLock
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         End If
                     Next
@@ -103,6 +118,7 @@ Public Class phanbothuchi
         Catch ex As Exception
             ghilog(" Lỗi upload phong maphong : " & mathuchi & ex.ToString)
         End Try
+        End SyncLock
     End Sub
     Shared Sub Upload()
         ' With kiemtraupload off, runonline keeps its count and rows stay pending until an upload
