@@ -158,7 +158,7 @@ Module setting
         xemtruocin = get_boolean(dtsetting, 16, 2, True)
         nhatkykhach = get_boolean(dtsetting, 16, 4, True)
         inhoadon = get_boolean(dtsetting, 17, 3, True)
-        Integer.TryParse(dtsetting.Rows(17).Item(4).ToString, sobanin)
+        If Not Integer.TryParse(dtsetting.Rows(17).Item(4).ToString, sobanin) Then sobanin = 1
         thoigiantre = dtsetting.Rows(18).Item(2).ToString
 
         If Not DateTime.TryParseExact(dtsetting.Rows(20).Item(2).ToString, "HH:mm dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, ngaydungthu) Then
@@ -172,7 +172,9 @@ Module setting
         dbonlineversion = dtsetting.Rows(24).Item(3).ToString
 
         If IO.File.Exists(Application.StartupPath & "\com.txt") Then
-            congCOM = New System.IO.StreamReader(Application.StartupPath & "\com.txt").ReadLine
+            Using sr As New System.IO.StreamReader(Application.StartupPath & "\com.txt")
+                congCOM = sr.ReadLine
+            End Using
         Else
             congCOM = dtsetting.Rows(25).Item(2).ToString
         End If
@@ -205,7 +207,9 @@ Module setting
 
         tichhopLED = get_boolean(dtsetting, 33, 2, True)
         If IO.File.Exists(Application.StartupPath & "\comled.txt") Then
-            LED.comLED = New System.IO.StreamReader(Application.StartupPath & "\comled.txt").ReadLine
+            Using sr As New System.IO.StreamReader(Application.StartupPath & "\comled.txt")
+                LED.comLED = sr.ReadLine
+            End Using
 
         Else
             LED.comLED = dtsetting.Rows(33).Item(3).ToString
@@ -273,8 +277,9 @@ Module setting
         hightline = strtoint(dtsetting.Rows(52).Item(2).ToString, 30)
 
         If IO.File.Exists(Application.StartupPath & "\idmaster.txt") Then
-            Dim sr As New System.IO.StreamReader(Application.StartupPath & "\idmaster.txt")
-            idmaster = sr.ReadLine
+            Using sr As New System.IO.StreamReader(Application.StartupPath & "\idmaster.txt")
+                idmaster = sr.ReadLine
+            End Using
         End If
 
         datphongsom = strtoint(dtsetting.Rows(53).Item(2).ToString, 12)
@@ -360,8 +365,9 @@ Module setting
         loaikhoatu = strtoint(dtsetting.Rows(79).Item(2).ToString)
 
         If IO.File.Exists(Application.StartupPath & "\makhoaks.txt") Then
-            Dim sr As New System.IO.StreamReader(Application.StartupPath & "\makhoaks.txt")
-            makhoaks = sr.ReadLine
+            Using sr As New System.IO.StreamReader(Application.StartupPath & "\makhoaks.txt")
+                makhoaks = sr.ReadLine
+            End Using
         Else
             makhoaks = dtsetting.Rows(79).Item(3).ToString
         End If
@@ -437,7 +443,9 @@ Module setting
         dtsetting.Dispose()
 
         If IO.File.Exists(Application.StartupPath & "\phankhu.txt") Then
-            phankhu = strtoint(New System.IO.StreamReader(Application.StartupPath & "\phankhu.txt").ReadLine)
+            Using sr As New System.IO.StreamReader(Application.StartupPath & "\phankhu.txt")
+                phankhu = strtoint(sr.ReadLine)
+            End Using
         Else
             phankhu = 0
         End If
@@ -472,7 +480,7 @@ Module setting
         If s.Length > 0 Then
             For i As Integer = 0 To s.Length - 1
                 If i > 0 Then
-                    s(i) = s(i).Substring(4, s(i).Length - 4)
+                    If s(i).Length >= 4 Then s(i) = s(i).Substring(4, s(i).Length - 4)
                     kq &= vbCrLf & s(i).Trim
                 Else
                     kq &= s(i).Trim
