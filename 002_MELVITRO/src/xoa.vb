@@ -1,6 +1,8 @@
 Option Compare Text
 Public Class xoa
     Public Shared runonline = 1
+    Private Shared ReadOnly khoaChay As New Object
+    Private Shared ReadOnly khoaDem As New Object
     ''' <summary>
     ''' str is a WHERE clause that follows the table name, both locally and online. A pair already
     ''' queued is not added twice, but the upload still runs.
@@ -9,7 +11,9 @@ Public Class xoa
         If db.filltb("select * from xoa where bang = '" & bang & "' and str = @str", str).Rows.Count = 0 Then
             db.runquery("insert into xoa values (@str1, @str2)", New String() {bang, str})
         End If
-        runonline += 1
+        SyncLock khoaDem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
 
@@ -18,12 +22,15 @@ Public Class xoa
     End Sub
 
     Public Shared Sub Update_online()
+        SyncLock khoaChay
         Try
             If runonline > 0 Then
                 Dim tb = db.filltb("select * from xoa")
                 ' This resets to the queue size. Each pushed delete takes one off, so failed rows
                 ' keep it above zero for the next run.
-                runonline = tb.Rows.Count
+                SyncLock khoaDem
+                    runonline = tb.Rows.Count
+                End SyncLock
                 If tb.Rows.Count > 0 Then
                     Dim rs = 0
                     For i = 0 To tb.Rows.Count - 1
@@ -34,7 +41,9 @@ Public Class xoa
                             If db.filltb("select * from " & tb.Rows(i)(0).ToString & " " & tb.Rows(i)(1)).Rows.Count <> 0 Then
                                 db.runquery("update " & tb.Rows(i)(0).ToString & " set online = 0 " & tb.Rows(i)(1))
                             End If
-                            runonline -= 1
+                            SyncLock khoaDem
+                                runonline -= 1
+                            End SyncLock
                         End If
                     Next
                 End If
@@ -43,6 +52,7 @@ Public Class xoa
         Catch ex As Exception
             ghilog(" Lỗi upload xoa ")
         End Try
+        End SyncLock
     End Sub
 
     Public Shared Sub Upload()
