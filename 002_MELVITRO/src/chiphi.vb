@@ -18,7 +18,7 @@ Public Class chiphi
     ''' to the real backlog.
     ''' </summary>
     Public Shared runonline = 1
-    Private Shared ReadOnly uploadLock As New Object
+    Private Shared ReadOnly khoaupload As New Object
     ''' <summary>
     ''' Column aliases come from dich, and rows are read back through these same fields. Changing an
     ''' alias here changes every reader together.
@@ -233,7 +233,7 @@ Public Class chiphi
     ''' </summary>
     Public Shared Sub Update_online()
         Dim makho As Integer = 0
-        SyncLock uploadLock
+        SyncLock khoaupload
         Try
             ' When the counter is 0 the table is not read at all. For example, with 3 pending rows
             ' of which 2 succeed, the counter ends at 1, so the next call retries the failed row.

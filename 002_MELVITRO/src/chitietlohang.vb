@@ -10,8 +10,8 @@ Public Class chitietlohang
     ''' it, and Update_online resets it.
     ''' </summary>
     Public Shared runonline = 1
-    Private Shared ReadOnly uploadlock As New Object
-    Private Shared ReadOnly countlock As New Object
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
     Sub New(madichvu As Integer, soluong As Double, dongia As Integer, malohang As Integer, manhaphang As Integer, makhodi As Integer, makhoden As Integer, tendichvu As String, donvi As String, makho As Integer, heso As Integer, giavon As String)
         Me.madichvu = madichvu
         Me.soluong = soluong
@@ -54,7 +54,7 @@ Public Class chitietlohang
         ' other value becomes 1, so the next pass sends an update. Only so_luong, don_gia and
         ' thanh_tien are written, and thanh_tien is not recomputed from the other two here.
         db.runquery("update chi_tiet_lo_hang set so_luong = " & doubletostring(Me.soluong) & ",don_gia = " & Me.dongia & ",thanh_tien = " & Me.thanhtien & ", online = iif(online=0,0,1) where ma_dich_vu = " & Me.madichvu & " and ma_lo_hang = " & Me.malohang)
-        SyncLock countlock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -69,7 +69,7 @@ Public Class chitietlohang
         ' The values list has no column names and follows the same column order. The 0 before
         ' giavon is the online flag, which queues the row for insertion online.
         db.runquery("insert into chi_tiet_lo_hang values (" & Me.madichvu & ", @str1, " & doubletostring(Me.soluong) & " , @str2, " & Me.dongia & ", " & Me.thanhtien & ", " & Me.malohang & ", " & Me.manhaphang & ", " & Me.makhodi & ", " & Me.makhoden & ", " & Me.makho & ", " & Me.heso & ", 0, " & Me.giavon & ")", {Me.tendichvu, Me.donvi})
-        SyncLock countlock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -279,13 +279,13 @@ Public Class chitietlohang
         Dim mahang As Integer = 0
         Dim malohang As Integer = 0
         Dim tb As DataTable
-        SyncLock uploadlock
+        SyncLock khoaupload
         Try
             If runonline > 0 Then
                 ' online 0 means the row is inserted online, 1 means it is updated there, and 2
                 ' means it matches. Only a successful remote call moves a row to 2, so rows that
                 ' fail are retried on a later pass.
-                SyncLock countlock
+                SyncLock khoadem
                 tb = db.filltb("select * from chi_tiet_lo_hang where online <> 2 order by ma_lo_hang desc")
                 ' The counter is reset to the number of pending rows and lowered only after a
                 ' successful insert. A pass that finds nothing pending sets it to 0, and later
@@ -317,7 +317,7 @@ Public Class chitietlohang
                         ElseIf tb.Rows(i)("online") = 0 Then
                             If dbonline.runquery_online("insert into " & license.lic.idonline & "_chi_tiet_lo_hang (`ma_dich_vu`, `ten_dich_vu`, `so_luong`, `don_vi`, `don_gia`, `thanh_tien`, `ma_lo_hang`, `manhaphang`, `makhodi`, `makhoden`, `makho`, `heso`, `online`, `giavon`) values (" & mahang & ", @str1, " & doubletostring(soluong) & " , @str2, " & dongia & ", " & thanhtien & ", " & malohang & ", " & manhaphang & ", " & makhodi & ", " & makhoden & ", " & makho & ", " & heso & ", " & license.lic.idonline & ", " & giavon & " )", {ten_dich_vu, don_vi}) Then
                                 db.runquery("update chi_tiet_lo_hang set online = 2 where ma_dich_vu = " & mahang & " and ma_lo_hang = " & malohang)
-                                SyncLock countlock
+                                SyncLock khoadem
                                     runonline -= 1
                                 End SyncLock
                             End If

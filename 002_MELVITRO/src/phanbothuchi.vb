@@ -2,8 +2,8 @@ Option Compare Text
 Imports System.Data
 Public Class phanbothuchi
     Public Shared runonline = 1
-    Private Shared ReadOnly uploadLock As New Object
-    Private Shared ReadOnly countLock As New Object
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
     ''' <summary>
     ''' Splits tongtien into rows. loaithuchi 0 writes one row per day from tu to den inclusive. 1
     ''' writes one row per month, dated on its last day. Any other value writes a single row on den
@@ -49,7 +49,7 @@ Public Class phanbothuchi
         End While
         ' The last row is always written on den, so the loop writes only the first i - 1 rows.
         db.runquery("insert into phanbothuchi values (" & mathuchi & "," & loaithuchi & ", @datetime, " & tienbinhquan & ",  0 )", den.Date)
-        SyncLock countLock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -59,7 +59,7 @@ Public Class phanbothuchi
         ' online = 0.
         Delete(mathuchi)
         Insert(mathuchi, loaithuchi, tu, den, tongtien)
-        SyncLock countLock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -67,7 +67,7 @@ Public Class phanbothuchi
     Shared Sub Delete(mathuchi As Integer)
         db.runquery("delete from phanbothuchi where mathuchi = " & mathuchi)
         xoa.Insert(" phanbothuchi ", " where mathuchi = " & mathuchi)
-        SyncLock countLock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -78,11 +78,11 @@ Public Class phanbothuchi
         Dim mathuchi As Integer = 0
         Dim loaithuchi As String
         Dim thoigian, binhquan As Object
-        SyncLock uploadLock
+        SyncLock khoaupload
         Try
             If runonline > 0 Then
                 dt = db.filltb("select * from phanbothuchi where online <> 2 order by thoigian desc")
-                SyncLock countLock
+                SyncLock khoadem
                     runonline = dt.Rows.Count
                 End SyncLock
                 If dt.Rows.Count > 0 Then
@@ -96,7 +96,7 @@ Public Class phanbothuchi
                         If dt.Rows(i)("online") = 1 Then
                             If dbonline.runquery_online("update " & license.lic.idonline & "_phanbothuchi set  loaithuchi = " & loaithuchi & " , binhquan = " & binhquan & " where mathuchi = " & mathuchi & " and thoigian = @datetime ", thoigian) Then
                                 db.runquery("update phanbothuchi set online = 2 where mathuchi = " & mathuchi & " and  thoigian = @datetime ", thoigian)
-                                SyncLock countLock
+                                SyncLock khoadem
                                     runonline -= 1
                                 End SyncLock
                             End If
@@ -105,7 +105,7 @@ Public Class phanbothuchi
                             ' puts license.lic.idonline in the online column.
                             If dbonline.runquery_online("insert into " & license.lic.idonline & "_phanbothuchi values (" & mathuchi & "," & loaithuchi & ", @datetime, " & binhquan & ", " & license.lic.idonline & " )", thoigian) Then
                                 db.runquery("update phanbothuchi set online = 2 where mathuchi = " & mathuchi & " and  thoigian = @datetime ", thoigian)
-                                SyncLock countLock
+                                SyncLock khoadem
                                     runonline -= 1
                                 End SyncLock
                             End If

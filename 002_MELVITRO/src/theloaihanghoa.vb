@@ -6,21 +6,21 @@ Public Class theloaihanghoa
     Public Shared _matheloai = "Mã thể loại"
     Public Shared _tentheloai = "Tên thể loại"
     Public Shared runonline = 1
-    Private Shared ReadOnly uploadLock As New Object
-    Private Shared ReadOnly countLock As New Object
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
     Public Shared Function filltb() As DataTable
         Return db.filltb("select matheloaihanghoa as [" & _matheloai & "], tentheloaihanghoa as [" & _tentheloai & "] from theloaihanghoa order by matheloaihanghoa ASC")
     End Function
     Public Shared Sub Insert(tentheloai As String, matheloai As Integer)
         runquery("insert into theloaihanghoa (matheloaihanghoa, tentheloaihanghoa, online) values (" & matheloai & ",@str, 0)", tentheloai)
-        SyncLock countLock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
     End Sub
     Public Shared Sub Update(tentheloai As String, matheloai As Integer)
         runquery("update theloaihanghoa set tentheloaihanghoa = @str, online = iif(online=0,0,1)  where matheloaihanghoa = " & matheloai, tentheloai)
-        SyncLock countLock
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -40,12 +40,12 @@ Public Class theloaihanghoa
 
     Public Shared Sub Update_online()
         Dim ma As Integer = 0
-        SyncLock uploadLock
+        SyncLock khoaupload
         Try
 
             If runonline > 0 Then
                 Dim tb As DataTable = db.filltb("select * from theloaihanghoa where online <> 2 order by matheloaihanghoa desc")
-                SyncLock countLock
+                SyncLock khoadem
                     runonline = tb.Rows.Count
                 End SyncLock
                 If tb.Rows.Count > 0 Then
@@ -55,14 +55,14 @@ Public Class theloaihanghoa
                         If tb.Rows(i).Item("online") = 1 Then
                             If runquery_online("update " & license.lic.idonline & "_theloaihanghoa set tentheloaihanghoa = @str  where matheloaihanghoa = " & ma & " and online = " & license.lic.idonline, ten) Then
                                 runquery("update theloaihanghoa set online = 2 where matheloaihanghoa = " & ma)
-                                SyncLock countLock
+                                SyncLock khoadem
                                     runonline -= 1
                                 End SyncLock
                             End If
                         Else
                             If runquery_online("insert into " & license.lic.idonline & "_theloaihanghoa (matheloaihanghoa, tentheloaihanghoa, online) values (" & ma & ",@str, " & license.lic.idonline & ")", ten) Then
                                 runquery("update theloaihanghoa set online = 2 where matheloaihanghoa = " & ma)
-                                SyncLock countLock
+                                SyncLock khoadem
                                     runonline -= 1
                                 End SyncLock
                             End If

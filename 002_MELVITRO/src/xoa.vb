@@ -1,8 +1,8 @@
 Option Compare Text
 Public Class xoa
     Public Shared runonline = 1
-    Private Shared ReadOnly khoaChay As New Object
-    Private Shared ReadOnly khoaDem As New Object
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
     ''' <summary>
     ''' str is a WHERE clause that follows the table name, both locally and online. A pair already
     ''' queued is not added twice, but the upload still runs.
@@ -11,7 +11,7 @@ Public Class xoa
         If db.filltb("select * from xoa where bang = '" & bang & "' and str = @str", str).Rows.Count = 0 Then
             db.runquery("insert into xoa values (@str1, @str2)", New String() {bang, str})
         End If
-        SyncLock khoaDem
+        SyncLock khoadem
             runonline += 1
         End SyncLock
         Upload()
@@ -22,13 +22,13 @@ Public Class xoa
     End Sub
 
     Public Shared Sub Update_online()
-        SyncLock khoaChay
+        SyncLock khoaupload
         Try
             If runonline > 0 Then
                 Dim tb = db.filltb("select * from xoa")
                 ' This resets to the queue size. Each pushed delete takes one off, so failed rows
                 ' keep it above zero for the next run.
-                SyncLock khoaDem
+                SyncLock khoadem
                     runonline = tb.Rows.Count
                 End SyncLock
                 If tb.Rows.Count > 0 Then
@@ -41,7 +41,7 @@ Public Class xoa
                             If db.filltb("select * from " & tb.Rows(i)(0).ToString & " " & tb.Rows(i)(1)).Rows.Count <> 0 Then
                                 db.runquery("update " & tb.Rows(i)(0).ToString & " set online = 0 " & tb.Rows(i)(1))
                             End If
-                            SyncLock khoaDem
+                            SyncLock khoadem
                                 runonline -= 1
                             End SyncLock
                         End If
