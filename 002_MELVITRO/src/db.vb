@@ -60,8 +60,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 ' Leaves the Try with run already reset, so the give-up check below and any retry
                 ' can take the gate again.
                 GoTo LoiFuncNay
@@ -111,8 +111,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -155,8 +155,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -199,8 +199,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -251,8 +251,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -296,8 +296,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return tbl
@@ -362,8 +362,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -421,8 +421,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -499,7 +499,7 @@ ThuLanNua:
                             ' with year 1. The placeholder text is replaced, and no parameter is
                             ' added for it.
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                             End If
@@ -515,8 +515,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -591,8 +591,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -662,8 +662,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return ID
@@ -709,7 +709,7 @@ ThuLanNua:
                             ' with its placeholder, which keeps the positional order for Access
                             ' aligned.
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), System.Data.OleDb.OleDbType.DBTimeStamp).Value = datetime(i).ToString()
                             End If
@@ -737,7 +737,7 @@ ThuLanNua:
                     If datetime.Length > 0 Then
                         For i = 0 To datetime.Length - 1
                             If datetime(i).Year < 1900 Then
-                                Cm.CommandText = Cm.CommandText.Replace("@datetime" & (i + 1).ToString(), "NULL")
+                                Cm.CommandText = System.Text.RegularExpressions.Regex.Replace(Cm.CommandText, "@datetime" & (i + 1) & "(?!\d)", "NULL")
                             Else
                                 Cm.Parameters.Add("@datetime" & (i + 1).ToString(), MySql.Data.MySqlClient.MySqlDbType.DateTime).Value = datetime(i)
                             End If
@@ -753,8 +753,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return kq
@@ -825,8 +825,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -891,8 +891,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -949,8 +949,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1004,8 +1004,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Return kq
@@ -1055,8 +1055,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1109,8 +1109,8 @@ ThuLanNua:
                 dem = dem + 1
                 Threading.Thread.Sleep(100)
                 If dem > 5 Then ghilog(ex.ToString)
-                Application.DoEvents()
                 run = True
+                Application.DoEvents()
                 GoTo LoiFuncNay
             End Try
             Exit Sub
@@ -1206,6 +1206,7 @@ LoiFuncNay:
             Dim r As New System.IO.StreamReader(Application.StartupPath & "\link.txt")
             ' An empty link.txt makes ReadLine return Nothing, which leaves the Data Source blank.
             str_file = r.ReadLine
+            r.Dispose()
         End If
         Return str_file
     End Function

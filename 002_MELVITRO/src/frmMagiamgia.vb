@@ -55,7 +55,7 @@ Public Class frmMaGiamGia
 
 
     Private Sub dgvkhuvuc_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvkhuvuc.CellContentClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             If MsgBox(dich("Bạn muốn xóa mã giảm giá này phải không ?"), MsgBoxStyle.YesNo + MsgBoxStyle.Question, dich("Xóa mã giảm giá")) = MsgBoxResult.Yes Then
                 ' The code sits in Cells(1) because the delete column is index 0.
                 magiamgia.Delete(dgvkhuvuc.CurrentRow.Cells(1).Value.ToString)
@@ -68,7 +68,7 @@ Public Class frmMaGiamGia
     Private Sub dgvkhuvuc_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvkhuvuc.CellClick
         ' Column 0 is the delete image column, so clicks there do not load the row; data cells run
         ' from 1 (magg) to 7 (ketthuc) in select order.
-        If e.ColumnIndex > 0 Then
+        If e.ColumnIndex > 0 AndAlso dgvkhuvuc.CurrentRow IsNot Nothing Then
             txtmagiamgia.Text = dgvkhuvuc.CurrentRow.Cells(1).Value
             txtpttienphong.Value = dgvkhuvuc.CurrentRow.Cells(2).Value
             txttienphong.Value = dgvkhuvuc.CurrentRow.Cells(3).Value

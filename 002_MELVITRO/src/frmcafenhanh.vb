@@ -131,18 +131,19 @@ Public Class frmcafenhanh
 
                         ' Column 6 starts at 0 because nothing of this row is saved yet. The whole
                         ' quantity therefore counts as a change.
-                        dgv_ban_hang.Rows.Add(ma_dich_vu, dg.txttenmathang.Text, dg.txtsoluong.Value, donvi, tonkho, tonkho * dg.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", quicach, sanpham, thanhtien, frmMAIN.ngaygio, chungloai)
+                        dgv_ban_hang.Rows.Add(ma_dich_vu, dg.txttenmathang.Text, 0, donvi, tonkho, tonkho * dg.txtsoluong.Value, 0, cbloaikho.SelectedValue, "", quicach, sanpham, thanhtien, frmMAIN.ngaygio, chungloai)
 
 
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2)
+                        dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Value = dg.txtsoluong.Value
                     Else
                         dgv_ban_hang.Rows(index).Visible = True
                         dgv_ban_hang.Rows(index).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(index).Cells(2)
-                        dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + dg.txtsoluong.Value
                         dgv_ban_hang.Rows(index).Cells(9).Value = quicach
                         dgv_ban_hang.Rows(index).Cells(10).Value = sanpham
+                        dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + dg.txtsoluong.Value
 
                     End If
                 End If
@@ -159,9 +160,9 @@ Public Class frmcafenhanh
                     dgv_ban_hang.Rows(index).Visible = True
                     dgv_ban_hang.Rows(index).Selected = True
                     dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(index).Cells(2)
-                    dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + 1
                     dgv_ban_hang.Rows(index).Cells(9).Value = quicach
                     dgv_ban_hang.Rows(index).Cells(10).Value = sanpham
+                    dgv_ban_hang.Rows(index).Cells(2).Value = dgv_ban_hang.Rows(index).Cells(2).Value + 1
 
                 End If
             End If
@@ -187,7 +188,7 @@ Public Class frmcafenhanh
     End Function
 
     Private Sub dgv_ban_hang_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_ban_hang.CellContentClick
-        If (e.ColumnIndex = 8 And e.RowIndex >= 0) Then
+        If (e.ColumnIndex = 8 And e.RowIndex >= 0) AndAlso dgv_ban_hang.Rows(e.RowIndex).Cells(2).Value > 0 Then
             ' This removes one unit. A row is deleted only when it was never saved (column 6 is 0)
             ' and its quantity reaches 0. Saved rows stay so the reduction can be stored.
             dgv_ban_hang.CurrentRow.Cells(2).Value = dgv_ban_hang.CurrentRow.Cells(2).Value - 1
@@ -296,7 +297,7 @@ Public Class frmcafenhanh
                 thuephog.Update()
             Else
                 Dim mathuephong = thuephong.taoma
-                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, 0, "", lp1.theloai, 1, "", txtnguoilon.Value, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
+                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, txtnguoilon.Value, "", lp1.theloai, 1, "", 0, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
                 thuephog.nhanphong = frmMAIN.ngaygio
                 If thuephog.Insert Then
                     p.trangthai = 1
@@ -550,8 +551,9 @@ Public Class frmcafenhanh
             Else
                 ' A direct checkout leaves the table's status unchanged, so the table stays free.
                 Dim mathuephong = thuephong.taoma
-                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, 0, "", lp1.theloai, 0, "", txtnguoilon.Value, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
+                thuephog = New thuephong(mathuephong, "", txtlydo.Text, 0, txtgiamtru.Value, p.maphong, 0, 0, 0, 0, 0, 0, frmMAIN.ngaygio, frmMAIN.ngaygio, 0, txtnguoilon.Value, "", lp1.theloai, 0, "", 0, 0, 0, 0, frmMAIN.ngaygio, 0, makhach, "")
                 thuephog.nhanphong = frmMAIN.ngaygio
+                thuephog.kq = 2
                 If thuephog.Insert Then
                     hoadon = New hoadontraphong(hoadontraphong.sinhmahoadon, thuephog.mathuephong, "Thanh toán " & p.tenphong, asset.taikhoan.taikhoan, "VNĐ", "", txtthanhtoan.Value, 0, dichvu, 0, txtthanhtoan.Value, 0, 0, 0, txtthanhtoan.Value, thuephog.makhach, 0, frmMAIN.ngaygio, False, 1)
                     hoadon.Insert()

@@ -4,6 +4,7 @@ Imports DevComponents.Editors
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.Math
+Imports System.Linq
 Public Class frmnhatky
     Private Sub frmnhatky_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This moves selection off SuperTabItem1 (index 0) before it is hidden, which raises
@@ -54,6 +55,10 @@ Public Class frmnhatky
         End If
     End Sub
     Private Sub showfrmintab(frm As Form, tab As SuperTabControlPanel)
+        For Each old As Form In tab.Controls.OfType(Of Form)().ToList()
+            old.Close()
+            old.Dispose()
+        Next
         With frm
             .FormBorderStyle = FormBorderStyle.None
             .WindowState = FormWindowState.Maximized
@@ -189,6 +194,7 @@ Public Class frmnhatky
     End Sub
 
     Private Sub frmnhatky_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() Then
             If License.quanlychinh = 0 Then
                 Process.Start("https://help.example/hdhotel/index.htm#t=Nh%E1%BA%ADt_k%C3%BD_s%E1%BB%AD_d%E1%BB%A5ng_ph%E1%BA%A7n_m%E1%BB%81m.htm")

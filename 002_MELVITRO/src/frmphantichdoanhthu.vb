@@ -294,10 +294,10 @@ Public Class frmphantichdoanhthu
                 Loop
             Case 11
                 dtp1.Value = frmMAIN.ngaygio.Date - New TimeSpan(7, 0, 0, 0)
-                dtp2.Value = dtp1.Value
                 Do Until dtp1.Value.DayOfWeek = DayOfWeek.Monday
                     dtp1.Value -= New TimeSpan(1, 0, 0, 0)
                 Loop
+                dtp2.Value = dtp1.Value
                 Do Until dtp2.Value.DayOfWeek = DayOfWeek.Saturday
                     dtp2.Value += New TimeSpan(1, 0, 0, 0)
                 Loop
@@ -632,7 +632,9 @@ Public Class frmphantichdoanhthu
 
             'Đổ màu nền cho cột tiêu đề
             Dim rowHeaderRect As New Rectangle(2, 2, rowHeaderWidth, rowTemplateHeight)
-            g.FillRectangle(New SolidBrush(dgv.DefaultCellStyle.BackColor), rowHeaderRect)
+            Using headerBrush As New SolidBrush(dgv.DefaultCellStyle.BackColor)
+                g.FillRectangle(headerBrush, rowHeaderRect)
+            End Using
 
             'Vẽ đường biên của ô rỗng nhóm 
             Dim columnX As Integer = rowHeaderWidth
@@ -651,6 +653,8 @@ Public Class frmphantichdoanhthu
             For i As Integer = 0 To rowsCount
                 e.Graphics.DrawImage(rowTemplateBitmap, 0, rowsTotalHeight + i * rowTemplateHeight)
             Next
+            g.Dispose()
+            rowTemplateBitmap.Dispose()
 
         End If
     End Sub

@@ -58,7 +58,7 @@ Public Class frmquydoingoaite
                 hinhthucthanhtoan.Delete(dgvloaiphong.Rows(e.RowIndex).Cells(1).Value.ToString)
             End If
             frmquydoingoaite_Load(sender, e)
-        Else
+        ElseIf e.RowIndex >= 0 Then
             cbmangoaite.Text = dgvloaiphong.CurrentRow.Cells(1).Value.ToString
             txttygia.Value = dgvloaiphong.CurrentRow.Cells(2).Value
             cbloaitien.SelectedIndex = dgvloaiphong.CurrentRow.Cells(4).Value
@@ -78,6 +78,7 @@ Public Class frmquydoingoaite
     End Sub
 
     Private Sub frmquydoingoaite_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+        e.Cancel = True
         If IsConnectedToInternet() = True Then
             ' Any value other than 1 opens the same guide as 2.
             If license.quanlychinh = 1 Then

@@ -165,24 +165,25 @@ Partial Public Class frmtrabancafe
                     rowindex = dgv_find_str(dgvkho.CurrentRow.Cells(0).Value.ToString, f.txttenmathang.Text,
                                             f.txtgia.Value, cbloaikho.SelectedValue)
                     If rowindex = -1 Then
-                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, f.txttenmathang.Text, f.txtsoluong.Value,
+                        dgv_ban_hang.Rows.Add(dgvkho.CurrentRow.Cells(0).Value, f.txttenmathang.Text, 0,
                                               dgvkho.CurrentRow.Cells(3).Value, f.txtgia.Value,
                                               f.txtgia.Value * f.txtsoluong.Value, 0, cbloaikho.SelectedValue,
                                               "", dgvkho.CurrentRow.Cells(2).Value, dgvkho.CurrentRow.Cells(8).Value,
                                               dgvkho.CurrentRow.Cells(9).Value, dgvkho.CurrentRow.Cells(10).Value)
                         dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(3)
+                        dgv_ban_hang.Rows(dgv_ban_hang.Rows.Count - 1).Cells(2).Value = f.txtsoluong.Value
                     Else
                         ' A matching row that was hidden is shown again and its quantity raised
                         ' rather than added as a duplicate.
                         dgv_ban_hang.Rows(rowindex).Visible = True
                         dgv_ban_hang.Rows(rowindex).Selected = True
                         dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(rowindex).Cells(3)
-                        dgv_ban_hang.Rows(rowindex).Cells(2).Value += f.txtsoluong.Value
                         ' The stock columns are refreshed from the current stock row on every
                         ' merge.
                         dgv_ban_hang.Rows(rowindex).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                         dgv_ban_hang.Rows(rowindex).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                        dgv_ban_hang.Rows(rowindex).Cells(2).Value += f.txtsoluong.Value
                     End If
                 End If
                 f.Dispose()
@@ -202,9 +203,9 @@ Partial Public Class frmtrabancafe
                     dgv_ban_hang.Rows(rowindex).Visible = True
                     dgv_ban_hang.Rows(rowindex).Selected = True
                     dgv_ban_hang.CurrentCell = dgv_ban_hang.Rows(rowindex).Cells(3)
-                    dgv_ban_hang.Rows(rowindex).Cells(2).Value += 1
                     dgv_ban_hang.Rows(rowindex).Cells(9).Value = dgvkho.CurrentRow.Cells(2).Value
                     dgv_ban_hang.Rows(rowindex).Cells(10).Value = dgvkho.CurrentRow.Cells(8).Value
+                    dgv_ban_hang.Rows(rowindex).Cells(2).Value += 1
 
 
                 End If
@@ -312,6 +313,8 @@ Partial Public Class frmtrabancafe
             End If
         End If
         Dim tdp_temp As thuephong = thuephog
+        Dim phuthu_cu = thuephog.phuthu
+        Dim giamtru_cu = thuephog.giamtru
 
         ' The screen discount and surcharge are set only on the in-memory rental for printing. No
         ' Update is called here.
@@ -320,6 +323,8 @@ Partial Public Class frmtrabancafe
         nhatky.Insert(asset.taikhoan.taikhoan, "In tạm tính  " & phong.tenphong, frmMAIN.ngaygio, phong.maphong, thuephog.mathuephong, -1)
         taohoadon.InHoaDontamtinh_TraPhong("hoadon1.html", New hoadontraphong(Cac_ham_dung_chung.dich("in tạm tính"), thuephog.mathuephong, "", "", cbbngoaite.Text, "", txtthanhtoan.Value, 0, txtdichvu.Value, txtdattruoc.Value, txttongtien.Value, txtcongno.Value, 0, txtvat.Value, 0, 0, 0, frmMAIN.ngaygio, False, 4) _
                                            , phong, makhach, thuephog, temp, ckxemtruoc.Checked, txtsoban.Value, lp, {cbngonngu.SelectedValue, lp.theloai, lp.maloaiphong}, temp2)
+        thuephog.phuthu = phuthu_cu
+        thuephog.giamtru = giamtru_cu
         ' When this setting is on, the order grid is locked after a provisional print.
         If setting.khoahangcafesauintamtinh Then
             dgv_ban_hang.Enabled = False

@@ -163,8 +163,8 @@ Partial Public Class frmtradoan
             Dim dt As DataTable = db.filltb("select hd_thue , cong_no from thue_phong where cong_no <> 0 and mathuephong2 = '" & Replace(tp.mathuephong, "'", "''") & "'")
             For j As Integer = 0 To dt.Rows.Count - 1
                 ' Each open debt linked to this rent becomes its own payment invoice of kind 2.
-                ' Its converted amount uses integer division by the rate, e.g. 100000 \ 3 = 33333.
-                Dim hdcongno As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(j)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(j)(1), 0, 0, 0, 0, 0, 0, 0, dt.Rows(j)(1) \ cbbngoaite.SelectedValue, 0, 0, ngaygio, False, 2)
+                ' Its converted amount drops any fraction, e.g. 100000 at rate 3 gives 33333.
+                Dim hdcongno As New hoadontraphong(hoadontraphong.sinhmahoadon, dt.Rows(j)(0).ToString, "Thanh toán công nợ", asset.taikhoan.taikhoan, cbbngoaite.Text, tp.mathuephong, dt.Rows(j)(1), 0, 0, 0, 0, 0, 0, 0, Fix(dt.Rows(j)(1) / cbbngoaite.SelectedValue), 0, 0, ngaygio, False, 2)
                 hdcongno.Insert()
                 thanhtoanngoaite -= hdcongno.quydoi
                 thuephong.Update_congno(tp.mathuephong)
@@ -176,16 +176,16 @@ Partial Public Class frmtradoan
                                , dgvphong.Rows(hang).Cells(4).Value + dgvphong.Rows(hang).Cells(5).Value + dgvphong.Rows(hang).Cells(6).Value + dgvphong.Rows(hang).Cells(7).Value - dgvphong.Rows(hang).Cells(8).Value, 0, 0, 0, 0, 0, 0, ngaygio, False, 1)
         ' tính thuế
         If ckbvattongtien.Checked Then
-            ' VAT on the total is 10% of room plus services plus transfer and surcharge, less both
-            ' discounts. For example, 1000000 + 200000 with no extras gives 120000. The separate
+            ' VAT on the total is 8% of room plus services plus transfer and surcharge, less both
+            ' discounts. For example, 1000000 + 200000 with no extras gives 96000. The separate
             ' options below count only services and room.
-            hd.vat = (hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.1
+            hd.vat = (hd.tienphong + hd.tiendichvu + tp.chuyenphong + tp.phuthu - tp.giamtru - giamtru) * 0.08
         Else
             If ckbvatdichvu.Checked Then
-                hd.vat += hd.tiendichvu * 0.1
+                hd.vat += hd.tiendichvu * 0.08
             End If
             If ckbvattienphong.Checked Then
-                hd.vat += hd.tienphong * 0.1
+                hd.vat += hd.tienphong * 0.08
             End If
         End If
         hd.tongtien = hd.tienphong + hd.tiendichvu + hd.vat + tp.phuthu - tp.giamtru - giamtru + tp.chuyenphong
@@ -198,7 +198,7 @@ Partial Public Class frmtradoan
             hd.tienthanhtoan = hd.tongtien - hd.dattruoc
             hd.no = 0
         End If
-        hd.quydoi = hd.tienthanhtoan \ cbbngoaite.SelectedValue
+        hd.quydoi = Fix(hd.tienthanhtoan / cbbngoaite.SelectedValue)
         hd.Insert()
 
 

@@ -80,6 +80,83 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub Cash_collection_log_keeps_fractional_amounts_in_the_programs_culture()
+        ' frm_gd_noi_bo writes the collection in the culture frmMAIN_Load sets (vi-VN: "0,5"); a
+        ' failed insert ends in a message box, so a hang fails the test instead of blocking it.
+        Dim t As Date = NGAY.AddDays(5).AddHours(9)
+        Assert.True(Task.Run(Sub()
+                                 Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
+                                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+                                 Try
+                                     nhatkythutien.Insert(t, 100000.5, 0, 50000.5, "admin", 50000, "admin")
+                                 Finally
+                                     Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+                                 End Try
+                             End Sub).Wait(15000))
+        Dim r = db.filltb("select so_no_cu, tien_thu, con_no from nhat_ky_thu_tien where date = @datetime", t)
+        Assert.Equal({100000.5, 50000.5, 50000.0}, {CDbl(r.Rows(0)(0)), CDbl(r.Rows(0)(1)), CDbl(r.Rows(0)(2))})
+    End Sub
+
+    <Fact>
+    Public Sub Mailed_revenue_report_totals_the_debt_and_the_current_debt()
+        Dim tep As String = gui_mai.baocaodoanhthu(NGAY, NGAY.AddDays(1))
+        Using fs As New FileStream(tep.Replace("\"c, "/"c), FileMode.Open, FileAccess.Read)
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            ' The TỔNG CỘNG row comes last; after the numbering column, Nợ and Nợ hiện tại sit in
+            ' columns R and S.
+            Dim tong = sh.GetRow(sh.LastRowNum)
+            Assert.Equal({100000.0, 100000.0}, {tong.GetCell(17).NumericCellValue, tong.GetCell(18).NumericCellValue})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Night_audit_report_counts_the_services_sold_during_each_audited_night()
+        Dim cu As Boolean = setting.kiemtoandem
+        setting.kiemtoandem = True
+        Try
+            Dim dem As Date = NGAY.AddDays(15)
+            chitietthuephong.Insert(dem.AddHours(14), dem.AddDays(1).AddHours(12), 0, 1, 500000, "BCKT", 0, P1, "")
+            Call New lohang(0, "BCKT", 0, 60000, "Dịch vụ", dem.AddHours(20), "admin", 0, 0, 2, P1).Insert()
+            Dim tep As String = gui_mai.baocaokiemtoan(dem, dem.AddDays(1))
+            Using fs As New FileStream(tep.Replace("\"c, "/"c), FileMode.Open, FileAccess.Read)
+                Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+                ' Row 9 holds the night; after the numbering column, Tiền phòng and Tiền DV sit in
+                ' columns G and H.
+                Dim dong = sh.GetRow(8)
+                Assert.Equal({500000.0, 60000.0}, {dong.GetCell(6).NumericCellValue, dong.GetCell(7).NumericCellValue})
+            End Using
+        Finally
+            setting.kiemtoandem = cu
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Revenue_report_prints_nothing_on_an_empty_period_and_takes_a_deleted_invoice_out_of_its_total()
+        TraPhong("BC5", P2, NGAY.AddDays(25).AddHours(8), NGAY.AddDays(25).AddHours(10), "BCHD5", 250000, 250000, 0)
+        TraPhong("BC6", P2, NGAY.AddDays(25).AddHours(11), NGAY.AddDays(25).AddHours(12), "BCHD6", 150000, 150000, 0)
+        Using f As New frmbaocao_doanhthu, t As New Timer With {.Interval = 300}
+            f.Show()
+            f.dtp1.Value = NGAY.AddDays(40)
+            f.dtp2.Value = NGAY.AddDays(41)
+            Bam(f, "btn_xem_Click")
+            ' No row, so no current row: the print button does nothing.
+            Bam(f, "btnin_Click")
+            f.dtp1.Value = NGAY.AddDays(25)
+            f.dtp2.Value = NGAY.AddDays(26)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal(400000.0, CDbl(f.txt_tong_tien.Value))
+            ' Yes to the delete's confirmation (modal) once it shows.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            Dim dong = f.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Số hóa đơn").Value.ToString = "BCHD5")
+            f.dgv.CurrentCell = dong.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Bam(f, "menuxoahoadonToolStripMenuItem_Click")
+            Assert.Equal("BCHD6", String.Join(",", f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString)))
+            Assert.Equal(150000.0, CDbl(f.txt_tong_tien.Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Debt_report_lists_the_stays_still_owing_with_their_totals()
         Dim f As New frmbaocaocongno
         f.Show()
@@ -228,6 +305,33 @@ Public Class ReportsTests
             Assert.Equal("1", f.dgvquy.Rows(0).HeaderCell.Value)
         Finally
             f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Staff_without_the_all_users_right_settling_twice_leaves_the_others_unsettled()
+        Dim quyen = New String("1"c, 64).ToCharArray
+        quyen(21) = "0"c
+        Call New nguoidung("bcthu", Raltavik.mahoa.md5("1"), "Thu ngân báo cáo", New String(quyen), NGAY, 0, 1).Insert()
+        Call New chiphi(NGAY.AddDays(26), "bcthu", "Thu của thu ngân", 0, 0, 0, 0, 0, 0, False, "", 50000).Insert()
+        Call New chiphi(NGAY.AddDays(26), "admin", "Chi của quản trị", 30000, 0, 0, 0, 0, 0, False, "", 0).Insert()
+        Dim admin = asset.taikhoan
+        Try
+            asset.taikhoan = New nguoidung("bcthu")
+            Using f As New frm_gd_noi_bo, t As New Timer With {.Interval = 300}
+                f.Show()
+                f.ckinhoadon.Checked = False
+                ' Yes to the confirmation and OK to the notice (both modal) once they show.
+                AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+                t.Start()
+                Bam(f, "btnthanhtoan_Click")
+                Bam(f, "btnthanhtoan_Click")
+                Assert.Equal("bcthu", f.cbbnv.SelectedValue.ToString)
+            End Using
+            Assert.Equal(1L, CLng(db.filltb("select tt from chi_phi where noi_dung = 'Thu của thu ngân'").Rows(0)(0)))
+            Assert.Equal(0L, CLng(db.filltb("select tt from chi_phi where noi_dung = 'Chi của quản trị'").Rows(0)(0)))
+        Finally
+            asset.taikhoan = admin
         End Try
     End Sub
 

@@ -130,6 +130,28 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Editing_a_received_line_stores_a_fractional_quantity_in_the_vietnamese_culture()
+        Dim vanhoa = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+        Try
+            Dim lh As New lohang(0, "", 0, 20000, "Nhập hàng", frmMAIN.ngaygio, asset.taikhoan.taikhoan, 0, 0, 1, 0)
+            lh.Insert()
+            Call New chitietlohang(CAPHE, 1, 20000, lh.malohang, lh.malohang, 0, KHO, "Cà phê sữa", "Ly", KHO, 1, "20000").Insert()
+            ' As the stock report's "Sửa nhập hàng" opens it; 2,5 typed over the 1. A failed save's message box is closed.
+            Using f As New frmdoigia With {.manhaphang = lh.malohang, .madichvu = CAPHE}, t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+                t.Start()
+                f.Show()
+                f.txtsoluong.Value = 2.5
+                f.btnok.PerformClick()
+            End Using
+            Assert.Equal(2.5, CDbl(db.filltb("select so_luong from chi_tiet_lo_hang where ma_lo_hang = " & lh.malohang).Rows(0)(0)))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = vanhoa
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Counter_sale_is_saved_with_its_invoice_and_lowers_the_stock()
         NhapHang(CAPHE, 5)
         Dim truoc = TonKho(CAPHE)
@@ -160,6 +182,30 @@ Public Class SalesTests
         Assert.Equal(lh.malohang, luu.malohang)
         Assert.Equal(40000, luu.tienthanhtoan)
         Assert.Equal(truoc - 2, TonKho(CAPHE))
+    End Sub
+
+    <Fact>
+    Public Sub Counter_sale_paid_in_a_foreign_currency_shows_the_change_due()
+        NhapHang(CAPHE, 5)
+        db.runquery("insert ignore into hinhthucthanhtoan (tygia, mangoaite, loaitien) values (25000, 'USD', 1)")
+        Dim f As New frmBanHang
+        f.Show()
+        Try
+            f.cbloaikho.SelectedValue = KHO
+            For i = 0 To f.dgvkho.Rows.Count - 1
+                If CInt(f.dgvkho.Rows(i).Cells(0).Value) = CAPHE Then
+                    Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                    Goi(f, "dgvkho_CellContentClick", f.dgvkho, New DataGridViewCellEventArgs(12, i))
+                End If
+            Next
+            Assert.Equal(40000, f.txt_tong_tien.Value)
+            ' 40000 at 25000 is rounded up to 2 USD, 50000: 10000 is given back.
+            f.cbbngoaite.SelectedIndex = f.cbbngoaite.FindStringExact("USD")
+            Assert.Equal(2, f.txtthanhtoan.Value)
+            Assert.Equal(-10000, f.txt_con_no.Value)
+        Finally
+            f.Close()
+        End Try
     End Sub
 
     <Fact>
@@ -211,6 +257,24 @@ Public Class SalesTests
         Assert.Equal(2, New thuephong(p.mathuephong).kq)
     End Sub
 
+    <Fact>
+    Public Sub Quick_cafe_order_saved_on_a_free_table_shows_its_guest_count_when_the_table_is_reopened()
+        Const BAN5 As Integer = 75
+        NhapHang(CAPHE, 2)
+        Call New phong(BAN5, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN5, Now, "", "").Insert()
+        Dim f As New frmcafenhanh With {.p = New phong(BAN5), .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Dim o = f.MetroTilePanel1.Items.Cast(Of DevComponents.DotNetBar.BaseItem).First(Function(t) t.Name = CAPHE.ToString)
+        Goi(f, "item_click", o, EventArgs.Empty)
+        f.txtnguoilon.Value = 3
+        f.btnluu.PerformClick()
+        Assert.Equal(1, phong.gettrangthai(BAN5))
+        Dim g As New frmcafenhanh With {.p = New phong(BAN5), .lp = New loaiphong(LOAIBAN)}
+        g.Show()
+        Assert.Equal(3, g.txtnguoilon.Value)
+        g.Close()
+    End Sub
+
     ''' <summary>The sheet the export wrote (Application.StartupPath\BC\name), every cell as text.</summary>
     Private Shared Function DocBaoCao(ten As String) As List(Of String)
         Dim duongdan = Path.Combine(Application.StartupPath, "BC", ten)
@@ -260,6 +324,44 @@ Public Class SalesTests
         Assert.Equal(10, f.txtgiamtruphantram.Value)
         Assert.Equal(10000, f.txtgiamtru.Value)
         Assert.Equal(90000, f.txttongtien.Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Cafe_checkout_debt_of_a_typed_payment_leaves_out_the_points_used()
+        Const BAN7 As Integer = 77
+        NhapHang(CAPHE, 2)
+        Call New phong(BAN7, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN7, Now, "", "").Insert()
+        Dim p = MoBan(BAN7)
+        BanLenBill(p.mathuephong, CAPHE, 2)
+        Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.Equal(40000, f.txttongtien.Value)
+        ' Five points of 1,000 each, as Load sets them up when points are on.
+        f.txtsudungdiem.Tag = "1000" : f.txtsudungdiem.MaxValue = 5 : f.txtsudungdiem.Value = 5
+        f.ckbsudungdiem.Checked = True
+        Assert.Equal(35000, f.txtthanhtoan.Value)
+        f.txtthanhtoan.Value = 30000
+        Assert.Equal(5000, f.txtkhachno.Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Cafe_checkout_return_button_stops_an_ordered_line_at_zero()
+        Const BAN6 As Integer = 76
+        NhapHang(CAPHE, 1)
+        Call New phong(BAN6, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN6, Now, "", "").Insert()
+        Dim p = MoBan(BAN6)
+        BanLenBill(p.mathuephong, CAPHE, 1)
+        Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+        f.Show()
+        Assert.True(phanquyen2(Chuc_nang.Cho_phep_giam_so_luong_hang_da_goi))
+        f.dgv_ban_hang.CurrentCell = f.dgv_ban_hang.Rows(0).Cells(1)
+        For k = 1 To 2
+            Goi(f, "dgv_ban_hang_CellContentClick", f.dgv_ban_hang, New DataGridViewCellEventArgs(8, 0))
+        Next
+        Assert.Equal(0.0, CDbl(f.dgv_ban_hang.Rows(0).Cells(2).Value))
+        Assert.Equal(0, f.txtdichvu.Value)
         f.Close()
     End Sub
 

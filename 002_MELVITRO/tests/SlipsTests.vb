@@ -122,6 +122,30 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Log_last_week_presets_and_the_last_working_week_preset_span_one_week()
+        ' A week before Sunday 22/03/2026 is a Sunday, a week before Monday 23/03 a Monday.
+        Dim chunhat As New Date(2026, 3, 22, 10, 30, 0)
+        Dim thuhai As New Date(2026, 3, 23, 10, 30, 0)
+        Dim giu = frmMAIN.ngaygio
+        Try
+            Using ghithe As New frmnhatkyghithe, hethong As New frmnhatkyhethong, phantich As New frmphantichdoanhthu
+                ghithe.Show() : hethong.Show() : phantich.Show()
+                ' 9: last week, Sunday to Sunday; 10: last week, Monday to Monday.
+                Assert.Equal(Tuple.Create(New Date(2026, 3, 15), New Date(2026, 3, 22)), Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, chunhat, 9))
+                Assert.Equal(Tuple.Create(New Date(2026, 3, 16), New Date(2026, 3, 23)), Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, thuhai, 10))
+                ' 11: last working week, Monday to Saturday 00:00.
+                For Each f In {Function(ng As Date, so As Integer) Khoang(ghithe.cbbchonthoigian, ghithe.dtp1, ghithe.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(hethong.cbbchonthoigian, hethong.dtp1, hethong.dtp2, ng, so),
+                               Function(ng As Date, so As Integer) Khoang(phantich.cbbchonthoigian, phantich.dtp1, phantich.dtp2, ng, so)}
+                    Assert.Equal(Tuple.Create(New Date(2026, 3, 9), New Date(2026, 3, 14)), f(chunhat, 11))
+                Next
+            End Using
+        Finally
+            frmMAIN.ngaygio = giu
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Revenue_analysis_for_yesterday_lists_yesterday_only()
         Dim giu = frmMAIN.ngaygio
         Try
@@ -182,6 +206,17 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Currency_list_of_a_fresh_install_takes_a_click_on_its_column_header()
+        Using f As New frmquydoingoaite
+            f.Show()
+            Assert.Equal(0, f.dgvloaiphong.Rows.Count)
+            ' A click on a header's text arrives as a content click of row -1.
+            f.GetType().GetMethod("dgvloaiphong_CellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvloaiphong, New DataGridViewCellEventArgs(1, -1)})
+            Assert.Equal(0, f.dgvloaiphong.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Room_prices_set_by_code_are_not_scaled_like_typed_ones()
         ' A booking in the window, so the form loads it as it opens.
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan, batdau, ketthuc, time) values (8201, 'Doan X', @datetime1, @datetime2, @datetime1)", frmMAIN.ngaygio.AddDays(-1), frmMAIN.ngaygio.AddDays(1))
@@ -200,6 +235,52 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Room_already_received_stays_ticked_when_its_select_cell_is_clicked()
+        ' A booking two years ahead holding room 8301, its guest already received (kq 1), and one
+        ' more room of the type still to assign.
+        Call New loaiphong(83, 0, "Phong xep", "0,0,0,0,22,6,200000,0,12,250000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Dim ma = thuephong.taoma()
+        db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (8301, 'X1', 83, 1, now(), 0, 0, '" & ma & "', 0, 0, 0, '', '')")
+        Dim bd = Now.Date.AddYears(2), kt = bd.AddDays(2)
+        db.runquery("insert into dat_phong (ma_dat_phong, tendoan, batdau, ketthuc, time) values (8301, 'Doan Y', @datetime1, @datetime2, @datetime1)", bd, kt)
+        db.runquery("insert into datloaiphong (madatphong, maloaiphong, soluong, batdau, ketthuc) values (8301, 83, 1, @datetime1, @datetime2)", bd, kt)
+        db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, kq, timekiemtoan) values ('" & ma & "', 8301, @datetime1, @datetime2, 8301, 1, @datetime1)", bd, kt)
+        ' Not disposed, as above.
+        Dim f As New frmxepphong
+        f.data = True
+        f.dtp1.Value = bd
+        f.dtp2.Value = kt
+        f.Show()
+        Dim phong = f.dgvphong.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(1).Value) = 8301)
+        Dim loai = f.dgvloaiphong.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(0).Value) = 83)
+        f.dgvphong.Focus()
+        Assert.True(f.dgvphong.Focused)
+        f.GetType().GetMethod("dgvphong_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvphong, New DataGridViewCellEventArgs(2, phong.Index)})
+        Assert.True(CBool(phong.Cells(2).Value))
+        Assert.Equal(1, CInt(loai.Cells(1).Value))
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Price_table_follows_a_room_type_picked_with_the_list_closed()
+        Call New loaiphong(8301, 0, "Don", "0,0,0,0,22,6,200000,0,12,250000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Call New loaiphong(8302, 0, "Doi", "0,0,0,0,22,6,300000,0,12,350000,0,0,10,0,0,0,0,0,0,12,0@@@@@@@@@@").Insert()
+        Using f As New frmBangGia
+            f.Show()
+            f.cbbmaloaiphong.SelectedValue = 8301
+            f.cbbmaloaiphong.Focus()
+            Assert.True(f.cbbmaloaiphong.Focused)
+            ' As the down arrow or the mouse wheel moves the box on.
+            f.cbbmaloaiphong.SelectedValue = 8302
+            Assert.Equal(300000, f.txtnghidem.Value)
+            Assert.Equal(350000, f.txtnghingay.Value)
+            f.btnluu.PerformClick()
+        End Using
+        ' The night price (field 6) of the type saved is its own, not the first type's.
+        Assert.Equal("300000", New loaiphong(8302).chuoigia.Split(","c)(6))
+    End Sub
+
+    <Fact>
     Public Sub Group_check_in_lets_the_unbooked_rooms_box_be_unticked()
         Dim f As New frmkhachdoan
         f.Show()
@@ -207,6 +288,17 @@ Public Class SlipsTests
         f.cbboquadatphong.Checked = False
         Assert.False(f.cbboquadatphong.Checked)
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Area_list_with_no_areas_takes_a_header_click()
+        Using f As New frmKhuVuc
+            f.Show()
+            Assert.Equal(0, f.dgvkhuvuc.Rows.Count)
+            ' A click on the name column's header raises CellClick with row -1.
+            f.GetType().GetMethod("dgvloaiphong_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvkhuvuc, New DataGridViewCellEventArgs(2, -1)})
+            Assert.Equal("", f.txttenkhuvuc.Text)
+        End Using
     End Sub
 
     <Fact>
@@ -220,5 +312,23 @@ Public Class SlipsTests
         Next
         Assert.Equal(0L, CLng(Gt("select count(*) from docuakhach where tinhtrang <> 0")))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Lost_property_saved_while_another_status_is_searched_keeps_the_status_picked()
+        Dim f As New frmdokhachquen
+        f.Show()
+        f.cbbtinhtrang.SelectedIndex = 1
+        ' The search filter is then moved to the returned items.
+        f.cbtimtinhtrang.SelectedIndex = 2
+        f.txttendo.Text = "Ao mua"
+        f.btnluu.PerformClick()
+        f.Close()
+        Try
+            Assert.Equal(1L, CLng(Gt("select tinhtrang from docuakhach where tendo = 'Ao mua'")))
+        Finally
+            ' The case above counts the items not yet contacted.
+            db.runquery("delete from docuakhach where tendo = 'Ao mua'")
+        End Try
     End Sub
 End Class

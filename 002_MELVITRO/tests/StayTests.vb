@@ -121,6 +121,25 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Group_checkout_row_keeps_its_room_charge_when_its_surcharge_is_edited()
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (31, '211', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Dim madp As Integer = MELVITRO.datphong.taoma()
+        Call New MELVITRO.datphong(madp, 0, Now, "", "Doan Tra", Now, Now.AddDays(2), "", "", "", "", "", 1, 0, 0, 0).Insert()
+        Dim ma = nhanphong(31, khachmoi("Khach Doan", "C120"), khachmoi("Khach Doan Hai", "C121"), 0)
+        MELVITRO.db.runquery("update thue_phong set madatphong = " & madp & ", nhan_phong = date_sub(now(), interval 1 day) where hd_thue = @str", ma)
+        Dim f As New MELVITRO.frmtradoan With {.madatphong = madp}
+        f.Show()
+        Dim r = f.dgvphong.Rows(0)
+        Assert.True(CLng(r.Cells(4).Value) > 0)
+        Dim truoc = CLng(r.Cells(10).Value)
+        ' The surcharge typed into the row's column 7; column 10 is the balance the invoice takes.
+        f.dgvphong.CurrentCell = r.Cells(7)
+        r.Cells(7).Value = 50000
+        Assert.Equal(truoc + 50000, CLng(r.Cells(10).Value))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Customer_directory_adds_and_finds_a_customer_and_refuses_to_delete_one_with_stays()
         Dim f As New MELVITRO.frmkhach
         goi(f, "frmkhach_Load", f, EventArgs.Empty)
@@ -143,6 +162,31 @@ Public Class StayTests
         Assert.True(MELVITRO.khach.kiemtra(ma))
         Assert.Equal(1, f.dgvdskhach.Rows.Count)
         f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Merging_two_customers_saved_without_a_gender_keeps_only_the_first()
+        Dim k1 = khachmoi("Gộp Một", "GOP201"), k2 = khachmoi("Gộp Hai", "GOP202")
+        Dim f As New MELVITRO.frmkhach
+        Dim giu As Integer
+        Using t As New Timer With {.Interval = 300}
+            ' OK to the notices (modal) once they show.
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+            t.Start()
+            goi(f, "frmkhach_Load", f, EventArgs.Empty)
+            f.cbtimkiem.SelectedIndex = 0
+            f.txttimkiem.Text = "GOP20"
+            Assert.Equal(2, f.dgvdskhach.Rows.Count)
+            For Each r As DataGridViewRow In f.dgvdskhach.Rows
+                r.Cells(1).Value = True
+            Next
+            goi(f, "btndienthongtin_Click", f.btndienthongtin, EventArgs.Empty)
+            giu = f.txtmakhach.Value
+            goi(f, "btngopkhach_Click", f.btngopkhach, EventArgs.Empty)
+        End Using
+        f.Dispose()
+        Assert.True(MELVITRO.khach.kiemtra(giu))
+        Assert.False(MELVITRO.khach.kiemtra(If(giu = k1.makhach, k2.makhach, k1.makhach)))
     End Sub
 
     <Fact>
@@ -182,6 +226,16 @@ Public Class StayTests
         f.Dispose()
         Dim ma = New MELVITRO.phong(26).mathuephong
         Assert.Equal("Khach Go Tay", New MELVITRO.khach(New MELVITRO.thuephong(ma).makhach).hoten)
+    End Sub
+
+    <Fact>
+    Public Sub Guest_cell_left_empty_in_the_check_in_grid_ends_its_edit_without_an_error()
+        Dim f As New MELVITRO.frmthuephong
+        Dim r = f.dgvkhach.Rows.Add("", Nothing, "", Nothing, Nothing, True, 0, 0)
+        f.dgvkhach.CurrentCell = f.dgvkhach.Rows(r).Cells(1)
+        goi(f, "dgvkhach_CellEndEdit", f.dgvkhach, New DataGridViewCellEventArgs(1, r))
+        Assert.Null(f.dgvkhach.Rows(r).Cells(1).Value)
+        f.Dispose()
     End Sub
 
     <Fact>
@@ -228,6 +282,25 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Virtual_room_moved_from_one_stay_to_another_shows_only_the_second_stays_guests_and_services()
+        For Each ma In {29, 30}
+            MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (" & ma & ", '" & (ma + 180) & "', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Next
+        nhanphong(29, khachmoi("Khach Phong A", "C116"), khachmoi("Khach Di Cung A", "C117"), 0)
+        nhanphong(30, khachmoi("Khach Phong B", "C118"), khachmoi("Khach Di Cung B", "C119"), 0)
+        Dim f As New MELVITRO.frmphongao
+        f.Show()
+        f.cbbtenphong.SelectedValue = 29
+        Assert.Equal("Nước suối", CStr(f.dgv_ban_hang.Rows(0).Cells(1).Value))
+        f.cbbtenphong.SelectedValue = 30
+        Dim ten = f.dgvkhach.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) New MELVITRO.khach(CInt(r.Cells(1).Value)).hoten).ToList()
+        Assert.Equal(2, ten.Count)
+        Assert.Contains("Khach Phong B", ten)
+        Assert.Contains("Khach Di Cung B", ten)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Booking_grid_shows_the_guest_of_a_booking_and_of_a_stay()
         Dim k = khachmoi("Khach Dat Truoc", "C112")
         Dim madp As Integer = MELVITRO.datphong.taoma()
@@ -240,6 +313,43 @@ Public Class StayTests
         Dim o = Function(ma As Integer) String.Join("|", f.dgv.Rows(CInt(goi(f, "returnrow", ma))).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))
         Assert.Contains("Khach Dat Truoc", o(27))
         Assert.Contains("Khach Dang O", o(28))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Booking_grid_draws_a_booking_from_the_column_its_start_falls_in()
+        ' Room 32, alone in its type, booked from 11:36 with a second room of the type still to
+        ' assign. With 6-hour columns from midnight, 11:36 falls in column 2 (06:00 to 12:00).
+        MELVITRO.db.runquery("insert into loai_phong values (32, 'Phòng ba', '0,17,23,1,21,10,150,1,12,250,0,0,23,0,0,0,17,2,20@2,3,4,5,6,7@100,120,140,160,180,200@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@1,2,3,4,0,0@20,40,60,80,0,0@', 0, 0)")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (32, '212', 32, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Dim ngay = Now.Date.AddDays(30)
+        Dim madp As Integer = MELVITRO.datphong.taoma()
+        Call New MELVITRO.datphong(madp, 0, Now, "", "", ngay, ngay.AddDays(1), "", "", "", "", "", 1, 0, 0, 0).Insert()
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('" & MELVITRO.thuephong.taoma() & "', 32, @datetime1, @datetime2, " & madp & ", @datetime1)", ngay.AddMinutes(696), ngay.AddHours(20))
+        MELVITRO.db.runquery("insert into datloaiphong (madatphong, maloaiphong, soluong, batdau, ketthuc) values (" & madp & ", 32, 1, @datetime1, @datetime2)", ngay.AddMinutes(696), ngay.AddHours(20))
+        Dim f As New MELVITRO.frmdatphong_grid
+        f.Show()
+        f.ckbviewphong.Checked = True
+        f.ckbviewloaiphong.Checked = True
+        f.txttimespace.Value = 6
+        f.dtp1.Value = ngay
+        f.dtp2.Value = ngay.AddDays(1)
+        goi(f, "xem")
+        Dim phong = f.dgv.Rows(CInt(goi(f, "returnrow", 32)))
+        Assert.Equal(CStr(madp), CStr(phong.Cells(2).Tag))
+        ' The type's summary for column 2: one room, one to assign, one assigned.
+        Dim loai = f.dgv.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(0).Tag).StartsWith("LP;32;"))
+        Assert.Equal("1;1;1;0;0", CStr(loai.Cells(2).Tag))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub New_booking_button_with_no_cell_selected_does_nothing()
+        Dim f As New MELVITRO.frmdatphong_grid
+        f.Show()
+        f.dgv.ClearSelection()
+        Assert.True(f.btndatphongmoi.Enabled)
+        f.btndatphongmoi.PerformClick()
         f.Dispose()
     End Sub
 
