@@ -8,7 +8,7 @@ Public Class nhatkythutien
     Private Shared ReadOnly khoadem As New Object
 
     Public Shared Sub Insert(ByVal thoigian As Date, ByVal sonoconton As Double, ByVal tongdoanhthu As Double, ByVal thu As Double, ByVal taikhoannv As String, ByVal conno As Double, ByVal taikhoanthu As String)
-        runquery("insert into nhat_ky_thu_tien values (@datetime," & sonoconton.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & tongdoanhthu.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & thu.ToString(System.Globalization.CultureInfo.InvariantCulture) & " ,'" & chuoisql(taikhoannv) & "'," & conno.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & chuoisql(taikhoanthu) & "', 0) ", thoigian)
+        runquery("insert into nhat_ky_thu_tien values (@datetime," & doubletostring(sonoconton) & " , " & doubletostring(tongdoanhthu) & " , " & doubletostring(thu) & " ,'" & chuoisql(taikhoannv) & "'," & doubletostring(conno) & ",'" & chuoisql(taikhoanthu) & "', 0) ", thoigian)
         SyncLock khoadem
             runonline += 1
         End SyncLock
