@@ -305,12 +305,10 @@ Public Class frm_gd_noi_bo
     End Sub
     Private Sub showfrmintab(frm As Windows.Forms.Form, tab As SuperTabControlPanel)
         ' Clearing the panel first means each rebuild shows only the newest report form.
-        Dim olds(tab.Controls.Count - 1) As Control
-        tab.Controls.CopyTo(olds, 0)
-        tab.Controls.Clear()
-        For Each old As Control In olds
-            If TypeOf old Is Windows.Forms.Form Then old.Dispose()
+        For i As Integer = tab.Controls.Count - 1 To 0 Step -1
+            If TypeOf tab.Controls(i) Is Windows.Forms.Form Then tab.Controls(i).Dispose()
         Next
+        tab.Controls.Clear()
         frm.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         frm.WindowState = FormWindowState.Maximized
         ' A Form must stop being top-level before it can be placed inside a tab panel.
