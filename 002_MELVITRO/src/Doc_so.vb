@@ -12,8 +12,9 @@ Module Doc_so
             cs_am = "ÂM "
             xau = xau.Substring(1, xau.Length - 1)
         End If
-        Dim ng_3, tr_4, nho_hon_trieu As String
+        Dim ng_3, tr_4, nho_hon_trieu, ty As String
         ng_3 = ""
+        ty = ""
         tr_4 = ""
         nho_hon_trieu = ""
         If Len(xau) = 4 Then
@@ -37,6 +38,11 @@ Module Doc_so
             nho_hon_trieu = xau.Substring(0, 3)
             tr_4 = xau.Substring(3, 3)
             ng_3 = xau.Substring(6, 3)
+        ElseIf Len(xau) = 10 Then
+            ty = xau.Substring(0, 1)
+            nho_hon_trieu = xau.Substring(1, 3)
+            tr_4 = xau.Substring(4, 3)
+            ng_3 = xau.Substring(7, 3)
         Else
             If tien = 0 Then
                 doc = "KHÔNG ĐỒNG"
@@ -64,6 +70,7 @@ Module Doc_so
             End If
         End If
 
+        If (ty <> "") Then A = docso(ty, "ty") + " TỶ " + If(xau.Substring(1) = "000000000", "ĐỒNG", A)
         A = cs_am + A
         Return (A)
     End Function

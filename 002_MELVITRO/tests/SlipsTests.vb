@@ -69,6 +69,12 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Amount_in_words_of_a_billion_or_more()
+        Assert.Equal("MỘT TỶ HAI TRĂM TRIỆU ĐỒNG", Gon(Doc_so.doc(1200000000)))
+        Assert.Equal("HAI TỶ ĐỒNG", Gon(Doc_so.doc(2000000000)))
+    End Sub
+
+    <Fact>
     Public Sub Group_list_of_occupied_rooms_joins_code_and_name_like_the_staying_groups()
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan) values (8101, 'Doan A')")
         db.runquery("insert into thue_phong (hd_thue, ma_phong, madatphong, kq) values ('TP8101', 8101, 8101, 1)")
