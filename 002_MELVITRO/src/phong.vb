@@ -10,6 +10,8 @@ Public Class phong
     ''' it uploads.
     ''' </summary>
     Public Shared runonline = 1
+    Private Shared ReadOnly khoaupload As New Object
+    Private Shared ReadOnly khoadem As New Object
     ''' <summary>
     ''' These captions become the DataTable column names, so any change alters grid headers and any
     ''' code that reads columns by these names.
@@ -128,13 +130,17 @@ Public Class phong
     ''' </summary>
     Public Shared Function settrangthai(ByVal trangthai As Integer, ByVal maphong As Integer) As Boolean
         Dim run As Boolean = runquery("update phong set trang_thai = " & trangthai & ",  thoi_gian = @datetime, online = iif(online=0,0,1) where  ma_phong = " & maphong, frmMAIN.ngaygio)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
         Return run
     End Function
     Public Shared Sub settrangthai(ByVal trangthai As Integer, ByVal maphong As Integer, ByVal ghichu As String)
         runquery("update phong set trang_thai = " & trangthai & ", ghichu = @str1,  thoi_gian = @datetime1, online = iif(online=0,0,1) where  ma_phong = " & maphong, {ghichu}, {frmMAIN.ngaygio})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     ''' <summary>
@@ -143,7 +149,9 @@ Public Class phong
     Public Sub settrangthai(ByVal trangthai As Integer)
         Me.trangthai = trangthai
         runquery("update phong set trang_thai = " & trangthai & ",  thoi_gian = @datetime, online = iif(online=0,0,1)  where ma_phong = " & maphong, frmMAIN.ngaygio)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Function gettrangthai() As Integer
@@ -154,7 +162,9 @@ Public Class phong
     End Function
     Public Shared Sub Update_minibar(ByVal maphong As Integer, ByVal makho As Integer)
         runquery("update phong set makho = " & makho & ", online = iif(online=0,0,1)  where  ma_phong = " & maphong)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     ''' <summary>
@@ -164,14 +174,18 @@ Public Class phong
         runquery("Insert into phong ([Ma_Phong],[Ten_phong],[Ma_loai_phong],[Trang_thai],[cong],[bo_mach],[ma_hd],[makhuvuc],[makho],[online],[thoi_gian],[makhoa])" & _
                  " values ( " & maphong & ", @str1, " & maloaiphong & "," & trangthai & ",  " & cong & ",  " & _
                  bomach & ", @str2,  " & makhuvuc & ",  " & makho & ", 0,  @datetime1,'')", {tenphong, mathuephong}, {thoigian})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Sub Update()
         runquery("update phong set ten_phong = @str1, ma_loai_phong = " & maloaiphong & ", trang_thai = " & trangthai & _
                  ", cong = " & cong & ", bo_mach = " & bomach & ", ma_hd = @str2, makhuvuc = " & makhuvuc & _
                  ", makho = " & makho & ", ghichu = @str3, thoi_gian = @datetime1, online = iif(online= 0,0,1)  where ma_phong = " & maphong, {tenphong, mathuephong, ghichu}, {thoigian})
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     ''' <summary>
@@ -184,27 +198,37 @@ Public Class phong
     End Sub
     Public Shared Sub Update(ByVal maphong As Integer, ByVal cong As Integer, ByVal bomach As Integer)
         runquery("update phong set cong = " & cong & ",bo_mach= " & bomach & ", online = iif(online=0,0,1) where ma_phong = " & maphong)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Shared Sub Update(ByVal maphong As Integer, ByVal cong As Integer, ByVal bomach As Integer, makhoa As String)
         runquery("update phong set cong = " & cong & ",bo_mach= " & bomach & ", makhoa = @str, online = iif(online=0,0,1) where ma_phong = " & maphong, makhoa)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Shared Sub Update_loaiphong(ByVal maphong As Integer, ByVal maloaiphong As Integer)
         runquery("update phong set ma_loai_phong = " & maloaiphong & ", online = iif(online=0,0,1) where ma_phong = " & maphong)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Shared Sub Update_khuvuc(ByVal maphong As Integer, ByVal makhuvuc As Integer)
         runquery("update phong set makhuvuc = " & makhuvuc & ", online = iif(online=0,0,1) where ma_phong = " & maphong)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     Public Shared Sub Update_makho(ByVal maphong As Integer, ByVal makho As Integer)
         runquery("update phong set makho = " & makho & ", online = iif(online=0,0,1) where ma_phong = " & maphong)
-        runonline += 1
+        SyncLock khoadem
+            runonline += 1
+        End SyncLock
         Upload()
     End Sub
     ''' <summary>
@@ -274,11 +298,14 @@ Public Class phong
     Public Shared Sub Update_online()
         ' Starts at 0, so an error before the first row is logged with room id 0.
         Dim maphong = 0
+        SyncLock khoaupload
         Try
             ' Skips querying when no local change has been counted since the last pass.
             If runonline > 0 Then
                 Dim _tb As DataTable = db.filltb("select * from phong where online <> 2 order by thoi_gian desc")
-                runonline = _tb.Rows.Count
+                SyncLock khoadem
+                    runonline = _tb.Rows.Count
+                End SyncLock
                 If _tb.Rows.Count > 0 Then
                     For i = 0 To _tb.Rows.Count - 1
                         ' Items 0 to 9 are read by position in the phong column order, and the
@@ -311,14 +338,18 @@ Public Class phong
                                 runquery("update phong set online = iif( trang_thai = " & trangthai & ", 2 , 1 ) where ma_phong = " & maphong)
                                 ' If the upload fails, nothing is subtracted, so runonline stays
                                 ' above 0 and the next Upload retries the room.
-                                runonline -= 1
+                                SyncLock khoadem
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         Else
                             If dbonline.runquery_online("Insert into " & license.lic.idonline & "_phong (`Ma_Phong`, `Ten_phong`, `Ma_loai_phong`, `Trang_thai`, `thoi_gian`, `Cong`, `Bo_mach`, `Ma_hd`, `makhuvuc`, `makho`, `online`, `makhoa`, `ghichu`)" & _
                                                         " values ( " & maphong & ", @str1, " & maloaiphong & "," & trangthai & ",  @datetime1,  " & cong & ",  " & _
                                                          bomach & ", @str2,  " & makhuvuc & ",  " & makho & ", " & license.lic.idonline & ", @str3, @str4)", {tenphong, mathuephong, makhoa, ghichu}, {CDate(thoigian)}) Then
                                 runquery("update phong set online = iif( trang_thai = " & trangthai & ", 2 , 1 ) where ma_phong = " & maphong)
-                                runonline -= 1
+                                SyncLock khoadem
+                                    runonline -= 1
+                                End SyncLock
                             End If
                         End If
                     Next
@@ -330,11 +361,12 @@ Public Class phong
             ' picked up on the next pass.
             ghilog(" Lỗi upload phong maphong : " & maphong & ex.ToString)
         End Try
+        End SyncLock
 
     End Sub
     ''' <summary>
-    ''' Uploads only when setting.kiemtraupload is on. Each call starts a new thread, so one pass
-    ''' can overlap another.
+    ''' Uploads only when setting.kiemtraupload is on. Each call starts a new thread; the passes
+    ''' run one at a time (khoaupload).
     ''' </summary>
     Public Shared Sub Upload()
         If setting.kiemtraupload Then

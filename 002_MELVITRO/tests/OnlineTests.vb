@@ -116,6 +116,50 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub A_room_status_changed_after_two_quick_changes_still_reaches_the_online_copy()
+        Dim cu = MELVITRO.license.lic, dv = MELVITRO.license.service, ol = MELVITRO.setting.chedoonline, bancu = MELVITRO.setting.dbonlineversion, up = MELVITRO.setting.kiemtraupload
+        MELVITRO.license.lic = New MELVITRO.active("", cu.idmay, "7", cu.ngay.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), cu.sophong, cu.loaiquanly, 0, 0, 0, 0, 0, 0, 0, "", "", "")
+        MELVITRO.license.service = True
+        MELVITRO.setting.chedoonline = True
+        MELVITRO.setting.dbonlineversion = ""
+        Try
+            Assert.True(MELVITRO.kiemtra_upload())
+            Assert.True(MELVITRO.dbonline.kiemtraphienbanonline())
+            For p = 3611 To 3620
+                MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, ma_hd, makhoa, online) values (" & p & ", 'P" & p & "', 1, 0, @datetime, '', '', 0)", MELVITRO.frmMAIN.ngaygio)
+            Next
+            MELVITRO.phong.runonline = 1
+            MELVITRO.phong.Update_online()
+            Assert.Equal(10, CInt(dongonline("select count(*) from 7_phong where ma_phong between 3611 and 3620").Rows(0)(0)))
+            ' Ten rooms change while the upload is off (no connection); then, online again, two
+            ' quick changes each start an upload pass.
+            MELVITRO.setting.kiemtraupload = False
+            For p = 3611 To 3620
+                MELVITRO.phong.settrangthai(1, p)
+            Next
+            MELVITRO.setting.kiemtraupload = True
+            MELVITRO.phong.settrangthai(2, 3611)
+            MELVITRO.phong.settrangthai(2, 3612)
+            For i = 1 To 100
+                If CInt(MELVITRO.db.filltb("select count(*) from phong where ma_phong between 3611 and 3620 and online <> 2").Rows(0)(0)) = 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Threading.Thread.Sleep(2000)
+            ' The next change goes out with the next pass (run here, not on a thread of its own).
+            MELVITRO.setting.kiemtraupload = False
+            MELVITRO.phong.settrangthai(3, 3620)
+            MELVITRO.phong.Update_online()
+            Assert.Equal(3, CInt(dongonline("select trang_thai from 7_phong where ma_phong = 3620").Rows(0)(0)))
+        Finally
+            MELVITRO.license.lic = cu
+            MELVITRO.license.service = dv
+            MELVITRO.setting.chedoonline = ol
+            MELVITRO.setting.dbonlineversion = bancu
+            MELVITRO.setting.kiemtraupload = up
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub The_online_host_refuses_a_licence_lookup()
         Using c As New MySqlConnection(onlineconn)
             c.Open()
