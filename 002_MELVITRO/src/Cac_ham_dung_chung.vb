@@ -1799,7 +1799,7 @@ Module Cac_ham_dung_chung
 
     Public Sub ghifile(ByVal tenfile As String, ByVal str As String)
         Try
-            Dim fs As FileStream = New FileStream(Application.StartupPath + "\" & tenfile, FileMode.OpenOrCreate, FileAccess.Write, FileShare.ReadWrite)
+            Dim fs As FileStream = New FileStream(Application.StartupPath + "\" & tenfile, FileMode.Create, FileAccess.Write, FileShare.ReadWrite)
             Dim sw As StreamWriter = New StreamWriter(fs)
             sw.WriteLine(str)
             sw.Flush()

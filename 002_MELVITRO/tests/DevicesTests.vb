@@ -106,6 +106,30 @@ Public Class DevicesTests
     End Sub
 
     <Fact>
+    Public Sub A_shorter_hotel_lock_code_saved_to_makhoaks_txt_replaces_the_longer_one()
+        Dim tep = Path.Combine(Application.StartupPath, "makhoaks.txt")
+        File.WriteAllText(tep, "123456" & Environment.NewLine)
+        dangnhap()
+        Dim cu = banquyenthietbi()
+        Dim loaicu = MELVITRO.setting.loaikhoatu, macu = MELVITRO.setting.makhoaks
+        Dim cd As New MELVITRO.frmCaiDat
+        Try
+            cd.Show()
+            cd.cbbloaikhoaks.SelectedIndex = 1
+            cd.txtmakhoaks.Text = "12"
+            goi(cd, "luukhoaks")
+            Assert.Equal({"12"}, File.ReadAllLines(tep))
+        Finally
+            cd.Dispose()
+            File.Delete(tep)
+            MELVITRO.setting.loaikhoatu = loaicu
+            MELVITRO.setting.makhoaks = macu
+            MELVITRO.setting.Update_value1(79, loaicu)
+            MELVITRO.license.lic = cu
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Checkout_erases_the_card_of_its_stay_and_refuses_another_rooms_card()
         Dim cu = banquyenthietbi()
         Dim loaicu = MELVITRO.setting.loaikhoatu
