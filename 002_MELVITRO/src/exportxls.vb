@@ -763,7 +763,6 @@ Module exportxls
             Catch ex As Exception
 
             End Try
-            xlWorkbook.Close()
             app.Quit()
             releaseObject(app)
             releaseObject(xlWorkbook)
