@@ -303,7 +303,7 @@ Public Class frmbaocaokhachhang
             If sfdPicture.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ' WriteAllText with no encoding argument writes UTF-8, which matches the XML
                 ' declaration.
-                My.Computer.FileSystem.WriteAllText(sfdPicture.FileName, xml, True)
+                My.Computer.FileSystem.WriteAllText(sfdPicture.FileName, xml, False)
                 Process.Start(sfdPicture.FileName)
             End If
 
