@@ -349,7 +349,7 @@ Public Class frmbaocaothuchi
 
         ' Column 12 is the print button. An entry with thu = 0 prints an expense slip, otherwise a
         ' receipt.
-        If e.ColumnIndex = 12 Then
+        If e.ColumnIndex = 12 And e.RowIndex >= 0 Then
             Dim tc As New chiphi(dgv.CurrentRow.Cells(0).Value)
             If tc.thu = 0 Then
                 '-----In Phiếu Chi
