@@ -439,4 +439,55 @@ Public Class ReportsTests
             tc.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Income_and_expense_report_prints_nothing_when_the_print_column_header_is_clicked()
+        ' A period with no entry: the grid is empty and has no current row.
+        Dim f As New frmbaocaothuchi With {.loaibaocao = 0}
+        Try
+            f.Show()
+            f.dtp1.Value = NGAY.AddDays(362)
+            f.dtp2.Value = NGAY.AddDays(363)
+            Bam(f, "btn_xem_Click")
+            Assert.Equal(0, f.dgv.Rows.Count)
+            ' A click on the header of the print column (12) comes with row index -1.
+            Goi(f, "dgv_CellClick", f.dgv, New DataGridViewCellEventArgs(12, -1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Unpaid_invoices_of_one_staff_member_total_only_the_invoices_listed()
+        ' A deposit payment form (loaitien 1) is left out of the unpaid list, so out of its totals too.
+        hinhthucthanhtoan.Insert("T362", 1, 1)
+        Call New hoadontraphong("BCHD3621", "", "", "nv362", "T362", "", 50000, 0, 0, 0, 50000, 0, 0, 0, 50000, 0, 0, NGAY.AddDays(30), False, 4).Insert()
+        Call New hoadontraphong("BCHD3622", "", "", "nv362", "VNĐ", "", 70000, 0, 0, 0, 70000, 0, 0, 0, 70000, 0, 0, NGAY.AddDays(30), False, 4).Insert()
+        Dim f As New frmbaocao_doanhthu With {.loaibaocao = 3, .nv = "nv362"}
+        Try
+            f.Show()
+            Assert.Equal({"BCHD3622"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Số hóa đơn").Value.ToString).ToArray)
+            Dim tong = f.dgvtongtien.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString & "=" & CDbl(r.Cells(0).Value)).ToArray
+            Assert.Equal({"VNĐ=70000", "Tổng tiền thu thực=70000"}, tong)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Unpaid_invoices_of_all_staff_total_the_invoices_listed()
+        ' The default payment form has no hinhthucthanhtoan row; its unpaid invoices are listed
+        ' and must be in the totals per currency.
+        Call New hoadontraphong("BCHD3623", "", "", "nv3623", "VNĐ", "", 30000, 0, 0, 0, 30000, 0, 0, 0, 30000, 0, 0, NGAY.AddDays(31), False, 4).Insert()
+        Dim f As New frmbaocao_doanhthu With {.loaibaocao = 3}
+        Try
+            f.Show()
+            Dim ds = f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("Loại tiền").Value.ToString = "VNĐ")
+            Assert.Contains("BCHD3623", ds.Select(Function(r) r.Cells("Số hóa đơn").Value.ToString))
+            Dim tong = f.dgvtongtien.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(1).Value.ToString = "VNĐ").Select(Function(r) CDbl(r.Cells(0).Value)).ToArray
+            Assert.Equal({ds.Sum(Function(r) CDbl(r.Cells("Quy đổi").Value))}, tong)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
