@@ -109,7 +109,9 @@ Partial Public Class frmdatphong
 
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim dp As DataTable = db.filltb("select ten_phong from phong where ma_phong = " & dt.Rows(i)(0))
-                ' Rows(0) throws if the room no longer exists, which ends the whole load part-way.
+                ' A rental whose room no longer exists is not listed, so the rest of the booking
+                ' still loads.
+                If dp.Rows.Count = 0 Then Continue For
                 Dim tenphong = dp.Rows(0)(0)
                 If dt.Rows(i)(7) = 7 Then
                     If dt.Rows(i)(6).ToString <> "" Then
@@ -126,8 +128,8 @@ Partial Public Class frmdatphong
             Next
             ' Setting the pickers fires their ValueChanged handlers, which rerun the free-room
             ' query while run is True.
-            Me.dtp1.Value = dgvphong.Rows(0).Cells(3).Value
-            Me.dtp2.Value = dgvphong.Rows(0).Cells(4).Value
+            Me.dtp1.Value = dt.Rows(0)(1)
+            Me.dtp2.Value = dt.Rows(0)(2)
         End If
 
 

@@ -105,6 +105,32 @@ Public Class PolishTests
     End Sub
 
     <Fact>
+    Public Sub Booking_holding_a_deleted_room_loaded_after_another_keeps_its_own_bed_types_when_saved()
+        dangnhap()
+        MELVITRO.db.runquery("insert into loai_phong values (363, 'Phong 363', '" & chuoigiakhachsan & "', 0, 0)")
+        MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (3631, '3631', 363, 0, now(), 0, 0, '', 0, 0, 0, '', '')")
+        ' Booking 3631 holds room 3631 and asks for two double beds; booking 3632 held room 3639,
+        ' since deleted, and asks for one twin bed.
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('TPD3631', 3631, @datetime1, @datetime2, 3631, @datetime1)", Now.AddDays(3), Now.AddDays(5))
+        MELVITRO.db.runquery("insert into thue_phong (hd_thue, ma_phong, nhan_phong, du_kien_tra, madatphong, timekiemtoan) values ('TPD3632', 3639, @datetime1, @datetime2, 3632, @datetime1)", Now.AddDays(6), Now.AddDays(8))
+        MELVITRO.db.runquery("insert into kieugiuong (madatphong, soluong, loaiphong, kieu) values (3631, 2, 'Phong 363', 'Doi'), (3632, 1, 'Phong 363', 'Don')")
+        Using f As New MELVITRO.frmdatphong
+            f.GetType().GetField("run", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+            Dim roi = f.GetType().GetMethod("txtmadatphong_Leave", BindingFlags.Instance Or BindingFlags.NonPublic)
+            f.txtmadatphong.Text = "3631"
+            roi.Invoke(f, {f.txtmadatphong, EventArgs.Empty})
+            ' The user types the other booking's id and leaves the box, then saves.
+            f.txtmadatphong.Text = "3632"
+            roi.Invoke(f, {f.txtmadatphong, EventArgs.Empty})
+            f.GetType().GetMethod("dgvphongdat", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+        End Using
+        Dim giuong = MELVITRO.db.filltb("select soluong, kieu from kieugiuong where madatphong = 3632")
+        Assert.Equal(1, giuong.Rows.Count)
+        Assert.Equal("Don", giuong.Rows(0)("kieu").ToString)
+        Assert.Equal(1, CInt(giuong.Rows(0)("soluong")))
+    End Sub
+
+    <Fact>
     Public Sub Rate_typed_into_the_empty_rate_box_is_saved_as_typed()
         Using f As New MELVITRO.frmquydoingoaite
             f.Show()
