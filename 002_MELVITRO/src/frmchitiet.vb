@@ -6,6 +6,8 @@ Public Class frmchitiet
 
     Private Sub btn_xem_Click(sender As Object, e As EventArgs) Handles btn_xem.Click
         Try
+            ' A button column left by the bill view would stay in front of the next view's columns.
+            dgv.DataSource = Nothing : dgv.Columns.Clear()
             If cbb_chon.SelectedIndex = 1 Then
                 dgv.DataSource = db.filltb("select id as [Mã lô hàng], the_loai as [Thể loại], ten_dich_vu as [Tên dịch vụ], so_luong as [Số lượng], don_vi as [Đơn vị], don_gia as [Đơn giá], thanh_tien as [Thành Tiền] from lo_hang inner join chi_tiet_lo_hang on lo_hang.id = chi_tiet_lo_hang.ma_lo_hang where lo_hang.id = " & strtoint(txtvalue.Text))
                 dgv.Columns(5).DefaultCellStyle.Format = "#,###"

@@ -206,6 +206,21 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Payment_list_of_a_stay_opened_after_its_bill_list_formats_the_amount_owed()
+        db.runquery("insert into lo_hang (ten_lo_hang, so_tien, tllohang, date) values ('TP-364', 50000, 2, @datetime)", New Date(2026, 3, 18, 9, 0, 0))
+        Using f As New frmchitiet
+            f.cbb_chon.SelectedIndex = 0
+            f.txtvalue.Text = "TP-364"
+            f.Show()
+            f.cbbthuephong2.SelectedIndex = 2
+            ' Back to the payment list: its money columns, up to the amount owed, take the number format.
+            f.cbbthuephong2.SelectedIndex = 0
+            Assert.Equal(0, f.dgv.Columns.OfType(Of DataGridViewButtonColumn).Count())
+            Assert.Equal("#,###", f.dgv.Columns("Còn Nợ").DefaultCellStyle.Format)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Currency_list_of_a_fresh_install_takes_a_click_on_its_column_header()
         Using f As New frmquydoingoaite
             f.Show()
