@@ -395,13 +395,13 @@ Public Class frmcafenhanh
                                                 ' unit ingredient cost × units made) ÷ (stock +
                                                 ' units made). For example, 10 at 8,000 plus 5 made
                                                 ' at 11,000 gives (80,000 + 55,000) ÷ 15 = 9,000.
-                                                dichvu.Updategiavon(ma_dich_vu, Convert.ToInt32((bhtt.Rows(0)(1) * bhtt.Rows(0)(2) + giavongiasp * soluongsp) / (bhtt.Rows(0)(1) + soluongsp)))
+                                                Global.MELVITRO.dichvu.Updategiavon(ma_dich_vu, Convert.ToInt32((bhtt.Rows(0)(1) * bhtt.Rows(0)(2) + giavongiasp * soluongsp) / (bhtt.Rows(0)(1) + soluongsp)))
                                                 dgv_ban_hang.Rows(k).Cells(11).Value = Convert.ToInt32((bhtt.Rows(0)(1) * bhtt.Rows(0)(2) + giavongiasp * soluongsp) / (bhtt.Rows(0)(1) + soluongsp))
                                             End If
                                         Else
                                             ' When the query finds no stock lines, the product
                                             ' simply takes the ingredient cost.
-                                            dichvu.Updategiavon(ma_dich_vu, giavongiasp)
+                                            Global.MELVITRO.dichvu.Updategiavon(ma_dich_vu, giavongiasp)
                                             dgv_ban_hang.Rows(k).Cells(11).Value = giavongiasp
                                         End If
                                     End If

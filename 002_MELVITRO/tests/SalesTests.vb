@@ -275,6 +275,30 @@ Public Class SalesTests
         g.Close()
     End Sub
 
+    <Fact>
+    Public Sub Quick_cafe_order_of_a_recipe_item_saved_with_cost_recalculation_gives_the_item_its_recipe_cost()
+        Const BAN364 As Integer = 3643, SP364 As Integer = 3641, NL364 As Integer = 3642
+        ' Two units of an ingredient costing 5,000 make one glass.
+        Call New dichvu(NL364, 10000, THELOAI, "Đá xay 364", "Ly", "Đồ uống", True, False, False, True, False, False, "", 1, "Ly", 5000, "").Insert()
+        Call New dichvu(SP364, 40000, THELOAI, "Trà đá 364", "Ly", "Đồ uống", False, True, False, False, True, False, "", 1, "Ly", 0, "").Insert()
+        db.runquery("insert into chebien (masanpham, manguyenlieu, soluong) values (" & SP364 & ", " & NL364 & ", 2)")
+        Call New phong(BAN364, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn 364", Now, "", "").Insert()
+        Dim giu = setting.tudongtinhgiavongsp, giuchebien = setting.tudongchebien
+        Try
+            ' Saving processes the recipe itself and recalculates the item's cost.
+            setting.tudongchebien = True : setting.tudongtinhgiavongsp = True
+            Dim f As New frmcafenhanh With {.p = New phong(BAN364), .lp = New loaiphong(LOAIBAN)}
+            f.Show()
+            Dim o = f.MetroTilePanel1.Items.Cast(Of DevComponents.DotNetBar.BaseItem).First(Function(t) t.Name = SP364.ToString)
+            Goi(f, "item_click", o, EventArgs.Empty)
+            f.btnluu.PerformClick()
+            Assert.Equal(10000, New dichvu(SP364).giavon)
+            Assert.Equal(1, phong.gettrangthai(BAN364))
+        Finally
+            setting.tudongtinhgiavongsp = giu : setting.tudongchebien = giuchebien
+        End Try
+    End Sub
+
     ''' <summary>The sheet the export wrote (Application.StartupPath\BC\name), every cell as text.</summary>
     Private Shared Function DocBaoCao(ten As String) As List(Of String)
         Dim duongdan = Path.Combine(Application.StartupPath, "BC", ten)
