@@ -390,6 +390,31 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Cafe_checkout_still_asks_for_the_note_of_a_discount_after_a_provisional_bill()
+        Const BAN364 As Integer = 3644
+        NhapHang(CAPHE, 1)
+        Call New phong(BAN364, LOAIBAN, 0, 0, 0, "", 0, KHO, "Bàn " & BAN364, Now, "", "").Insert()
+        Dim p = MoBan(BAN364)
+        BanLenBill(p.mathuephong, CAPHE, 1)
+        Dim giu = setting.kiemtraghichu
+        Try
+            setting.kiemtraghichu = True
+            Dim f As New frmtrabancafe With {.phong = p, .lp = New loaiphong(LOAIBAN)}
+            f.Show()
+            f.ckxemtruoc.Checked = False
+            f.txtgiamtru.Value = 5000
+            f.btnintamtinh.RaiseClick()
+            ' The provisional bill leaves the stay as stored, so the changed discount still needs its note.
+            Assert.Equal(0, CType(f.GetType().GetField("thuephog", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), thuephong).giamtru)
+            f.btnchuyentien.RaiseClick()
+            Assert.Equal("Yêu cầu nhập nội dung giảm trừ - phụ thu vào ghi chú", f.tb.Text)
+            f.Close()
+        Finally
+            setting.kiemtraghichu = giu
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Sale_onto_a_bill_reloads_the_product_flag_of_items_already_on_it()
         Dim p = MoBan(BAN3)
         BanLenBill(p.mathuephong, SINHTO, 1)
