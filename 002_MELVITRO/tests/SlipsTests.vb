@@ -69,6 +69,12 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Amount_in_words_of_a_billion_or_more()
+        Assert.Equal("MỘT TỶ HAI TRĂM TRIỆU ĐỒNG", Gon(Doc_so.doc(1200000000)))
+        Assert.Equal("HAI TỶ ĐỒNG", Gon(Doc_so.doc(2000000000)))
+    End Sub
+
+    <Fact>
     Public Sub Group_list_of_occupied_rooms_joins_code_and_name_like_the_staying_groups()
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan) values (8101, 'Doan A')")
         db.runquery("insert into thue_phong (hd_thue, ma_phong, madatphong, kq) values ('TP8101', 8101, 8101, 1)")
@@ -202,6 +208,21 @@ Public Class SlipsTests
             ' The pay click reads the batch id from cell 1 and the amount from cell 3.
             Assert.Equal(id, CInt(f.dgv.Rows(0).Cells(1).Value))
             Assert.Equal(120000.0, CDbl(f.dgv.Rows(0).Cells(3).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Payment_list_of_a_stay_opened_after_its_bill_list_formats_the_amount_owed()
+        db.runquery("insert into lo_hang (ten_lo_hang, so_tien, tllohang, date) values ('TP-364', 50000, 2, @datetime)", New Date(2026, 3, 18, 9, 0, 0))
+        Using f As New frmchitiet
+            f.cbb_chon.SelectedIndex = 0
+            f.txtvalue.Text = "TP-364"
+            f.Show()
+            f.cbbthuephong2.SelectedIndex = 2
+            ' Back to the payment list: its money columns, up to the amount owed, take the number format.
+            f.cbbthuephong2.SelectedIndex = 0
+            Assert.Equal(0, f.dgv.Columns.OfType(Of DataGridViewButtonColumn).Count())
+            Assert.Equal("#,###", f.dgv.Columns("Còn Nợ").DefaultCellStyle.Format)
         End Using
     End Sub
 
