@@ -589,8 +589,7 @@ Module DataAccess
         End If
     End Sub
     ''' <summary>
-    ''' Errors from opening or executing are swallowed, so a failed command returns as if it had
-    ''' run.
+    ''' Errors from executing reach the caller, and a failed open shows up as that error.
     ''' </summary>
     Public Sub runquery(ByVal sql As String)
         If xembaocao = True Then Return
@@ -614,7 +613,7 @@ Module DataAccess
                 cm.Dispose()
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub runquery(ByVal sql As String, ByVal datetime As Date)

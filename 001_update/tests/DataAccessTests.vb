@@ -47,6 +47,11 @@ Public Class DataAccessTests
     End Sub
 
     <Fact>
+    Public Sub Runquery_without_values_lets_the_error_of_a_failed_command_reach_the_caller()
+        Assert.ThrowsAny(Of Exception)(Sub() runquery("insert into kho_missing (ten) values ('38A')"))
+    End Sub
+
+    <Fact>
     Public Sub Checktb_tells_a_good_query_from_a_bad_one()
         Assert.Equal(3, checktb("select * from kho_test"))
         Assert.Equal(2, checktb("select * from kho_missing"))
