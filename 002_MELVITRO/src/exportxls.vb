@@ -170,7 +170,7 @@ Module exportxls
                     ' A blank workbook has no path yet and needs SaveAs. A template workbook was
                     ' opened from its copy at filename, so Save writes there.
                     If temFile = "" Then
-                        xlWorkbook.SaveAs(filename, Microsoft.Office.Interop.Excel.XlFileFormat.xlWorkbookNormal, misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
+                        xlWorkbook.SaveAs(filename, If(duoituyxls = ".xlsx", Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook, Microsoft.Office.Interop.Excel.XlFileFormat.xlWorkbookNormal), misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
                     Else
                         xlWorkbook.Save()
 
@@ -438,7 +438,7 @@ Module exportxls
             xlWorkbook.ActiveSheet.ExportAsFixedFormat(0, filename)
         Else
             If temFile = "" Then
-                xlWorkbook.SaveAs(filename, Microsoft.Office.Interop.Excel.XlFileFormat.xlWorkbookNormal, misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
+                xlWorkbook.SaveAs(filename, Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook, misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
             Else
                 xlWorkbook.Save()
 
@@ -891,7 +891,7 @@ Module exportxls
             xlWorkbook.ActiveSheet.ExportAsFixedFormat(0, filename)
         Else
             If temFile = "" Then
-                xlWorkbook.SaveAs(filename, Microsoft.Office.Interop.Excel.XlFileFormat.xlWorkbookNormal, misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
+                xlWorkbook.SaveAs(filename, Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook, misval, misval, misval, misval, Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlExclusive, misval, misval, misval, misval, misval)
             Else
                 xlWorkbook.Save()
 
