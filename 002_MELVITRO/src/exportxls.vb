@@ -183,13 +183,17 @@ Module exportxls
                 releaseObject(xlws)
 
             Catch ex As Exception
+                ' A sheet that failed to fill or save is closed unsaved and no path is returned
+                ' or opened.
+                xlWorkbook.Close(False)
+                thongbaoloi("Lỗi xuất file " + filename)
+                filename = ""
             End Try
-            ' Reached even if filling the sheet failed, because the inner Catch swallows the
-            ' error. The Excel process is then asked to quit.
+            ' The Excel process is asked to quit whether or not the sheet was saved.
             app.Quit()
             releaseObject(app)
             releaseObject(xlWorkbook)
-            If openfile = True Then
+            If openfile = True And filename <> "" Then
                 Process.Start(filename)
             End If
         Catch ex As Exception
@@ -315,13 +319,15 @@ Module exportxls
                 releaseObject(xlws)
 
             Catch ex As Exception
-
+                xlWorkbook.Close(False)
+                thongbaoloi("Lỗi xuất file " + filetemplate)
+                filename = ""
             End Try
             app.Quit()
 
             releaseObject(app)
             releaseObject(xlWorkbook)
-            If openfile = True Then
+            If openfile = True And filename <> "" Then
                 Process.Start(filename)
             End If
         Catch ex As Exception
@@ -614,13 +620,15 @@ Module exportxls
                 releaseObject(xlws)
 
             Catch ex As Exception
-
+                xlWorkbook.Close(False)
+                thongbaoloi("Lỗi xuất file " + filetemplate)
+                filename = ""
             End Try
             app.Quit()
 
             releaseObject(app)
             releaseObject(xlWorkbook)
-            If openfile = True Then
+            If openfile = True And filename <> "" Then
                 Process.Start(filename)
             End If
         Catch ex As Exception
@@ -761,12 +769,14 @@ Module exportxls
                 releaseObject(xlws)
 
             Catch ex As Exception
-
+                xlWorkbook.Close(False)
+                thongbaoloi("Lỗi xuất file " + filetemplate)
+                filename = ""
             End Try
             app.Quit()
             releaseObject(app)
             releaseObject(xlWorkbook)
-            If openfile = True Then
+            If openfile = True And filename <> "" Then
                 Process.Start(filename)
             End If
         Catch ex As Exception

@@ -490,4 +490,22 @@ Public Class ReportsTests
             f.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Report_exports_that_fail_while_filling_the_sheet_return_no_file()
+        ' With no numbering column a totals label ending at column 0 has no cell to end on, so
+        ' filling the sheet fails in export, in export with a payment summary and in exportdgv.
+        Dim dt As New DataTable
+        dt.Columns.Add("Mã") : dt.Columns.Add("Tiền", GetType(Double))
+        dt.Rows.Add("38A1", 100000.0)
+        Dim tongtien As New DataTable
+        tongtien.Columns.Add("Loại") : tongtien.Columns.Add("Tiền")
+        tongtien.Rows.Add("Tiền mặt", "100000") : tongtien.Rows.Add("Thẻ", "0")
+        Assert.Equal("", exportxls.export("bc38a.xls", dt, {"Báo cáo"}, {0, 2}, False, False, ""))
+        Assert.Equal("", exportxls.export("bc38b.xls", dt, tongtien, {"Báo cáo"}, {0, 2}, False, False, ""))
+        Using dgv As New DataGridView
+            dgv.Columns.Add("a", "Phòng") : dgv.Rows.Add("3810")
+            Assert.Equal("", exportxls.exportdgv("bc38c.xls", dgv, {"Báo cáo"}, {0}, False, False, ""))
+        End Using
+    End Sub
 End Class
