@@ -62,8 +62,14 @@ Public Class frmwebcam
     End Sub
     Private Sub Cam_NewFrame(ByVal sender As Object, ByVal eventArgs As NewFrameEventArgs)
         ' AForge reuses the frame bitmap after this handler returns, so a copy is kept instead of
-        ' the frame itself.
-        PictureBox1.Image = CType(eventArgs.Frame.Clone(), Bitmap)
+        ' the frame itself. The handler runs on the capture thread, so the copy is shown on the form's.
+        Dim anh As Bitmap = CType(eventArgs.Frame.Clone(), Bitmap)
+        BeginInvoke(Sub()
+                        Dim cu As Image = PictureBox1.Image
+                        PictureBox1.Image = anh
+                        ' The replaced frame is freed unless the capture button gave it to PictureBox2.
+                        If cu IsNot Nothing AndAlso cu IsNot PictureBox2.Image Then cu.Dispose()
+                    End Sub)
     End Sub
     Private Sub btnchuphinh_Click(sender As Object, e As EventArgs) Handles btnchuphinh.Click
         ' Both boxes now share one Bitmap. The next frame gives PictureBox1 a new clone, so

@@ -320,4 +320,70 @@ Public Class PrintTests
             f.Close()
         End Using
     End Sub
+    ''' <summary>A photo folder of frmwebcam (fordel "kh\" &amp; ma) holding n pictures a.jpg, b.jpg, ...</summary>
+    Private Shared Function Photos(ma As String, n As Integer) As String
+        Dim thumuc = Path.Combine(Application.StartupPath, "kh", ma)
+        If Directory.Exists(thumuc) Then Directory.Delete(thumuc, True)
+        Directory.CreateDirectory(thumuc)
+        For i = 0 To n - 1
+            Using b As New Bitmap(64, 48)
+                b.Save(Path.Combine(thumuc, ChrW(AscW("a"c) + i) & ".jpg"), Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        Return "kh\" & ma
+    End Function
+
+    ' True once the image has been disposed: GDI+ then refuses to read its size.
+    Private Shared Function Freed(anh As Image) As Boolean
+        Try
+            Dim w = anh.Width
+            Return False
+        Catch ex As ArgumentException
+            Return True
+        End Try
+    End Function
+
+    Private Shared Sub Click(f As Form, ten As String, nut As Object)
+        f.GetType().GetMethod(ten, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {nut, EventArgs.Empty})
+    End Sub
+
+    ' Yes to the delete's confirmation (modal) once it shows, then the delete of the shown picture.
+    Private Shared Sub DeleteShown(f As frmwebcam)
+        Using t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            Click(f, "LabelX1_Click", f.lblxoa)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_frees_each_camera_frame_it_replaces_but_keeps_the_captured_one()
+        Using f As New frmwebcam
+            f.fordel = "kh\3820"
+            f.Show()
+            Dim het = Now.AddSeconds(10)
+            Do While f.PictureBox1.Image Is Nothing And Now < het
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            f.btnchuphinh.PerformClick()
+            Dim chup = f.PictureBox2.Image
+            Dim cu = f.PictureBox1.Image
+            Do While f.PictureBox1.Image Is cu And Now < het
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim cu2 = f.PictureBox1.Image
+            Do While f.PictureBox1.Image Is cu2 And Now < het
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.NotSame(cu2, f.PictureBox1.Image)
+            Assert.True(Freed(cu2))
+            ' The frame taken by Chụp hình stays whole in PictureBox2.
+            Assert.Same(chup, f.PictureBox2.Image)
+            Assert.False(Freed(chup))
+            f.Close()
+        End Using
+    End Sub
 End Class
