@@ -101,7 +101,9 @@ Public Class frmwebcam
                 lblxoa.Enabled = True
                 lblanh.Text = dem + 1 & "/" & files.Length
 
+                Dim cu As Image = PictureBox3.Image
                 PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
+                If cu IsNot Nothing Then cu.Dispose()
             End If
         Catch ex As Exception
             MsgBox("Không có ảnh")
@@ -158,7 +160,9 @@ Public Class frmwebcam
         ' Moves forward with wrap-around: with 3 files, index 2 goes to 0.
         If dem < files.Length - 1 Then dem = dem + 1 Else dem = 0
         lblanh.Text = dem + 1 & "/" & files.Length
+        Dim cu As Image = PictureBox3.Image
         PictureBox3.Image = System.Drawing.Image.FromFile((files(dem)))
+        If cu IsNot Nothing Then cu.Dispose()
 
     End Sub
 
@@ -166,7 +170,9 @@ Public Class frmwebcam
         ' Going back from the first picture jumps to the last.
         If dem = 0 Then dem = files.Length - 1 Else dem = dem - 1
         lblanh.Text = dem + 1 & "/" & files.Length
-        PictureBox3.Image = System.Drawing.Image.FromFile((files(dem))).Clone
+        Dim cu As Image = PictureBox3.Image
+        PictureBox3.Image = System.Drawing.Image.FromFile((files(dem)))
+        If cu IsNot Nothing Then cu.Dispose()
     End Sub
 
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
@@ -241,7 +247,9 @@ Public Class frmwebcam
                 btnnext.Enabled = True
                 lblxoa.Enabled = True
                 lblanh.Text = dem + 1 & "/" & files.Length
+                Dim cu As Image = PictureBox3.Image
                 PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
+                If cu IsNot Nothing Then cu.Dispose()
             End If
         End If
     End Sub

@@ -386,4 +386,22 @@ Public Class PrintTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Webcam_frees_the_picture_that_next_and_back_replace()
+        Dim thumuc = Photos("3821", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            Dim cu = f.PictureBox3.Image
+            f.btnnext.PerformClick()
+            Assert.True(Freed(cu))
+            cu = f.PictureBox3.Image
+            f.btnback.PerformClick()
+            Assert.True(Freed(cu))
+            Assert.False(Freed(f.PictureBox3.Image))
+            f.Close()
+        End Using
+    End Sub
 End Class
