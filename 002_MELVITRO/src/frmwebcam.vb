@@ -197,10 +197,12 @@ Public Class frmwebcam
                     btnback.Enabled = False
                     btnnext.Enabled = False
                     lblxoa.Enabled = False
+                    PictureBox3.Image = Nothing
                 Else
                     btnback.Enabled = True
                     btnnext.Enabled = True
                     lblxoa.Enabled = True
+                    dem = 0
                     lblanh.Text = dem + 1 & "/" & files.Length
                     PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
                 End If

@@ -404,4 +404,34 @@ Public Class PrintTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Webcam_deleting_the_last_picture_of_the_list_shows_the_first_with_its_own_counter()
+        Dim thumuc = Photos("3822", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            f.btnback.PerformClick()
+            Assert.Equal("3/3", f.lblanh.Text)
+            DeleteShown(f)
+            Assert.Equal(2, Directory.GetFiles(Path.Combine(Application.StartupPath, "kh", "3822"), "*.jpg").Length)
+            Assert.Equal("1/2", f.lblanh.Text)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_deleting_the_only_picture_leaves_no_freed_image_in_the_box()
+        Dim thumuc = Photos("3823", 1)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            DeleteShown(f)
+            Assert.Empty(Directory.GetFiles(Path.Combine(Application.StartupPath, "kh", "3823"), "*.jpg"))
+            Assert.Null(f.PictureBox3.Image)
+            f.Close()
+        End Using
+    End Sub
 End Class
