@@ -99,6 +99,7 @@ Public Class frmwebcam
                 btnback.Enabled = True
                 btnnext.Enabled = True
                 lblxoa.Enabled = True
+                dem = 0
                 lblanh.Text = dem + 1 & "/" & files.Length
 
                 Dim cu As Image = PictureBox3.Image
@@ -248,6 +249,7 @@ Public Class frmwebcam
                 btnback.Enabled = True
                 btnnext.Enabled = True
                 lblxoa.Enabled = True
+                dem = 0
                 lblanh.Text = dem + 1 & "/" & files.Length
                 Dim cu As Image = PictureBox3.Image
                 PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))

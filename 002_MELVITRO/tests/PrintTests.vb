@@ -434,4 +434,25 @@ Public Class PrintTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Webcam_saving_a_photo_while_at_the_third_picture_shows_the_counter_of_the_picture_shown()
+        Dim thumuc = Photos("3824", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Dim het = Now.AddSeconds(10)
+            Do While f.PictureBox1.Image Is Nothing And Now < het
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            f.btnnext.PerformClick()
+            f.btnnext.PerformClick()
+            Assert.Equal("3/3", f.lblanh.Text)
+            f.btnchuphinhvaluu.PerformClick()
+            ' The first picture of the list is shown after a save, so its counter is 1.
+            Assert.Equal("1/4", f.lblanh.Text)
+            f.Close()
+        End Using
+    End Sub
 End Class
