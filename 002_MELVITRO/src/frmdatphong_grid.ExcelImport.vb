@@ -237,7 +237,7 @@ Partial Public Class frmdatphong_grid
 
                 Cac_ham_dung_chung.thongbao("Nhập dữ liệu thành công")
             Catch ex As Exception
-                MsgBox("Lỗi. Vui lòng nhập lại")
+                MsgBox("Lỗi. Vui lòng nhập lại" & vbNewLine & ex.Message)
             End Try
 
             ' The sheet and workbook are released and Excel is closed before the list refresh.

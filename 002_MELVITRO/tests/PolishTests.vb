@@ -131,6 +131,45 @@ Public Class PolishTests
     End Sub
 
     <Fact>
+    Public Sub Booking_import_stopped_by_a_bad_service_date_tells_what_was_wrong()
+        dangnhap()
+        ' One booking row whose service line carries a date that does not exist (31/02).
+        Dim tep = Path.Combine(Path.GetTempPath(), "38C_import.xlsx")
+        Dim wb = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add()
+        Dim ws As Microsoft.Office.Interop.Excel.Worksheet = wb.Worksheets(1)
+        ws.Cells(4, 1).Value = "Khach 38C"
+        ws.Cells(4, 2).Value = "2"
+        ws.Cells(4, 4).Value = "Cong ty 38C"
+        ws.Cells(4, 6).Value = Now.Date.AddDays(40)
+        ws.Cells(4, 7).Value = Now.Date.AddDays(42)
+        ws.Cells(4, 12).Value = "Giat ui (31/02/2031):1"
+        wb.SaveAs(tep)
+        Dim thongbao As New List(Of String)
+        Using f As New MELVITRO.frmdatphong_grid, t As New Windows.Forms.Timer With {.Interval = 300}
+            f.Show()
+            ' The file dialog gets the workbook's path; each message is noted and answered.
+            AddHandler t.Tick, Sub()
+                                   For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       Dim hop = m.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                       If m.Text = "Open" Then
+                                           m.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = tep
+                                           m.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                       ElseIf hop IsNot Nothing Then
+                                           thongbao.Add(CStr(hop.GetValue(m)))
+                                           m.DialogResult = DialogResult.OK
+                                       Else
+                                           m.DialogResult = DialogResult.OK
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            f.GetType().GetMethod("LabelX13_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.LabelX13, EventArgs.Empty})
+        End Using
+        Assert.Equal(1, thongbao.Count)
+        Assert.Contains("31/02/2031", thongbao(0))
+    End Sub
+
+    <Fact>
     Public Sub Rate_typed_into_the_empty_rate_box_is_saved_as_typed()
         Using f As New MELVITRO.frmquydoingoaite
             f.Show()
