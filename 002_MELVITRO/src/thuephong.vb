@@ -170,9 +170,9 @@ Public Class thuephong
         db.runquery("delete from thue_phong where hd_thue = '" & mathuephong & "'")
         xoa.Insert(" thue_phong ", " where hd_thue = '" & mathuephong & "'")
     End Sub
-    Public Shared Sub Delete_madatphong(ByVal madatphong As String)
-        db.runquery("delete from thue_phong where madatphong = '" & madatphong & "'")
-        xoa.Insert(" thue_phong ", " where madatphong = '" & madatphong & "'")
+    Public Shared Sub Delete_madatphong(ByVal madatphong As Integer)
+        db.runquery("delete from thue_phong where madatphong = " & madatphong)
+        xoa.Insert(" thue_phong ", " where madatphong = " & madatphong)
     End Sub
     Public Shared Function taoma() As String
         Dim ketqua As Boolean
