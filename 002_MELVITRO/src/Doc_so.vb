@@ -152,7 +152,7 @@ Module Doc_so
     End Function
     Public Function loai_dau_cham(ByVal tien As String) As Long
         Dim kieuGia As String = ""
-        If Convert.ToInt64(tien) < 0 Then
+        If Convert.ToInt64(tien.Replace(".", "")) < 0 Then
             kieuGia = "-"
             tien = tien.Substring(1, tien.Length - 1)
         End If

@@ -75,6 +75,12 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Amount_written_with_thousands_dots_reads_back_as_its_number()
+        Assert.Equal(1234567L, Doc_so.loai_dau_cham("1.234.567"))
+        Assert.Equal(-1500L, Doc_so.loai_dau_cham("-1.500"))
+    End Sub
+
+    <Fact>
     Public Sub Group_list_of_occupied_rooms_joins_code_and_name_like_the_staying_groups()
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan) values (8101, 'Doan A')")
         db.runquery("insert into thue_phong (hd_thue, ma_phong, madatphong, kq) values ('TP8101', 8101, 8101, 1)")
