@@ -72,7 +72,7 @@ Public Class frmthutienthe
     End Sub
 
     Private Sub dgvthutien_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvthutien.CellContentClick
-        If e.ColumnIndex = dgvthutien.ColumnCount - 1 Then
+        If e.ColumnIndex = dgvthutien.ColumnCount - 1 And e.RowIndex >= 0 Then
             If (dgvthutien.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                 dgvthutien.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             Else
@@ -87,7 +87,7 @@ Public Class frmthutienthe
     ''' the tick.
     ''' </summary>
     Private Sub dgvthutien_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvthutien.CellContentDoubleClick
-        If e.ColumnIndex = dgvthutien.ColumnCount - 1 Then
+        If e.ColumnIndex = dgvthutien.ColumnCount - 1 And e.RowIndex >= 0 Then
             If (dgvthutien.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                 dgvthutien.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             Else

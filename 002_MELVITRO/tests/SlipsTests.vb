@@ -81,6 +81,29 @@ Public Class SlipsTests
     End Sub
 
     <Fact>
+    Public Sub Card_collection_list_takes_a_click_and_a_double_click_on_its_tick_column_header()
+        ' An uncollected invoice paid by a card kind of payment (loaitien 1).
+        db.runquery("insert into hinhthucthanhtoan (mangoaite, tygia, loaitien) values ('38D-CARD', 1, 1)")
+        db.runquery("insert into hoa_don_tra_phong (so_hoa_don, tien_thanh_toan, date, mangoaite, tt) values ('38D-THE', 250000, @datetime1, '38D-CARD', 0)", {}, {frmMAIN.ngaygio})
+        Try
+            Using f As New frmthutienthe
+                f.Show()
+                Dim tick = f.dgvthutien.ColumnCount - 1
+                Dim tong = f.txt_tong_tien.Value
+                ' A click on a header's text arrives as a content click of row -1.
+                For Each ten In {"dgvthutien_CellContentClick", "dgvthutien_CellContentDoubleClick"}
+                    f.GetType().GetMethod(ten, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.dgvthutien, New DataGridViewCellEventArgs(tick, -1)})
+                Next
+                Assert.Equal(tong, f.txt_tong_tien.Value)
+                Assert.True(f.dgvthutien.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).All(Function(r) CBool(r.Cells(tick).Value)))
+            End Using
+        Finally
+            db.runquery("delete from hoa_don_tra_phong where so_hoa_don = '38D-THE'")
+            db.runquery("delete from hinhthucthanhtoan where mangoaite = '38D-CARD'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Group_list_of_occupied_rooms_joins_code_and_name_like_the_staying_groups()
         db.runquery("insert into dat_phong (ma_dat_phong, tendoan) values (8101, 'Doan A')")
         db.runquery("insert into thue_phong (hd_thue, ma_phong, madatphong, kq) values ('TP8101', 8101, 8101, 1)")
