@@ -74,19 +74,19 @@ Module winzip
     Sub Compress(directoryPath As String, ByRef save As String)
 
         Dim directorySelected As DirectoryInfo = New DirectoryInfo(directoryPath)
-        For Each fileToCompress As FileInfo In directorySelected.GetFiles()
-            Using originalFileStream As FileStream = fileToCompress.OpenRead()
-                If ((File.GetAttributes(fileToCompress.FullName) And FileAttributes.Hidden) <> FileAttributes.Hidden) And fileToCompress.Extension <> ".gz" Then
-                    Using compressedFileStream As FileStream = File.Create(save)
-                        Using compressionStream As GZipStream = New GZipStream(compressedFileStream, CompressionMode.Compress)
+        Using compressedFileStream As FileStream = File.Create(save)
+            Using compressionStream As GZipStream = New GZipStream(compressedFileStream, CompressionMode.Compress)
+                For Each fileToCompress As FileInfo In directorySelected.GetFiles()
+                    Using originalFileStream As FileStream = fileToCompress.OpenRead()
+                        If ((File.GetAttributes(fileToCompress.FullName) And FileAttributes.Hidden) <> FileAttributes.Hidden) And fileToCompress.Extension <> ".gz" Then
                             originalFileStream.CopyTo(compressionStream)
-                        End Using
+                            Dim info As FileInfo = New FileInfo(directoryPath & Path.DirectorySeparatorChar & fileToCompress.Name & ".gz")
+                            Console.WriteLine("Compressed {fileToCompress.Name} from {fileToCompress.Length.ToString()} to {info.Length.ToString()} bytes.")
+                        End If
                     End Using
-                    Dim info As FileInfo = New FileInfo(directoryPath & Path.DirectorySeparatorChar & fileToCompress.Name & ".gz")
-                    Console.WriteLine("Compressed {fileToCompress.Name} from {fileToCompress.Length.ToString()} to {info.Length.ToString()} bytes.")
-                End If
+                Next
             End Using
-        Next
+        End Using
 
     End Sub
 End Module

@@ -290,4 +290,25 @@ Public Class DevicesTests
             MELVITRO.license.service = service
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Backup_archive_of_a_folder_of_two_files_keeps_both_files()
+        Dim thumuc = Path.Combine(Path.GetTempPath(), "38D-nen")
+        If Directory.Exists(thumuc) Then Directory.Delete(thumuc, True)
+        Directory.CreateDirectory(thumuc)
+        File.WriteAllText(Path.Combine(thumuc, "a.mys"), "first dump line")
+        File.WriteAllText(Path.Combine(thumuc, "b.mys"), "second dump line")
+        Dim bak = thumuc & ".bak"
+        Try
+            MELVITRO.winzip.Compress(thumuc, bak)
+            Using g As New GZipStream(File.OpenRead(bak), CompressionMode.Decompress), r As New StreamReader(g)
+                Dim noidung = r.ReadToEnd()
+                Assert.Contains("first dump line", noidung)
+                Assert.Contains("second dump line", noidung)
+            End Using
+        Finally
+            Directory.Delete(thumuc, True)
+            File.Delete(bak)
+        End Try
+    End Sub
 End Class
