@@ -310,6 +310,10 @@ Partial Public Class frmphongao
         ' Changing dtp1 reruns the charge calculation. The start is set one day back until the
         ' check-in time is set further down.
         dtp1.Value = frmMAIN.ngaygio - New TimeSpan(1, 0, 0, 0)
+        ' The previous room's rentals, goods and guests go, whether or not this room is occupied.
+        dgvchothue.Rows.Clear()
+        dgv_ban_hang.Rows.Clear()
+        dgvkhach.Rows.Clear()
         If phong.trangthai = 1 Or phong.trangthai = 4 Then
             thuephog = New thuephong(phong.mathuephong)
             ' A form 7 rental with its own price string takes its daily price from that string
@@ -317,9 +321,6 @@ Partial Public Class frmphongao
             If thuephog.hinhthuc = 7 And thuephog.chuoigia <> "" Then
                 txtgiatrihd.Value = Cac_ham_dung_chung.returngiangay(thuephog.chuoigia)
             End If
-            dgvchothue.Rows.Clear()
-            dgv_ban_hang.Rows.Clear()
-            dgvkhach.Rows.Clear()
             txtmathuephong.Text = phong.mathuephong
             loaddv()
             Dim khach As DataTable = db.filltb("SELECT makhach,cmnd_passport,dienthoai,diachi from khach left join nhom_khach on khach.makhach = nhom_khach.makh  where ma_thue_phong = '" & thuephog.mathuephong.Replace("'", "''") & "'")

@@ -301,6 +301,24 @@ Public Class StayTests
     End Sub
 
     <Fact>
+    Public Sub Virtual_room_moved_from_a_stay_to_an_empty_room_keeps_none_of_the_stays_guests_or_services()
+        For Each ma In {3840, 3841}
+            MELVITRO.db.runquery("insert into phong (ma_phong, ten_phong, ma_loai_phong, trang_thai, thoi_gian, cong, bo_mach, ma_hd, makhuvuc, makho, online, makhoa, ghichu) values (" & ma & ", '38D" & ma & "', 21, 0, now(), 0, 0, '', 21, 21, 0, '', '')")
+        Next
+        nhanphong(3840, khachmoi("Khach Phong 38D", "C3840"), khachmoi("Khach Di Cung 38D", "C3841"), 0)
+        Dim f As New MELVITRO.frmphongao
+        f.Show()
+        f.cbbtenphong.SelectedValue = 3840
+        Assert.Equal(2, f.dgvkhach.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal(1, f.dgv_ban_hang.Rows.Count)
+        ' Room 3841 is empty: its bill starts with no guest and no service.
+        f.cbbtenphong.SelectedValue = 3841
+        Assert.Equal(0, f.dgvkhach.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal(0, f.dgv_ban_hang.Rows.Count)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Booking_grid_shows_the_guest_of_a_booking_and_of_a_stay()
         Dim k = khachmoi("Khach Dat Truoc", "C112")
         Dim madp As Integer = MELVITRO.datphong.taoma()
