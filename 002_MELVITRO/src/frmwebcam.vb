@@ -62,8 +62,14 @@ Public Class frmwebcam
     End Sub
     Private Sub Cam_NewFrame(ByVal sender As Object, ByVal eventArgs As NewFrameEventArgs)
         ' AForge reuses the frame bitmap after this handler returns, so a copy is kept instead of
-        ' the frame itself.
-        PictureBox1.Image = CType(eventArgs.Frame.Clone(), Bitmap)
+        ' the frame itself. The handler runs on the capture thread, so the copy is shown on the form's.
+        Dim anh As Bitmap = CType(eventArgs.Frame.Clone(), Bitmap)
+        BeginInvoke(Sub()
+                        Dim cu As Image = PictureBox1.Image
+                        PictureBox1.Image = anh
+                        ' The replaced frame is freed unless the capture button gave it to PictureBox2.
+                        If cu IsNot Nothing AndAlso cu IsNot PictureBox2.Image Then cu.Dispose()
+                    End Sub)
     End Sub
     Private Sub btnchuphinh_Click(sender As Object, e As EventArgs) Handles btnchuphinh.Click
         ' Both boxes now share one Bitmap. The next frame gives PictureBox1 a new clone, so
@@ -93,9 +99,12 @@ Public Class frmwebcam
                 btnback.Enabled = True
                 btnnext.Enabled = True
                 lblxoa.Enabled = True
+                dem = 0
                 lblanh.Text = dem + 1 & "/" & files.Length
 
+                Dim cu As Image = PictureBox3.Image
                 PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
+                If cu IsNot Nothing Then cu.Dispose()
             End If
         Catch ex As Exception
             MsgBox("Không có ảnh")
@@ -152,7 +161,9 @@ Public Class frmwebcam
         ' Moves forward with wrap-around: with 3 files, index 2 goes to 0.
         If dem < files.Length - 1 Then dem = dem + 1 Else dem = 0
         lblanh.Text = dem + 1 & "/" & files.Length
+        Dim cu As Image = PictureBox3.Image
         PictureBox3.Image = System.Drawing.Image.FromFile((files(dem)))
+        If cu IsNot Nothing Then cu.Dispose()
 
     End Sub
 
@@ -160,7 +171,9 @@ Public Class frmwebcam
         ' Going back from the first picture jumps to the last.
         If dem = 0 Then dem = files.Length - 1 Else dem = dem - 1
         lblanh.Text = dem + 1 & "/" & files.Length
-        PictureBox3.Image = System.Drawing.Image.FromFile((files(dem))).Clone
+        Dim cu As Image = PictureBox3.Image
+        PictureBox3.Image = System.Drawing.Image.FromFile((files(dem)))
+        If cu IsNot Nothing Then cu.Dispose()
     End Sub
 
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
@@ -185,10 +198,12 @@ Public Class frmwebcam
                     btnback.Enabled = False
                     btnnext.Enabled = False
                     lblxoa.Enabled = False
+                    PictureBox3.Image = Nothing
                 Else
                     btnback.Enabled = True
                     btnnext.Enabled = True
                     lblxoa.Enabled = True
+                    dem = 0
                     lblanh.Text = dem + 1 & "/" & files.Length
                     PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
                 End If
@@ -234,8 +249,11 @@ Public Class frmwebcam
                 btnback.Enabled = True
                 btnnext.Enabled = True
                 lblxoa.Enabled = True
+                dem = 0
                 lblanh.Text = dem + 1 & "/" & files.Length
+                Dim cu As Image = PictureBox3.Image
                 PictureBox3.Image = System.Drawing.Image.FromFile((files(0)))
+                If cu IsNot Nothing Then cu.Dispose()
             End If
         End If
     End Sub
