@@ -29,13 +29,13 @@ Partial Public Class frmphongao
                     ' The service's rental setting is a semicolon list. Fields 0, 5 and 6 are read
                     ' and field 6 holds the unit, so the string needs at least seven fields.
                     Dim thongso() As String = Regex.Split(giadv, ";")
-                    ' With no matching rule the quantity holds the whole charge and the unit price
-                    ' stays 1, so quantity × price still gives the charge.
+                    ' soluong goes to the price column (3) and dongia to the quantity column (2). With
+                    ' no matching rule the quantity stays 1 and the price is the whole charge.
                     Dim soluong As Integer = tiencho
                     Dim dongia As Double = 1
-                    ' Per-time or hourly items with a preset count in field 0 split the charge
-                    ' evenly, rounded to 2 places. For example, a charge of 90,000 over a count of
-                    ' 3 gives 30,000 each.
+                    ' Per-time or hourly items with a price per time in field 0 show that price
+                    ' and the charge divided by it, rounded to 2 places. For example, a charge of
+                    ' 90,000 at 30,000 a time gives a quantity of 3.
                     If (thongso(6) = "Lần" Or thongso(6) = "Giờ") And thongso(0) <> 0 Then
                         soluong = thongso(0)
 
@@ -46,8 +46,8 @@ Partial Public Class frmphongao
                         dongia = tiencho / soluong
                     End If
 
-                    ' Hourly items with no preset count show zero quantity and the hours elapsed
-                    ' since the start.
+                    ' Hourly items with no price in field 0 show the hours elapsed since the start
+                    ' as the quantity, and a price of 0.
                     If thongso(6) = "Giờ" And thongso(0) = 0 Then
                         soluong = 0
                         Dim span As TimeSpan = frmMAIN.ngaygio - dateline
