@@ -356,28 +356,27 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ' Lets the form run (camera frames included) while the condition holds, for at most 10 seconds.
+    Private Shared Sub WaitWhile(cond As Func(Of Boolean))
+        Dim het = Now.AddSeconds(10)
+        Do While cond() And Now < het
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     <Fact>
     Public Sub Webcam_frees_each_camera_frame_it_replaces_but_keeps_the_captured_one()
         Using f As New frmwebcam
             f.fordel = "kh\3820"
             f.Show()
-            Dim het = Now.AddSeconds(10)
-            Do While f.PictureBox1.Image Is Nothing And Now < het
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitWhile(Function() f.PictureBox1.Image Is Nothing)
             f.btnchuphinh.PerformClick()
             Dim chup = f.PictureBox2.Image
             Dim cu = f.PictureBox1.Image
-            Do While f.PictureBox1.Image Is cu And Now < het
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitWhile(Function() f.PictureBox1.Image Is cu)
             Dim cu2 = f.PictureBox1.Image
-            Do While f.PictureBox1.Image Is cu2 And Now < het
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitWhile(Function() f.PictureBox1.Image Is cu2)
             Assert.NotSame(cu2, f.PictureBox1.Image)
             Assert.True(Freed(cu2))
             ' The frame taken by Chụp hình stays whole in PictureBox2.
@@ -441,11 +440,7 @@ Public Class PrintTests
         Using f As New frmwebcam
             f.fordel = thumuc
             f.Show()
-            Dim het = Now.AddSeconds(10)
-            Do While f.PictureBox1.Image Is Nothing And Now < het
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitWhile(Function() f.PictureBox1.Image Is Nothing)
             f.btnnext.PerformClick()
             f.btnnext.PerformClick()
             Assert.Equal("3/3", f.lblanh.Text)
