@@ -29,13 +29,13 @@ Partial Public Class frmphongao
                     ' The service's rental setting is a semicolon list. Fields 0, 5 and 6 are read
                     ' and field 6 holds the unit, so the string needs at least seven fields.
                     Dim thongso() As String = Regex.Split(giadv, ";")
-                    ' With no matching rule the quantity holds the whole charge and the unit price
-                    ' stays 1, so quantity × price still gives the charge.
+                    ' soluong goes to the price column (3) and dongia to the quantity column (2). With
+                    ' no matching rule the quantity stays 1 and the price is the whole charge.
                     Dim soluong As Integer = tiencho
                     Dim dongia As Double = 1
-                    ' Per-time or hourly items with a preset count in field 0 split the charge
-                    ' evenly, rounded to 2 places. For example, a charge of 90,000 over a count of
-                    ' 3 gives 30,000 each.
+                    ' Per-time or hourly items with a price per time in field 0 show that price
+                    ' and the charge divided by it, rounded to 2 places. For example, a charge of
+                    ' 90,000 at 30,000 a time gives a quantity of 3.
                     If (thongso(6) = "Lần" Or thongso(6) = "Giờ") And thongso(0) <> 0 Then
                         soluong = thongso(0)
 
@@ -46,8 +46,8 @@ Partial Public Class frmphongao
                         dongia = tiencho / soluong
                     End If
 
-                    ' Hourly items with no preset count show zero quantity and the hours elapsed
-                    ' since the start.
+                    ' Hourly items with no price in field 0 show the hours elapsed since the start
+                    ' as the quantity, and a price of 0.
                     If thongso(6) = "Giờ" And thongso(0) = 0 Then
                         soluong = 0
                         Dim span As TimeSpan = frmMAIN.ngaygio - dateline
@@ -310,6 +310,10 @@ Partial Public Class frmphongao
         ' Changing dtp1 reruns the charge calculation. The start is set one day back until the
         ' check-in time is set further down.
         dtp1.Value = frmMAIN.ngaygio - New TimeSpan(1, 0, 0, 0)
+        ' The previous room's rentals, goods and guests go, whether or not this room is occupied.
+        dgvchothue.Rows.Clear()
+        dgv_ban_hang.Rows.Clear()
+        dgvkhach.Rows.Clear()
         If phong.trangthai = 1 Or phong.trangthai = 4 Then
             thuephog = New thuephong(phong.mathuephong)
             ' A form 7 rental with its own price string takes its daily price from that string
@@ -317,9 +321,6 @@ Partial Public Class frmphongao
             If thuephog.hinhthuc = 7 And thuephog.chuoigia <> "" Then
                 txtgiatrihd.Value = Cac_ham_dung_chung.returngiangay(thuephog.chuoigia)
             End If
-            dgvchothue.Rows.Clear()
-            dgv_ban_hang.Rows.Clear()
-            dgvkhach.Rows.Clear()
             txtmathuephong.Text = phong.mathuephong
             loaddv()
             Dim khach As DataTable = db.filltb("SELECT makhach,cmnd_passport,dienthoai,diachi from khach left join nhom_khach on khach.makhach = nhom_khach.makh  where ma_thue_phong = '" & thuephog.mathuephong.Replace("'", "''") & "'")

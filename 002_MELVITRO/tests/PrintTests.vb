@@ -320,4 +320,134 @@ Public Class PrintTests
             f.Close()
         End Using
     End Sub
+    ''' <summary>A photo folder of frmwebcam (fordel "kh\" &amp; ma) holding n pictures a.jpg, b.jpg, ...</summary>
+    Private Shared Function Photos(ma As String, n As Integer) As String
+        Dim thumuc = Path.Combine(Application.StartupPath, "kh", ma)
+        If Directory.Exists(thumuc) Then Directory.Delete(thumuc, True)
+        Directory.CreateDirectory(thumuc)
+        For i = 0 To n - 1
+            Using b As New Bitmap(64, 48)
+                b.Save(Path.Combine(thumuc, ChrW(AscW("a"c) + i) & ".jpg"), Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        Return "kh\" & ma
+    End Function
+
+    ' True once the image has been disposed: GDI+ then refuses to read its size.
+    Private Shared Function Freed(anh As Image) As Boolean
+        Try
+            Dim w = anh.Width
+            Return False
+        Catch ex As ArgumentException
+            Return True
+        End Try
+    End Function
+
+    Private Shared Sub Click(f As Form, ten As String, nut As Object)
+        f.GetType().GetMethod(ten, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {nut, EventArgs.Empty})
+    End Sub
+
+    ' Yes to the delete's confirmation (modal) once it shows, then the delete of the shown picture.
+    Private Shared Sub DeleteShown(f As frmwebcam)
+        Using t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            Click(f, "LabelX1_Click", f.lblxoa)
+        End Using
+    End Sub
+
+    ' Lets the form run (camera frames included) while the condition holds, for at most 10 seconds.
+    Private Shared Sub WaitWhile(cond As Func(Of Boolean))
+        Dim het = Now.AddSeconds(10)
+        Do While cond() And Now < het
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_frees_each_camera_frame_it_replaces_but_keeps_the_captured_one()
+        Using f As New frmwebcam
+            f.fordel = "kh\3820"
+            f.Show()
+            WaitWhile(Function() f.PictureBox1.Image Is Nothing)
+            f.btnchuphinh.PerformClick()
+            Dim chup = f.PictureBox2.Image
+            Dim cu = f.PictureBox1.Image
+            WaitWhile(Function() f.PictureBox1.Image Is cu)
+            Dim cu2 = f.PictureBox1.Image
+            WaitWhile(Function() f.PictureBox1.Image Is cu2)
+            Assert.NotSame(cu2, f.PictureBox1.Image)
+            Assert.True(Freed(cu2))
+            ' The frame taken by Chụp hình stays whole in PictureBox2.
+            Assert.Same(chup, f.PictureBox2.Image)
+            Assert.False(Freed(chup))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_frees_the_picture_that_next_and_back_replace()
+        Dim thumuc = Photos("3821", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            Dim cu = f.PictureBox3.Image
+            f.btnnext.PerformClick()
+            Assert.True(Freed(cu))
+            cu = f.PictureBox3.Image
+            f.btnback.PerformClick()
+            Assert.True(Freed(cu))
+            Assert.False(Freed(f.PictureBox3.Image))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_deleting_the_last_picture_of_the_list_shows_the_first_with_its_own_counter()
+        Dim thumuc = Photos("3822", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            f.btnback.PerformClick()
+            Assert.Equal("3/3", f.lblanh.Text)
+            DeleteShown(f)
+            Assert.Equal(2, Directory.GetFiles(Path.Combine(Application.StartupPath, "kh", "3822"), "*.jpg").Length)
+            Assert.Equal("1/2", f.lblanh.Text)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_deleting_the_only_picture_leaves_no_freed_image_in_the_box()
+        Dim thumuc = Photos("3823", 1)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            Application.DoEvents()
+            DeleteShown(f)
+            Assert.Empty(Directory.GetFiles(Path.Combine(Application.StartupPath, "kh", "3823"), "*.jpg"))
+            Assert.Null(f.PictureBox3.Image)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Webcam_saving_a_photo_while_at_the_third_picture_shows_the_counter_of_the_picture_shown()
+        Dim thumuc = Photos("3824", 3)
+        Using f As New frmwebcam
+            f.fordel = thumuc
+            f.Show()
+            WaitWhile(Function() f.PictureBox1.Image Is Nothing)
+            f.btnnext.PerformClick()
+            f.btnnext.PerformClick()
+            Assert.Equal("3/3", f.lblanh.Text)
+            f.btnchuphinhvaluu.PerformClick()
+            ' The first picture of the list is shown after a save, so its counter is 1.
+            Assert.Equal("1/4", f.lblanh.Text)
+            f.Close()
+        End Using
+    End Sub
 End Class
