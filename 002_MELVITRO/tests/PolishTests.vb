@@ -147,12 +147,15 @@ Public Class PolishTests
         Dim thongbao As New List(Of String)
         Using f As New MELVITRO.frmdatphong_grid, t As New Windows.Forms.Timer With {.Interval = 300}
             f.Show()
-            ' The file dialog gets the workbook's path; each message is noted and answered.
+            ' The file dialog is first taken to the workbook's folder (the folder it opens in may be
+            ' gone), then gets the workbook's path; each message is noted and answered.
+            Dim trongthumuc = False
             AddHandler t.Tick, Sub()
                                    For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                                        Dim hop = m.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                        If m.Text = "Open" Then
-                                           m.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = tep
+                                           m.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = If(trongthumuc, tep, Path.GetDirectoryName(tep))
+                                           trongthumuc = True
                                            m.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                                        ElseIf hop IsNot Nothing Then
                                            thongbao.Add(CStr(hop.GetValue(m)))
